@@ -1,0 +1,212 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Drawing
+Imports System.Data
+Imports System.Data.OleDb
+Imports Microsoft.Reporting.WinForms
+
+Partial Public Class FrmMineralNuevo
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents LabelNum As System.Windows.Forms.Label
+
+
+    ''' <summary>
+    ''' Only language values 1 and 2 are handled; any other value skips both Idioma calls here and
+    ''' leaves the two tooltips below unset.
+    ''' </summary>
+    Private Sub FrmMineralNuevo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Select Case My.Settings.Lenguaje
+            Case 1
+                Call Idioma_es()
+            Case 2
+                Call Idioma_en()
+        End Select
+
+
+        ' The form is blanked before the optional fields are toggled, so that CargaRegistroMod
+        ' further down fills an already empty record when editing.
+        NuevoregistroenBlanco()
+
+
+        ListBox1.Visible = False
+        ListBox2.Visible = False
+        ListBox3.Visible = False
+        ListBox4.Visible = False
+
+        ' ColorVentana holds a packed ARGB integer, so the window colour only changes when
+        ' TrueColorVentana is set.
+        If TrueColorVentana = True Then
+            Me.BackColor = System.Drawing.Color.FromArgb(CInt(ColorVentana))
+        End If
+
+        If TruePeso = False Then
+            LabelPeso.Visible = False
+            Label19.Visible = False
+            TextBoxPeso.Visible = False
+        Else
+            LabelPeso.Visible = True
+            Label19.Visible = True
+            TextBoxPeso.Visible = True
+        End If
+
+
+        If TrueTasacion = False Then
+            Label14.Visible = False
+            GroupBox4.Visible = False
+        Else
+            Label14.Visible = True
+            GroupBox4.Visible = True
+        End If
+
+        If TrueLocTipo = False Then
+            CheckBoxLocTipo.Visible = False
+        Else
+            CheckBoxLocTipo.Visible = True
+        End If
+
+        ' When NuevoMineralCole is False an existing record is loaded, and its number is made
+        ' read-only so the key being edited cannot be changed here.
+        If NuevoMineralCole = False Then
+            Panel1.Enabled = True
+
+            Call CargaRegistroMod()
+
+
+            TextNumero.ReadOnly = True
+            LabelNum.Visible = True
+        Else
+            ' For a new record Panel1 stays disabled, and the form is blanked a second time.
+            Panel1.Enabled = False
+
+            LabelNum.Visible = False
+            Call NuevoregistroenBlanco()
+        End If
+
+        ' The photo fields stay locked until Button3_Click_1 unlocks them.
+        TextFotojpg.Enabled = False
+        RichTextBoxFotoNotas.Enabled = False
+        Button4.Enabled = False
+        ButtonGuardarFoto.Enabled = False
+
+        ButtonNuevo.Visible = False
+
+        Call MirarsiesBloqueado()
+        Call Cambiar_Idioma()
+
+        TextNumero.Select()
+
+        Select Case My.Settings.Lenguaje
+            Case 1
+                ToolTip1.SetToolTip(ButtonCopiar, "Copiar Ficha Mineral")
+                ToolTip1.SetToolTip(ButtonPegar, "Pegar Ficha Mineral")
+            Case 2
+                ToolTip1.SetToolTip(ButtonCopiar, "Copy")
+                ToolTip1.SetToolTip(ButtonPegar, "Paste")
+        End Select
+
+    End Sub
+
+
+    Private Sub Button3_Click_1(sender As Object, e As EventArgs)
+        TextFotojpg.Enabled = True
+        RichTextBoxFotoNotas.Enabled = True
+        Button4.Enabled = True
+        ButtonGuardarFoto.Enabled = True
+        TextFotojpg.Text = ""
+        TextBoxId.Text = ""
+        RichTextBoxFotoNotas.Text = ""
+        TextFotojpg.Focus()
+        ' The file name is built from the specimen number, so number 1203 gives "1203.mp4"; this
+        ' replaces the empty value set a few lines above.
+        TextFotojpg.Text = TextNumero.Text & ".mp4"
+        ButtonGuardarFoto.Enabled = True
+    End Sub
+
+    Private Sub MonthCalendar1_DateSelected(sender As Object, e As DateRangeEventArgs)
+        If MonthCalendar1.SelectionStart.ToShortDateString <> "" Then
+            ' The date is stored in the current culture's short date format, and the calendar is
+            ' hidden once a day is picked.
+            TextFecha.Text = MonthCalendar1.SelectionStart.ToShortDateString
+        End If
+
+        MonthCalendar1.Visible = False
+
+
+    End Sub
+
+
+    ''' <summary>
+    ''' The copied values live in this form's public fields, so pasting only works within the same
+    ''' form instance. RichTextBox.Text takes plain text, so notes lose their formatting.
+    ''' </summary>
+    Private Sub ButtonCopiar_Click(sender As Object, e As EventArgs)
+
+        DatoMineral = TextMineral.Text
+        DatoVariedad = TextVariedad.Text
+        DatoMinasocia = TextMinasocia.Text
+        DatoLocalidad = TextLocalidad.Text
+        DatoPais = ComboBoxPais1.Text
+        DatoFecha = TextFecha.Text
+        DatoNotas = RichTextBoxNotas.Text
+        DatoInfo = RichTextBoxInfo.Text
+
+        ' The paste button is shown only once something has been copied.
+        ButtonPegar.Visible = True
+
+    End Sub
+
+    Private Sub ButtonPegar_Click(sender As Object, e As EventArgs)
+
+        ' If nothing has been copied yet, the fields are Nothing and the boxes end up empty.
+        TextMineral.Text = DatoMineral
+        TextVariedad.Text = DatoVariedad
+        TextMinasocia.Text = DatoMinasocia
+        TextLocalidad.Text = DatoLocalidad
+        ComboBoxPais1.Text = DatoPais
+        TextFecha.Text = DatoFecha
+        RichTextBoxNotas.Text = DatoNotas
+        RichTextBoxInfo.Text = DatoInfo
+
+    End Sub
+
+    Private Sub ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        ' Si existe algún texto en el portapapeles activará la opción de pegar,
+        ' si es otra cosa la desactivará
+        If Clipboard.ContainsText() Then
+            ToolStripMenuPegar.Enabled = True
+        Else
+            ToolStripMenuPegar.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ToolStripMenuCopiar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Cogemos el control activo y lo comprobamos
+        Dim tbox As Control = Me.ActiveControl
+        ' Only a focused RichTextBox is copied from; plain TextBoxes are ignored.
+        If TypeOf tbox Is RichTextBox Then
+            ' si esta activo es un Rich se copia
+            CType(tbox, RichTextBox).Copy()
+        End If
+    End Sub
+
+    Private Sub ToolStripMenuPegar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Cogemos el control activo y lo comprobamos
+        Dim tbox As Control = Me.ActiveControl
+        ' Pasting likewise targets only a focused RichTextBox.
+        If TypeOf tbox Is RichTextBox Then
+            ' si esta activo es un Rich se pega
+            CType(tbox, RichTextBox).Paste()
+        End If
+    End Sub
+
+
+    Private Sub TextFecha_TextChanged(sender As Object, e As EventArgs)
+
+    End Sub
+
+    Private Sub TextValorFecha_TextChanged(sender As Object, e As EventArgs)
+
+    End Sub
+End Class
