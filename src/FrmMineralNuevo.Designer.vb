@@ -247,7 +247,7 @@ Partial Class FrmMineralNuevo
         Me.Label11.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label11.Size = New System.Drawing.Size(52, 13)
         Me.Label11.TabIndex = 52
-        Me.Label11.Text = Global.AgMiner.My.Resources.Principal_1.Moneda & " a fecha"
+        Me.Label11.Text = Global.AgMiner.Principal.Moneda & " a fecha"
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'Label14
@@ -508,7 +508,7 @@ Partial Class FrmMineralNuevo
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(14, 16)
         Me.Label15.TabIndex = 56
-        Me.Label15.Text = Global.AgMiner.My.Resources.Principal_1.Moneda
+        Me.Label15.Text = Global.AgMiner.Principal.Moneda
         Me.Label15.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'LabelPrecio

@@ -21,7 +21,7 @@ Partial Public Class FrmMinerales
             Exit Sub
         End If
         'Elimina el registro actual en el datagrid y en la base de datos
-        Rutadb = Principal_1.RutaBD
+        Rutadb = Principal.RutaBD
         Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Rutadb & ";"
         Try
             ' With a Lenguaje value other than 1 or 2 no prompt is shown and this default cancels
@@ -81,7 +81,7 @@ Partial Public Class FrmMinerales
     Private Function VerSiHayfotosMin(ByVal Numero As Long) As Boolean
         VerSiHayfotosMin = False
 
-        Dim Rutadb As String = Principal_1.RutaBD
+        Dim Rutadb As String = Principal.RutaBD
         Dim Dst As String = "[Fotos de minerales]"
         ' Numero is a Long, so the concatenated value can only be a number. On a query error the
         ' message is shown and the function returns False.
@@ -205,7 +205,7 @@ Partial Public Class FrmMinerales
             PBLocNo.Visible = False
             Exit Sub
         End If
-        Dim Rutadb As String = Principal_1.RutaBD
+        Dim Rutadb As String = Principal.RutaBD
         Dim Dst As String = "[" & "Yacimientos" & "]"
         Dim Sql As String = "SELECT Yacimientos.Yacimiento FROM Yacimientos WHERE (((Yacimientos.Yacimiento)=?))"
         Dim Cadena, Mensaje As String
@@ -258,7 +258,7 @@ Partial Public Class FrmMinerales
         ' equals the number of rows the UPDATE will change. A second run reports 0.
         Dim Proteg As Integer = NumProtegidos()
 
-        Rutadb = Principal_1.RutaBD
+        Rutadb = Principal.RutaBD
         ' The filter touches only unlocked rows, so running this again changes nothing.
         Cadsql = "UPDATE [Coleccion de minerales] SET [Coleccion de minerales].Bloqueado = True WHERE ((([Coleccion de minerales].Bloqueado)=False))"
         Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Rutadb & ";"
@@ -283,7 +283,7 @@ Partial Public Class FrmMinerales
     End Sub
 
     Private Function NumProtegidos() As Integer
-        Dim Rutadb As String = Principal_1.RutaBD
+        Dim Rutadb As String = Principal.RutaBD
         Dim tabla As String = "[" & "Coleccion de minerales" & "]"
         Dim cad As String = "SELECT [Coleccion de minerales].Bloqueado FROM [Coleccion de minerales] WHERE ((([Coleccion de minerales].Bloqueado)=False))"
         Dim cadena As String
@@ -412,21 +412,21 @@ Partial Public Class FrmMinerales
         End Try
 
         filaselecionadaDatagrid = 0
-        If Principal_1.TruePeso = False Then
+        If Principal.TruePeso = False Then
             LabelPeso.Visible = False
             TextBoxPeso.Visible = False
         Else
             LabelPeso.Visible = True
             TextBoxPeso.Visible = True
         End If
-        If Principal_1.TrueTasacion = False Then
+        If Principal.TrueTasacion = False Then
             LabelTasacion.Visible = False
             TextBoxTasacion.Visible = False
         Else
             LabelTasacion.Visible = True
             TextBoxTasacion.Visible = True
         End If
-        If Principal_1.TrueLocTipo = False Then
+        If Principal.TrueLocTipo = False Then
             CheckBoxLocTipo.Visible = False
         Else
             CheckBoxLocTipo.Visible = True

@@ -11,7 +11,7 @@ Imports WMPLib
 ''' the whole running program. Idioma is 0 until it is assigned, even though only 1 (Spanish) and 2
 ''' (English) have a meaning.
 ''' </summary>
-Module Principal_1
+Module Principal
     'Esta variable será =1 si el idioma del programa es Español =2 sy es Inglés
     Public Idioma As Integer
     ''' <summary>
