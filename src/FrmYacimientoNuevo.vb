@@ -1,5 +1,10 @@
+Imports System.IO
+
 Public Class FrmYacimientoNuevo
 
+    ''' <summary>
+    ''' NuevoYacimiento = True abre una ficha vacía; False carga la fila actual de FrmYacimientos.
+    ''' </summary>
     Private Sub FrmYacimientoNuevo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If TrueColorVentana = True Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
         Select Case My.Settings.Lenguaje
@@ -8,6 +13,145 @@ Public Class FrmYacimientoNuevo
             Case 2
                 Idioma_en()
         End Select
+        If NuevoYacimiento = True Then
+            NuevoregistroenBlanco()
+        Else
+            CargaRegistroMod()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Las cajas de la ficha en el orden de las columnas de Yacimientos (sin Link).
+    ''' </summary>
+    Private Function CajasFicha() As TextBox()
+        Return {TextId, TextYacimiento, TextMina, TextLocalidad, TextMunicipio, TextProvincia, TextRegion, TextPais, TextMineralogia, TextNotas, TextCoordenadas}
+    End Function
+
+    ''' <summary>
+    ''' Ficha vacía con el Id siguiente al mayor de la tabla (1 si está vacía).
+    ''' </summary>
+    Private Sub NuevoregistroenBlanco()
+        For Each Caja As TextBox In CajasFicha()
+            Caja.Text = ""
+        Next
+        Try
+            Dim Maximo As Object = ConsultaYac("SELECT Max([Yacimientos].[Id]) AS MaxDeId FROM [Yacimientos]").Rows(0)(0)
+            TextId.Text = If(IsDBNull(Maximo), 1, Maximo + 1)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        TextId.ReadOnly = False
+        CargaFotos()
+    End Sub
+
+    Private Sub CargaRegistroMod()
+        Dim Fila As DataGridViewRow = FrmYacimientos.DataGridView1.CurrentRow
+        Dim Cajas() As TextBox = CajasFicha()
+        For i As Integer = 0 To Cajas.Length - 1
+            Cajas(i).Text = Convert.ToString(Fila.Cells(i).Value)
+        Next
+        TextId.ReadOnly = True
+        CargaFotos()
+    End Sub
+
+    ''' <summary>
+    ''' Fotos y vídeos del yacimiento. Solo se añaden una vez guardado el yacimiento, porque su fila lleva
+    ''' el Id.
+    ''' </summary>
+    Private Sub CargaFotos()
+        Try
+            DataGridView1.DataSource = ConsultaYac("SELECT * FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdYac]) = ?) ORDER BY [Fotos de Yacimientos].IdFoto", TextId.Text)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        ButtonAgregarFoto.Enabled = Not NuevoYacimiento
+        SeleccionaFoto()
+    End Sub
+
+    Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
+        SeleccionaFoto()
+    End Sub
+
+    Private Sub SeleccionaFoto()
+        Dim Fila As DataGridViewRow = DataGridView1.CurrentRow
+        TextFotojpg.Text = If(Fila Is Nothing, "", Convert.ToString(Fila.Cells("Foto").Value))
+        RichTextBoxFotoNotas.Text = If(Fila Is Nothing, "", Convert.ToString(Fila.Cells("Notas").Value))
+        ButtonEliminarFoto.Enabled = Fila IsNot Nothing
+        ButtonGuardarFoto.Enabled = Fila IsNot Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Inserta el yacimiento nuevo (y desde entonces la ficha es de edición) o actualiza el que se edita.
+    ''' </summary>
+    Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
+        Dim Valores As New List(Of Object)
+        For Each Caja As TextBox In CajasFicha().Skip(1)
+            Valores.Add(Caja.Text)
+        Next
+        Valores.Add(TextId.Text)
+        Try
+            If NuevoYacimiento = True Then
+                EjecutaYac("INSERT INTO [Yacimientos] ( Yacimiento, Mina, Localidad, Municipio, Provincia, Region, Pais, Mineralogia, Notas, Coordenadas, Id ) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valores.ToArray())
+                NuevoYacimiento = False
+                TextId.ReadOnly = True
+                CargaFotos()
+            Else
+                EjecutaYac("UPDATE [Yacimientos] SET Yacimiento = ?, Mina = ?, Localidad = ?, Municipio = ?, Provincia = ?, Region = ?, Pais = ?, Mineralogia = ?, Notas = ?, Coordenadas = ? WHERE(([Yacimientos].[Id]) = ?)", Valores.ToArray())
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Error al grabar el registro..." & ex.Message, "Yacimiento")
+        End Try
+    End Sub
+
+    Private Sub ButtonNuevo_Click(sender As Object, e As EventArgs) Handles ButtonNuevo.Click
+        NuevoYacimiento = True
+        NuevoregistroenBlanco()
+    End Sub
+
+    Private Sub ButtonCancel_Click(sender As Object, e As EventArgs) Handles ButtonCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ButtonAgregarFoto_Click(sender As Object, e As EventArgs) Handles ButtonAgregarFoto.Click
+        Using Dialogo As New OpenFileDialog With {.Filter = "Fotos y vídeos|*.jpg;*.jpeg;*.bmp;*.gif;*.png;*.tif;*.wmf;*.mp4;*.avi;*.wmv;*.mov|*.*|*.*"}
+            If Dialogo.ShowDialog() = DialogResult.OK Then AgregarFoto(Dialogo.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Copia el fichero a la carpeta YAC, salvo que ya haya allí uno con ese nombre, y lo añade a las
+    ''' fotos del yacimiento.
+    ''' </summary>
+    Public Sub AgregarFoto(ByVal Archivo As String)
+        Dim Nombre As String = Path.GetFileName(Archivo)
+        Try
+            If Not File.Exists(RutaYAC & "\" & Nombre) Then File.Copy(Archivo, RutaYAC & "\" & Nombre)
+            EjecutaYac("INSERT INTO [Fotos de Yacimientos] ( IdYac, Foto, Notas ) VALUES (?, ?, ?)", TextId.Text, Nombre, "")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        CargaFotos()
+    End Sub
+
+    Private Sub ButtonGuardarFoto_Click(sender As Object, e As EventArgs) Handles ButtonGuardarFoto.Click
+        Try
+            EjecutaYac("UPDATE [Fotos de Yacimientos] SET Notas = ? WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)", RichTextBoxFotoNotas.Text, DataGridView1.CurrentRow.Cells("IdFoto").Value)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        CargaFotos()
+    End Sub
+
+    ''' <summary>
+    ''' Quita la foto o el vídeo del yacimiento; el fichero se queda en la carpeta YAC.
+    ''' </summary>
+    Private Sub ButtonEliminarFoto_Click(sender As Object, e As EventArgs) Handles ButtonEliminarFoto.Click
+        Try
+            EjecutaYac("DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)", DataGridView1.CurrentRow.Cells("IdFoto").Value)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        CargaFotos()
     End Sub
 
 End Class

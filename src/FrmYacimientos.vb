@@ -1,3 +1,6 @@
+Imports System.IO
+Imports MiniExcelLibs
+
 Public Class FrmYacimientos
 
     Private Sub FrmYacimientos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -8,6 +11,147 @@ Public Class FrmYacimientos
             Case 2
                 Idioma_en()
         End Select
+        ConectaMDB()
+    End Sub
+
+    ''' <summary>
+    ''' Carga todos los yacimientos, por Id en el orden que pide OrdenDES, y oculta la casilla del filtro.
+    ''' </summary>
+    Public Sub ConectaMDB()
+        CheckBoxFilter.Visible = False
+        MostrarYacimientos("SELECT * FROM Yacimientos ORDER BY Yacimientos.Id " & If(OrdenDES, "DESC", "ASC"))
+    End Sub
+
+    ''' <summary>
+    ''' Carga el resultado de la búsqueda que FrmBuscarYacimiento dejó en SQLFiltroYacimiento.
+    ''' </summary>
+    Public Sub FiltraMDB()
+        MostrarYacimientos(SQLFiltroYacimiento, FrmBuscarYacimiento.ValoresFiltro.ToArray())
+    End Sub
+
+    Private Sub MostrarYacimientos(ByVal SQL As String, ByVal ParamArray Valores() As Object)
+        Try
+            DataGridView1.DataSource = ConsultaYac(SQL, Valores)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        lblTotalObjects.Text = DataGridView1.Rows.Count
+        SeleccionaYacimiento()
+    End Sub
+
+    Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
+        SeleccionaYacimiento()
+    End Sub
+
+    ''' <summary>
+    ''' Muestra la ficha de la fila actual (celdas en el orden de SELECT *: Id, Yacimiento, Mina, Localidad,
+    ''' Municipio, Provincia, Region, Pais, Mineralogia, Notas, Coordenadas), sus fotos y sus pdf.
+    ''' </summary>
+    Private Sub SeleccionaYacimiento()
+        Dim Fila As DataGridViewRow = DataGridView1.CurrentRow
+        Dim Cajas() As TextBox = {TextNumero, TextYacimiento, TextMina, TextLocalidad, TextMunicipio, TextProvincia, TextRegion, TextPais, TextMineralogia, TextNotas, TextCoordenadas}
+        For i As Integer = 0 To Cajas.Length - 1
+            Cajas(i).Text = If(Fila Is Nothing, "", Convert.ToString(Fila.Cells(i).Value))
+        Next
+        Dim Id As Object = If(Fila Is Nothing, -1, Fila.Cells(0).Value)
+        Try
+            DataGridViewFotos.DataSource = ConsultaYac("SELECT * FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdYac]) = ?) ORDER BY [Fotos de Yacimientos].IdFoto", Id)
+            DataGridViewPDF.DataSource = ConsultaYac("SELECT * FROM [Biblio] WHERE(([Biblio].[Idyac]) = ?) ORDER BY [Biblio].Id", Id)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        PonFoto()
+    End Sub
+
+    Private Sub DataGridViewFotos_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridViewFotos.SelectionChanged
+        PonFoto()
+    End Sub
+
+    ''' <summary>
+    ''' Muestra la foto actual, leída de la carpeta YAC, con sus notas. Un vídeo o un fichero que falta
+    ''' dejan el cuadro vacío.
+    ''' </summary>
+    Private Sub PonFoto()
+        Dim Fila As DataGridViewRow = DataGridViewFotos.CurrentRow
+        TextFotojpg.Text = If(Fila Is Nothing, "", Convert.ToString(Fila.Cells("Foto").Value))
+        TextFotoNotas.Text = If(Fila Is Nothing, "", Convert.ToString(Fila.Cells("Notas").Value))
+        PictureBoxFoto.Image = Nothing
+        Dim Ruta As String = RutaYAC & "\" & TextFotojpg.Text
+        If TextFotojpg.Text <> "" AndAlso ComprobarFoto(TextFotojpg.Text) AndAlso File.Exists(Ruta) Then
+            Using Archivo As New FileStream(Ruta, FileMode.Open, FileAccess.Read)
+                PictureBoxFoto.Image = CorrectOrientation(Image.FromStream(Archivo))
+            End Using
+        End If
+    End Sub
+
+    Private Sub btnAddObject_Click(sender As Object, e As EventArgs) Handles btnAddObject.Click
+        NuevoYacimiento = True
+        AbrirFicha()
+    End Sub
+
+    Private Sub btnModifyObject_Click(sender As Object, e As EventArgs) Handles btnModifyObject.Click
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        NuevoYacimiento = False
+        AbrirFicha()
+    End Sub
+
+    ''' <summary>
+    ''' La ficha se abre modal y se descarta al cerrarla, para que su Load cargue el registro cada vez.
+    ''' </summary>
+    Private Sub AbrirFicha()
+        FrmYacimientoNuevo.ShowDialog()
+        FrmYacimientoNuevo.Dispose()
+        ConectaMDB()
+    End Sub
+
+    ''' <summary>
+    ''' Elimina el yacimiento actual y sus filas de fotos; los ficheros de la carpeta YAC se quedan.
+    ''' </summary>
+    Private Sub btnDeleteObject_Click(sender As Object, e As EventArgs) Handles btnDeleteObject.Click
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        Dim respuesta As Object = MsgBoxResult.No
+        Select Case My.Settings.Lenguaje
+            Case 1
+                respuesta = MsgBox("¿Desea realmente eliminar este yacimiento de la base de datos?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Atención")
+            Case 2
+                respuesta = MsgBox("Do you really want to delete this locality from the database?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Atention")
+        End Select
+        If respuesta = MsgBoxResult.No Then Exit Sub
+        Dim Id As Object = DataGridView1.CurrentRow.Cells(0).Value
+        Try
+            EjecutaYac("DELETE FROM [Yacimientos] WHERE(([Yacimientos].[Id]) = ?)", Id)
+            EjecutaYac("DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdYac]) = ?)", Id)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, "")
+        End Try
+        ConectaMDB()
+    End Sub
+
+    Private Sub btnFindObject_Click(sender As Object, e As EventArgs) Handles btnFindObject.Click
+        FrmBuscarYacimiento.ShowDialog()
+    End Sub
+
+    Private Sub CheckBoxFilter_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxFilter.CheckedChanged
+        If CheckBoxFilter.Checked = False Then ConectaMDB()
+    End Sub
+
+    Private Sub BtnExportar_Click(sender As Object, e As EventArgs) Handles BtnExportar.Click
+        Using Dialogo As New SaveFileDialog With {.Filter = "Excel 2007 (*.xlsx)|*.xlsx", .FileName = "Yacimientos.xlsx"}
+            If Dialogo.ShowDialog() = DialogResult.OK Then ExportarYacimientos(Dialogo.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Escribe los yacimientos de la lista en un libro Excel, una fila por yacimiento y las columnas en el
+    ''' orden de la tabla, sin fila de títulos: así es la hoja que "Importar datos de Archivos Excel" lee
+    ''' para Yacimientos, que toma la primera fila como datos (HDR=NO).
+    ''' </summary>
+    Public Sub ExportarYacimientos(ByVal Ruta As String)
+        Try
+            MiniExcel.SaveAs(Ruta, DataGridView1.DataSource, printHeader:=False, sheetName:="Yacimientos", overwriteFile:=True)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
 End Class
