@@ -209,4 +209,66 @@ Partial Public Class FrmMineralNuevo
     Private Sub TextValorFecha_TextChanged(sender As Object, e As EventArgs)
 
     End Sub
+
+    ''' <summary>
+    ''' Empties every field of the record and of the photo area, and gives the number back to the user.
+    ''' </summary>
+    Private Sub NuevoregistroenBlanco()
+        For Each caja As Control In {TextNumero, TextMineral, TextVariedad, TextMinasocia, TextLocalidad, ComboBoxPais1,
+                                     TextFecha, TextPrecio, TextBoxSize, TextBoxCristal, TextBoxPeso, RichTextBoxNotas,
+                                     RichTextBoxInfo, TextValor, TextValorFecha, TextBoxTasador, TextFotojpg,
+                                     RichTextBoxFotoNotas, TextBoxId}
+            caja.Text = ""
+        Next
+        TextNumero.ReadOnly = False
+        CheckBoxProtegido.Checked = False
+        CheckBoxLocTipo.Checked = False
+        DataGridView1.DataSource = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Fills the fields from the row of FrmMinerales that is being edited, cell by cell in the table's
+    ''' column order (the same order SeleccionaMineral reads).
+    ''' </summary>
+    Private Sub CargaRegistroMod()
+        Dim fila As DataGridViewRow = FrmMinerales.DataGridView1.Rows(FrmMinerales.filaselecionadaDatagrid)
+        Dim cajas As Control() = {TextNumero, TextMineral, TextVariedad, TextMinasocia, TextLocalidad, ComboBoxPais1,
+                                  TextFecha, TextPrecio, TextBoxSize, TextBoxCristal, TextBoxPeso, Nothing,
+                                  RichTextBoxNotas, RichTextBoxInfo, TextValor, TextValorFecha, TextBoxTasador}
+        For i As Integer = 0 To cajas.Length - 1
+            If cajas(i) IsNot Nothing Then cajas(i).Text = Convert.ToString(fila.Cells(i).Value)
+        Next
+        If TextFecha.Text <> "" Then TextFecha.Text = FormatDateTime(TextFecha.Text, DateFormat.ShortDate)
+        If TextValorFecha.Text <> "" Then TextValorFecha.Text = FormatDateTime(TextValorFecha.Text, DateFormat.ShortDate)
+        CheckBoxProtegido.Checked = (fila.Cells(11).Value = True)
+        CheckBoxLocTipo.Checked = (fila.Cells(17).Value = True)
+    End Sub
+
+    ''' <summary>
+    ''' A protected record (Bloqueado) can be looked at but not changed: its fields stay locked until the
+    ''' protection is taken off with CheckBoxProtegido.
+    ''' </summary>
+    Private Sub MirarsiesBloqueado() Handles CheckBoxProtegido.CheckedChanged
+        For Each c As Control In {TextMineral, TextVariedad, TextMinasocia, TextFecha, TextPrecio, GroupBox1, GroupBox2,
+                                  GroupBox4, Panel3, ButtonPegar}
+            c.Enabled = Not CheckBoxProtegido.Checked
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The captions that the Principal module's language blocks leave out: the title after the mode
+    ''' (new or edit) and the copy and paste menu.
+    ''' </summary>
+    Private Sub Cambiar_Idioma()
+        Select Case My.Settings.Lenguaje
+            Case 1
+                Me.Text = If(NuevoMineralCole, "Agregar mineral nuevo", "Modificar mineral")
+                ToolStripMenuCopiar.Text = "Copiar"
+                ToolStripMenuPegar.Text = "Pegar"
+            Case 2
+                Me.Text = If(NuevoMineralCole, "Add new mineral", "Modify mineral")
+                ToolStripMenuCopiar.Text = "Copy"
+                ToolStripMenuPegar.Text = "Paste"
+        End Select
+    End Sub
 End Class
