@@ -78,9 +78,13 @@ Public Class FrmYacimientos
         PictureBoxFoto.Image = Nothing
         Dim Ruta As String = RutaYAC & "\" & TextFotojpg.Text
         If TextFotojpg.Text <> "" AndAlso ComprobarFoto(TextFotojpg.Text) AndAlso File.Exists(Ruta) Then
-            Using Archivo As New FileStream(Ruta, FileMode.Open, FileAccess.Read)
-                PictureBoxFoto.Image = CorrectOrientation(Image.FromStream(Archivo))
-            End Using
+            Try
+                Using Archivo As New FileStream(Ruta, FileMode.Open, FileAccess.Read)
+                    PictureBoxFoto.Image = CorrectOrientation(Image.FromStream(Archivo))
+                End Using
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
     End Sub
 
