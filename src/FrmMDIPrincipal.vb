@@ -638,13 +638,13 @@ Public Class FrmMDIPrincipal
         Me.WindowState = FormWindowState.Maximized
         REVERSO = 1
         ToolStripStatusLabel.Text = Date.Now.ToString
-        If TrueColorVentana Then
-            Me.BackColor = System.Drawing.Color.FromArgb(CInt(ColorVentana))
-        End If
         ' This must run before Cargaconfiguracion, which opens the database at the RutaBD resolved
         ' here.
         Iniciarecogerdatos()
         Cargaconfiguracion()
+        If TrueColorVentana Then
+            Me.BackColor = System.Drawing.Color.FromArgb(CInt(ColorVentana))
+        End If
         ' FrmInicio is the child that CerrarFormularios never closes.
         FrmInicio.MdiParent = Me
         FrmInicio.Show()
