@@ -25,8 +25,33 @@ Namespace Global.System.Data.OleDb
         Public Shared ReadOnly Tables As New Guid("c8b52229-5cf3-11ce-ade5-00aa0044773d")
     End Class
 
+    ' The schema's COLLATE NOCASE, made to ignore case beyond ASCII as Access does ('ESPAÑA' = 'España').
+    <SqliteFunction(Name:="NOCASE", FuncType:=FunctionType.Collation)>
+    Friend Class SinMayusculas
+        Inherits SqliteFunction
+        Public Overrides Function Compare(a As String, b As String) As Integer
+            Return String.Compare(a, b, StringComparison.CurrentCultureIgnoreCase)
+        End Function
+    End Class
+
+    ' LIKE with % and _, ignoring case beyond ASCII too ('%ÓPALO%' finds 'Ópalo').
+    <SqliteFunction(Name:="LIKE", Arguments:=2, FuncType:=FunctionType.Scalar)>
+    Friend Class Como
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(args As Object()) As Object
+            If args.Contains(DBNull.Value) Then Return DBNull.Value
+            Dim patron As String = "^" & Regex.Escape(args(0).ToString()).Replace("%", ".*").Replace("_", ".") & "$"
+            Return Regex.IsMatch(args(1).ToString(), patron, RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        End Function
+    End Class
+
     Public Class OleDbConnection
         Inherits ComponentModel.Component
+
+        Shared Sub New()
+            SqliteFunction.RegisterFunction(GetType(SinMayusculas))
+            SqliteFunction.RegisterFunction(GetType(Como))
+        End Sub
 
         Public Property ConnectionString As String
         Friend Sqlite As SqliteConnection
@@ -213,21 +238,21 @@ Namespace Global.System.Data.OleDb
                 End While
                 If lector.Name <> hoja Then Throw New OleDbException("The Microsoft Access database engine could not find the object '" & hoja & "$'.")
                 While lector.Read()
-                    Dim fila(lector.FieldCount - 1) As Object
-                    lector.GetValues(fila)
-                    filas.Add(fila)
+                    filas.Add(Enumerable.Range(0, lector.FieldCount).Select(AddressOf lector.GetValue).ToArray())
                 End While
             End Using
-            Dim ancho As Integer = If(filas.Count = 0, 0, filas.Max(Function(f) f.Length))
-            Dim cabecera As Object() = If(SelectCommand.Connection.ConCabecera AndAlso filas.Count > 0, filas(0), {})
-            If cabecera.Length > 0 Then filas.RemoveAt(0)
-            For i = 0 To ancho - 1
-                Dim nombre As String = If(i < cabecera.Length AndAlso cabecera(i) IsNot Nothing, cabecera(i).ToString(), "F" & (i + 1))
-                Dim tipos = filas.Take(8).Where(Function(f) i < f.Length AndAlso f(i) IsNot Nothing).Select(Function(f) f(i).GetType())
-                tabla.Columns.Add(nombre, If(tipos.GroupBy(Function(t) t).OrderByDescending(Function(g) g.Count()).FirstOrDefault()?.Key, GetType(String)))
+            If filas.Count = 0 Then Return 0
+            Dim ancho As Integer = filas(0).Length
+            Dim cabecera As Object() = If(SelectCommand.Connection.ConCabecera, filas(0), Nothing)
+            If cabecera IsNot Nothing Then filas.RemoveAt(0)
+            For columna = 0 To ancho - 1
+                Dim i = columna
+                Dim tipos = filas.Take(8).Where(Function(f) f(i) IsNot Nothing).GroupBy(Function(f) f(i).GetType())
+                tabla.Columns.Add(If(cabecera?(i)?.ToString(), "F" & (i + 1)),
+                                  If(tipos.OrderByDescending(Function(g) g.Count()).FirstOrDefault()?.Key, GetType(String)))
             Next
             For Each fila In filas
-                tabla.Rows.Add(Enumerable.Range(0, ancho).Select(Function(i) If(i < fila.Length AndAlso fila(i) IsNot Nothing AndAlso tabla.Columns(i).DataType Is fila(i).GetType(), fila(i), DBNull.Value)).ToArray())
+                tabla.Rows.Add(fila.Select(Function(v, i) If(v IsNot Nothing AndAlso v.GetType() Is tabla.Columns(i).DataType, v, DBNull.Value)).ToArray())
             Next
             Return filas.Count
         End Function
