@@ -73,7 +73,7 @@ Public Class FrmMDIPrincipal
             End If
         End If
         If Not My.Computer.FileSystem.FileExists(CfgTag4) Then
-            CfgTag4 = My.Application.Info.DirectoryPath & "\TAGS\etiqueta 40x30.jpg"
+            CfgTag4 = My.Application.Info.DirectoryPath & "\TAGS\etiqueta 40x30.png"
             If Not My.Computer.FileSystem.FileExists(CfgTag4) Then
                 MessageBox.Show("¡Error en la imagen de la etiqueta 40x30", "Configuración", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
