@@ -1,7 +1,8 @@
 -- The collection database (an SQLite file standing in for the Access file Coleccion MINERALES.accdb).
 -- The program reads several tables by column position after SELECT *, so the column order matters.
 -- Yes/No columns hold Access's -1 (True) and 0 (False); dates are stored as 'yyyy-MM-dd HH:mm:ss'.
--- Text compares without regard to case, as in Access.
+-- Text compares without regard to case, as in Access: the program's OleDb stand-in gives NOCASE a
+-- comparison that also covers accented letters, so no index is made on a text column.
 
 CREATE TABLE [Coleccion de minerales] (
   IdMin INTEGER PRIMARY KEY,

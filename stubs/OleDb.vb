@@ -55,7 +55,7 @@ Namespace Global.System.Data.OleDb
 
         Public Property ConnectionString As String
         Friend Sqlite As SqliteConnection
-        Friend Excel As String          ' ruta del libro Excel, si la fuente es un libro
+        Friend Excel As String          ' the workbook's path when the source is an Excel workbook
         Friend ConCabecera As Boolean   ' HDR=YES
 
         Public Sub New()
@@ -116,10 +116,10 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbParameterCollection
         Inherits List(Of Object)
 
-        Public Function AddWithValue(nombre As String, valor As Object) As Object
+        ' The name is not used: OLE DB binds the values to the "?" marks by position.
+        Public Sub AddWithValue(nombre As String, valor As Object)
             Add(valor)
-            Return valor
-        End Function
+        End Sub
     End Class
 
     Public Class OleDbCommand
