@@ -218,13 +218,20 @@ Namespace Global.System.Data.OleDb
             Return Fill(datos.Tables(tabla))
         End Function
 
+        ' Like the real adapter, a closed connection is opened for the fill and closed again.
         Public Function Fill(tabla As DataTable) As Integer
-            If SelectCommand.Connection.Excel Is Nothing Then
-                Using orden = SelectCommand.ParaSqlite()
-                    Return New SqliteDataAdapter(orden).Fill(tabla)
-                End Using
-            End If
-            Return LlenarHoja(tabla)
+            Dim cerrada As Boolean = SelectCommand.Connection.State = ConnectionState.Closed
+            If cerrada Then SelectCommand.Connection.Open()
+            Try
+                If SelectCommand.Connection.Excel Is Nothing Then
+                    Using orden = SelectCommand.ParaSqlite()
+                        Return New SqliteDataAdapter(orden).Fill(tabla)
+                    End Using
+                End If
+                Return LlenarHoja(tabla)
+            Finally
+                If cerrada Then SelectCommand.Connection.Close()
+            End Try
         End Function
 
         ' SELECT * FROM [Hoja$] on a workbook: the sheet's used rows, the first one as column names
