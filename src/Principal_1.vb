@@ -434,7 +434,6 @@ Module Principal
         ' Modificar Glosario
         If CheckSiFormAbierto("FrmGlosarioModifica") = True Then
             FrmGlosarioModifica.Text = "Modify Glossary"
-            FrmGlosarioModifica.Text = "Glossary of Mineral Species"
             FrmGlosarioModifica.Label27.Text = "Mineral data"
             FrmGlosarioModifica.Label25.Text = "Classification"
             FrmGlosarioModifica.Label26.Text = "Crystallography"
