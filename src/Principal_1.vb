@@ -1037,14 +1037,14 @@ Module Principal
             FrmMineralesVisualizador.ToolStripLabel1.Text = "Filtrar por:"
             FrmMineralesVisualizador.ToolStripLabel2.Text = "Ordenar por:"
             FrmMineralesVisualizador.Labeltitulo.Text = "COLECCIÓN " + Coleccionista
-            FrmMineralesVisualizador.Label1.Text = My.Resources.Ingles.LabelFichaMineral
-            FrmMineralesVisualizador.Label15.Text = My.Resources.Ingles.LabelNum
-            FrmMineralesVisualizador.Label12.Text = My.Resources.Ingles.LabelMinasociados
-            FrmMineralesVisualizador.Label7.Text = My.Resources.Ingles.LabelDimensiones
-            FrmMineralesVisualizador.Label8.Text = My.Resources.Ingles.LabelCristal
-            FrmMineralesVisualizador.Label9.Text = My.Resources.Ingles.LabelPeso
-            FrmMineralesVisualizador.Label13.Text = My.Resources.Ingles.LabelPrecio
-            FrmMineralesVisualizador.Label10.Text = My.Resources.Ingles.LabelNotas
+            FrmMineralesVisualizador.Label1.Text = My.Resources.Español.LabelFichaMineral
+            FrmMineralesVisualizador.Label15.Text = My.Resources.Español.LabelNum
+            FrmMineralesVisualizador.Label12.Text = My.Resources.Español.LabelMinasociados
+            FrmMineralesVisualizador.Label7.Text = My.Resources.Español.LabelDimensiones
+            FrmMineralesVisualizador.Label8.Text = My.Resources.Español.LabelCristal
+            FrmMineralesVisualizador.Label9.Text = My.Resources.Español.LabelPeso
+            FrmMineralesVisualizador.Label13.Text = My.Resources.Español.LabelPrecio
+            FrmMineralesVisualizador.Label10.Text = My.Resources.Español.LabelNotas
             FrmMineralesVisualizador.Label11.Text = "Info:"
             FrmMineralesVisualizador.Label14.Text = "Foto:"
 
