@@ -39,7 +39,20 @@ Partial Class FrmMineralesVisualizador
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
+        Me.TextMineral = New System.Windows.Forms.TextBox()
+        Me.TextNumero = New System.Windows.Forms.TextBox()
+        Me.TextBoxMinaso = New System.Windows.Forms.TextBox()
+        Me.TextBoxSize = New System.Windows.Forms.TextBox()
+        Me.TextBoxCristal = New System.Windows.Forms.TextBox()
+        Me.TextBoxPeso = New System.Windows.Forms.TextBox()
+        Me.TextBoxPrecio = New System.Windows.Forms.TextBox()
+        Me.TextBoxNotas = New System.Windows.Forms.TextBox()
+        Me.TextBoxInfo = New System.Windows.Forms.TextBox()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.PictureBoxFoto = New System.Windows.Forms.PictureBox()
         Me.ToolStrip1.SuspendLayout()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxFoto, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'ToolStrip1
@@ -179,11 +192,125 @@ Partial Class FrmMineralesVisualizador
         Me.Label14.TabIndex = 11
         Me.Label14.Text = "Foto:"
         '
+        'TextMineral
+        '
+        Me.TextMineral.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextMineral.Location = New System.Drawing.Point(410, 100)
+        Me.TextMineral.Name = "TextMineral"
+        Me.TextMineral.ReadOnly = True
+        Me.TextMineral.Size = New System.Drawing.Size(300, 20)
+        Me.TextMineral.TabIndex = 20
+        '
+        'TextNumero
+        '
+        Me.TextNumero.Location = New System.Drawing.Point(560, 132)
+        Me.TextNumero.Name = "TextNumero"
+        Me.TextNumero.ReadOnly = True
+        Me.TextNumero.Size = New System.Drawing.Size(150, 20)
+        Me.TextNumero.TabIndex = 21
+        '
+        'TextBoxMinaso
+        '
+        Me.TextBoxMinaso.Location = New System.Drawing.Point(560, 162)
+        Me.TextBoxMinaso.Name = "TextBoxMinaso"
+        Me.TextBoxMinaso.ReadOnly = True
+        Me.TextBoxMinaso.Size = New System.Drawing.Size(150, 20)
+        Me.TextBoxMinaso.TabIndex = 22
+        '
+        'TextBoxSize
+        '
+        Me.TextBoxSize.Location = New System.Drawing.Point(560, 192)
+        Me.TextBoxSize.Name = "TextBoxSize"
+        Me.TextBoxSize.ReadOnly = True
+        Me.TextBoxSize.Size = New System.Drawing.Size(150, 20)
+        Me.TextBoxSize.TabIndex = 23
+        '
+        'TextBoxCristal
+        '
+        Me.TextBoxCristal.Location = New System.Drawing.Point(560, 222)
+        Me.TextBoxCristal.Name = "TextBoxCristal"
+        Me.TextBoxCristal.ReadOnly = True
+        Me.TextBoxCristal.Size = New System.Drawing.Size(150, 20)
+        Me.TextBoxCristal.TabIndex = 24
+        '
+        'TextBoxPeso
+        '
+        Me.TextBoxPeso.Location = New System.Drawing.Point(560, 252)
+        Me.TextBoxPeso.Name = "TextBoxPeso"
+        Me.TextBoxPeso.ReadOnly = True
+        Me.TextBoxPeso.Size = New System.Drawing.Size(150, 20)
+        Me.TextBoxPeso.TabIndex = 25
+        '
+        'TextBoxPrecio
+        '
+        Me.TextBoxPrecio.Location = New System.Drawing.Point(560, 282)
+        Me.TextBoxPrecio.Name = "TextBoxPrecio"
+        Me.TextBoxPrecio.ReadOnly = True
+        Me.TextBoxPrecio.Size = New System.Drawing.Size(150, 20)
+        Me.TextBoxPrecio.TabIndex = 26
+        '
+        'TextBoxNotas
+        '
+        Me.TextBoxNotas.Location = New System.Drawing.Point(410, 335)
+        Me.TextBoxNotas.Multiline = True
+        Me.TextBoxNotas.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBoxNotas.Name = "TextBoxNotas"
+        Me.TextBoxNotas.ReadOnly = True
+        Me.TextBoxNotas.Size = New System.Drawing.Size(300, 80)
+        Me.TextBoxNotas.TabIndex = 27
+        '
+        'TextBoxInfo
+        '
+        Me.TextBoxInfo.Location = New System.Drawing.Point(410, 445)
+        Me.TextBoxInfo.Multiline = True
+        Me.TextBoxInfo.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBoxInfo.Name = "TextBoxInfo"
+        Me.TextBoxInfo.ReadOnly = True
+        Me.TextBoxInfo.Size = New System.Drawing.Size(300, 80)
+        Me.TextBoxInfo.TabIndex = 28
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DataGridView1.Location = New System.Drawing.Point(12, 75)
+        Me.DataGridView1.MultiSelect = False
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.ReadOnly = True
+        Me.DataGridView1.RowHeadersVisible = False
+        Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGridView1.Size = New System.Drawing.Size(380, 513)
+        Me.DataGridView1.TabIndex = 30
+        '
+        'PictureBoxFoto
+        '
+        Me.PictureBoxFoto.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PictureBoxFoto.Location = New System.Drawing.Point(730, 100)
+        Me.PictureBoxFoto.Name = "PictureBoxFoto"
+        Me.PictureBoxFoto.Size = New System.Drawing.Size(258, 300)
+        Me.PictureBoxFoto.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBoxFoto.TabIndex = 31
+        Me.PictureBoxFoto.TabStop = False
+        '
         'FrmMineralesVisualizador
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.ClientSize = New System.Drawing.Size(1000, 600)
+        Me.Controls.Add(Me.PictureBoxFoto)
+        Me.Controls.Add(Me.DataGridView1)
+        Me.Controls.Add(Me.TextBoxInfo)
+        Me.Controls.Add(Me.TextBoxNotas)
+        Me.Controls.Add(Me.TextBoxPrecio)
+        Me.Controls.Add(Me.TextBoxPeso)
+        Me.Controls.Add(Me.TextBoxCristal)
+        Me.Controls.Add(Me.TextBoxSize)
+        Me.Controls.Add(Me.TextBoxMinaso)
+        Me.Controls.Add(Me.TextNumero)
+        Me.Controls.Add(Me.TextMineral)
         Me.Controls.Add(Me.Label14)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Label10)
@@ -201,6 +328,8 @@ Partial Class FrmMineralesVisualizador
         Me.Text = "Visualizador de Fotos"
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxFoto, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -222,4 +351,15 @@ Partial Class FrmMineralesVisualizador
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents TextMineral As System.Windows.Forms.TextBox
+    Friend WithEvents TextNumero As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxMinaso As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxSize As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCristal As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPeso As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPrecio As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxNotas As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxInfo As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents PictureBoxFoto As System.Windows.Forms.PictureBox
 End Class
