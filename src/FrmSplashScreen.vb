@@ -1,0 +1,13 @@
+Public Class FrmSplashScreen
+
+    Private Sub FrmSplashScreen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If TrueColorVentana Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
+        Select Case My.Settings.Lenguaje
+            Case 1
+                Idioma_es()
+            Case 2
+                Idioma_en()
+        End Select
+    End Sub
+
+End Class
