@@ -18,7 +18,9 @@ Public Class FrmImprimir
             BackColor = Drawing.Color.FromArgb(ColorVentana)
         End If
         ' Only languages 1 and 2 fill ComboBox1. For any other value the combo stays empty and
-        ' SelectedIndex is -1.
+        ' SelectedIndex is -1. Load runs again on every ShowDialog of this reused dialog, so the
+        ' list is emptied first.
+        ComboBox1.Items.Clear()
         Select Case My.Settings.Lenguaje
             Case 1
                 Me.Text = "Imprimir etiquetas"
@@ -83,6 +85,9 @@ Public Class FrmImprimir
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
         MostrarEtiquetaSeleccionada()
     End Sub
+    Private Sub CheckFecha_CheckedChanged(sender As Object, e As EventArgs) Handles CheckFecha.CheckedChanged
+        MostrarEtiquetaSeleccionada()
+    End Sub
     ''' <summary>
     ''' Builds a one-row table from the current grid row and previews it in the size chosen in
     ''' ComboBox1. It returns early when no row is current, which happens during Load before
@@ -106,8 +111,8 @@ Public Class FrmImprimir
         D("Variedad") = DataGridView1.CurrentRow.Cells("Variedad").Value
         D("Yacimiento") = Char.ConvertFromUtf32(9874) & "  " & DataGridView1.CurrentRow.Cells("Yacimiento").Value.ToString
         D("Pais") = DataGridView1.CurrentRow.Cells("Pais").Value
-        ' Only the year is shown. A null or empty date leaves Fecha empty here, while
-        ' CargaEtiquetasANVERSO writes "0" instead.
+        ' Only the year is shown. A null or empty date leaves Fecha empty, as in
+        ' CargaEtiquetasANVERSO.
         Dim Eldato As Object = DataGridView1.CurrentRow.Cells("Fecha").Value
         If IsDBNull(Eldato) = False Then
             If Eldato.ToString <> "" Then
@@ -322,7 +327,8 @@ Public Class FrmImprimir
     ''' This handler flips the value and keeps lblTotalObjects in step.
     ''' </summary>
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
-        If e.ColumnIndex = DataGridView1.Columns(0).Index Then
+        ' A click on the header text comes with RowIndex -1 and changes nothing.
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex = DataGridView1.Columns(0).Index Then
             ' Obtener la celda del CheckBox
             Dim checkBoxCell As DataGridViewCheckBoxCell = DirectCast(DataGridView1.Rows(e.RowIndex).Cells(0), DataGridViewCheckBoxCell)
             ' Actualizar el contador según el estado actual del CheckBox
@@ -371,9 +377,9 @@ Public Class FrmImprimir
                 dataval = myrow.Cells("Pais").Value.ToString
                 fila("Pais") = If(dataval Is DBNull.Value, DBNull.Value, dataval)
                 dataval = myrow.Cells("Fecha").Value.ToString
-                ' Only the year is kept, and an empty date becomes "0". A non-empty value that is
+                ' Only the year is kept, and an empty date stays empty. A non-empty value that is
                 ' not a date throws here.
-                fila("Fecha") = If(dataval = "", "0", Microsoft.VisualBasic.Year(dataval))
+                fila("Fecha") = If(dataval = "", "", Microsoft.VisualBasic.Year(dataval))
                 dtEtiqueta.Rows.Add(fila)
             End If
         Next
@@ -753,8 +759,7 @@ Public Class FrmImprimir
     Private Sub Cara2_Click(sender As Object, e As EventArgs) Handles Cara2.Click
         Cara2.Checked = True
         DataGridView2.Visible = True
-        ' DataGridView2 is rebuilt from the current ticks on every click. Ticks changed later in
-        ' DataGridView1 reach the back side only after Reverso is clicked again.
+        ' DataGridView2 is rebuilt from the current ticks on every click, and again by Imprimir.
         ReordenarAOtroDataGridView(DataGridView1, DataGridView2)
         If Cara2.Checked = True Then
             Cara1.Checked = False
@@ -763,7 +768,9 @@ Public Class FrmImprimir
     End Sub
     Private Sub ButtonImprimir_Click(sender As Object, e As EventArgs) Handles ButtonImprimir.Click
         ' REVERSO is set before the table is built and FrmVisualizarReport is shown. Front labels
-        ' print for every size.
+        ' print for every size. A preview still open is closed, so the new one loads the new
+        ' labels.
+        FrmVisualizarReport.Close()
         If Cara1.Checked = True Then
             REVERSO = 1
             CargaEtiquetasANVERSO()
@@ -774,14 +781,17 @@ Public Class FrmImprimir
         If ComboBox1.SelectedIndex = 1 Then
             If Cara2.Checked = True Then
                 REVERSO = 2
+                ReordenarAOtroDataGridView(DataGridView1, DataGridView2)
                 CargaEtiquetasREVERSO()
                 FrmVisualizarReport.Show()
             End If
         End If
     End Sub
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        ' The side choice is hidden for sizes that have no back side.
+        ' The side choice is hidden for sizes that have no back side, and set back to the front so
+        ' Imprimir still prints.
         If ComboBox1.SelectedIndex <> 1 Then
+            Cara1_Click(Cara1, e)
             Cara1.Visible = False
             Cara2.Visible = False
         Else
