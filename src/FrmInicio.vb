@@ -18,10 +18,10 @@ Public Class FrmInicio
         If IO.File.Exists(RutaFotoInicio) Then
             Me.BackgroundImage = Image.FromFile(RutaFotoInicio)
         Else
-            If IO.File.Exists(My.Application.Info.DirectoryPath & "\AGMiner.jpg") Then
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\AGMiner.jpg")
+            If IO.File.Exists(My.Application.Info.DirectoryPath & "/AGMiner.jpg") Then
+                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/AGMiner.jpg")
                 ' Remembers the default picture as the chosen one.
-                RutaFotoInicio = My.Application.Info.DirectoryPath & "\AGMiner.jpg"
+                RutaFotoInicio = My.Application.Info.DirectoryPath & "/AGMiner.jpg"
             End If
         End If
         Label2.Top = LabelColeccionMinerales.Top + LabelColeccionMinerales.Height

@@ -232,7 +232,7 @@ Public Class FrmMDIPrincipal
             ' falls back to AGMiner.jpg in the program folder.
             If RutaFotoInicio = "" Or My.Computer.FileSystem.FileExists(RutaFotoInicio) Then
             Else
-                RutaFotoInicio = My.Application.Info.DirectoryPath & "\AGMiner.jpg"
+                RutaFotoInicio = My.Application.Info.DirectoryPath & "/AGMiner.jpg"
             End If
             cn2.Close()
 

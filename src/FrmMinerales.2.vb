@@ -180,7 +180,7 @@ Partial Public Class FrmMinerales
         Try
             ' The placeholder picture is loaded from the program folder. If it cannot be read, a
             ' message is shown and the previous image stays.
-            PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath + "\AGMinerMin.jpg")
+            PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath + "/AGMinerMin.jpg")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

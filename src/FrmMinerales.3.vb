@@ -301,7 +301,7 @@ Partial Public Class FrmMinerales
                     LabelFoto.Text = "0" & " / " & "0"
             End Select
             Try
-                PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AGMinerMin.jpg")
+                PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AGMinerMin.jpg")
             Catch ex As Exception
                 Select Case My.Settings.Lenguaje
                     Case 1
@@ -345,7 +345,7 @@ Partial Public Class FrmMinerales
                     End If
                 Else
                     Try
-                        PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AGMinerMin.jpg")
+                        PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AGMinerMin.jpg")
                     Catch ex As Exception
                         Select Case My.Settings.Lenguaje
                             Case 1
@@ -386,7 +386,7 @@ Partial Public Class FrmMinerales
                 streamFoto.Close()
             Else
                 Try
-                    PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AGMinerMin.jpg")
+                    PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AGMinerMin.jpg")
                 Catch ex As Exception
                     Select Case My.Settings.Lenguaje
                         Case 1
@@ -419,7 +419,7 @@ Partial Public Class FrmMinerales
                 wmpPLAYER.Visible = False
                 PictureBoxFoto.Visible = True
                 Try
-                    PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AGMinerMin.jpg")
+                    PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AGMinerMin.jpg")
                 Catch ex As Exception
                     Select Case My.Settings.Lenguaje
                         Case 1

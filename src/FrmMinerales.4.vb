@@ -406,7 +406,7 @@ Partial Public Class FrmMinerales
             ' The player is hidden so the default picture shows. A missing image file is reported
             ' and loading continues.
             wmpPLAYER.Visible = False
-            PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AGMinerMin.jpg")
+            PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AGMinerMin.jpg")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
