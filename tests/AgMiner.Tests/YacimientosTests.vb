@@ -1,303 +1,235 @@
+Imports System.Drawing.Imaging
 Imports System.Reflection
-Imports System.Threading
-Imports Mono.Data.Sqlite
 
-' Yacimientos (issue 9) y geolocalizador (issue 10): los formularios se abren desde el menú de la
-' ventana principal sobre una base de datos y unas carpetas temporales. Los mensajes que el programa
-' muestra se contestan "Sí" y quedan en Mensajes.
+''' <summary>
+''' Módulos → Yacimientos (FrmYacimientos, FrmYacimientoNuevo, FrmBuscarYacimiento) and Módulos →
+''' Geolocalizador (FrmGoogle), opened from the main window's menu on four localities in two countries:
+''' one without coordinates and one whose coordinates can't be read; the first has a photo and a pdf.
+''' </summary>
 Public Class YacimientosTests
 
-    Private F As AgMiner.My.MyProject.MyForms
-    Private Carpeta, BD As String
-    Private Mensajes As New List(Of String)
-
-    Private Sub Ejecutar(Prueba As Action)
-        Dim Fallo As Exception = Nothing
-        Dim Hilo As New Thread(Sub()
-                                   Try
-                                       Preparar()
-                                       Prueba()
-                                   Catch ex As Exception
-                                       Fallo = ex
-                                   Finally
-                                       F.FrmMDIPrincipal.Dispose()
-                                       AgMiner.My.MySettings.Default.Lenguaje = 1
-                                   End Try
-                               End Sub)
-        Hilo.SetApartmentState(ApartmentState.STA)
-        Hilo.Start()
-        Hilo.Join()
-        Directory.Delete(Carpeta, True)
-        If Fallo IsNot Nothing Then Throw New Exception(Fallo.ToString())
-    End Sub
-
-    Private Shared Function NuevaBD(Ruta As String) As String
-        Dim Dir As String = AppDomain.CurrentDomain.BaseDirectory
-        While Not File.Exists(Path.Combine(Dir, "src", "schema.sql"))
-            Dir = Path.GetDirectoryName(Dir.TrimEnd("/"c))
-        End While
-        Using Con As New SqliteConnection("Data Source=" & Ruta)
-            Con.Open()
-            Using Orden As SqliteCommand = Con.CreateCommand()
-                Orden.CommandText = File.ReadAllText(Path.Combine(Dir, "src", "schema.sql"))
-                Orden.ExecuteNonQuery()
-            End Using
-        End Using
-        Return Ruta
+    Private Function Preparar() As FrmMDIPrincipal
+        Sql("INSERT INTO Yacimientos VALUES (1, 'Mina La Unión', 'Mina A', 'La Unión', 'Cartagena', 'Murcia', 'Murcia', 'España', 'Galena', 'Notas', '37.6, -0.9', NULL)," &
+            "(2, 'Les Farges', 'Les Farges', 'Ussel', 'Ussel', 'Corrèze', 'Limousin', 'Francia', 'Piromorfita', NULL, '45,55; 2,3', NULL)," &
+            "(3, 'Sin coordenadas', 'Mina C', NULL, NULL, NULL, 'Murcia', 'España', NULL, NULL, NULL, NULL)," &
+            "(4, 'Coordenadas ilegibles', 'Mina D', NULL, NULL, NULL, 'Andalucía', 'España', NULL, NULL, 'cerca del río', NULL);" &
+            "INSERT INTO [Fotos de Yacimientos] VALUES (1, 1, 'union.png', 'Vista general'); INSERT INTO Biblio VALUES (1, 1, 'union.pdf')")
+        Foto(Path.Combine(Carpeta, "YAC", "union.png"))
+        Return Arrancar()
     End Function
 
-    Private Function Valor(SQL As String) As Object
-        Using Con As New SqliteConnection("Data Source=" & BD)
-            Con.Open()
-            Using Orden As SqliteCommand = Con.CreateCommand()
-                Orden.CommandText = SQL
-                Return Orden.ExecuteScalar()
-            End Using
+    Private Shared Sub Foto(ruta As String)
+        Using imagen As New Bitmap(4, 4)
+            imagen.Save(ruta, ImageFormat.Png)
         End Using
-    End Function
-
-    ' Cuatro yacimientos en dos países (uno sin coordenadas y otro con coordenadas ilegibles), una foto y
-    ' un pdf del primero; la ventana principal abierta con esas rutas.
-    Private Sub Preparar()
-        F = AgMiner.My.MyProject.Forms
-        Carpeta = Path.Combine(Path.GetTempPath(), "yac" & Guid.NewGuid().ToString("N"))
-        For Each Sub_ In {"YAC", "MIN", "SAL", "PDF"}
-            Directory.CreateDirectory(Path.Combine(Carpeta, Sub_))
-        Next
-        BD = NuevaBD(Path.Combine(Carpeta, "bd.accdb"))
-        Valor("INSERT INTO Yacimientos VALUES (1, 'Mina La Unión', 'Mina A', 'La Unión', 'Cartagena', 'Murcia', 'Murcia', 'España', 'Galena', 'Notas', '37.6, -0.9', NULL)," &
-              "(2, 'Les Farges', 'Les Farges', 'Ussel', 'Ussel', 'Corrèze', 'Limousin', 'Francia', 'Piromorfita', NULL, '45,55; 2,3', NULL)," &
-              "(3, 'Sin coordenadas', 'Mina C', NULL, NULL, NULL, 'Murcia', 'España', NULL, NULL, NULL, NULL)," &
-              "(4, 'Coordenadas ilegibles', 'Mina D', NULL, NULL, NULL, 'Andalucía', 'España', NULL, NULL, 'cerca del río', NULL);" &
-              "INSERT INTO [Fotos de Yacimientos] VALUES (1, 1, 'union.png', 'Vista general'); INSERT INTO Biblio VALUES (1, 1, 'union.pdf')")
-        Using Foto As New Bitmap(4, 4)
-            Foto.Save(Path.Combine(Carpeta, "YAC", "union.png"))
-        End Using
-        File.WriteAllBytes(Path.Combine(Carpeta, "tag.png"), {0})
-        With AgMiner.My.MySettings.Default
-            .CfgRutaBD = BD
-            .CfgRutaYAC = Path.Combine(Carpeta, "YAC")
-            .CfgRutaFOTOS = Path.Combine(Carpeta, "MIN")
-            .CfgRutaSAL = Path.Combine(Carpeta, "SAL")
-            .CfgRutaPDF = Path.Combine(Carpeta, "PDF")
-            .CfgTag1 = Path.Combine(Carpeta, "tag.png")
-            .CfgTag2 = .CfgTag1
-            .CfgTag3 = .CfgTag1
-            .CfgTag4 = .CfgTag1
-        End With
-        Mensajes.Clear()
-        Dim Reloj As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler Reloj.Tick, Sub()
-                                   For Each Ventana As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If Ventana.GetType().Name = "MessageBoxForm" Then
-                                           Mensajes.Add(Ventana.Text & ": " & CStr(Ventana.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ventana)))
-                                           Ventana.DialogResult = DialogResult.Yes
-                                       End If
-                                   Next
-                               End Sub
-        Reloj.Start()
-        F.FrmMDIPrincipal.Show()
     End Sub
 
-    ' Lo que hace un clic del usuario en un control sin PerformClick (etiqueta, caja de texto).
-    Private Shared Sub Clic(Control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {EventArgs.Empty})
+    Private Shared Sub Seleccionar(rejilla As DataGridView, id As Integer)
+        rejilla.CurrentCell = rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = id).Cells(0)
     End Sub
 
-    Private Sub Seleccionar(Rejilla As DataGridView, Id As Integer)
-        Rejilla.CurrentCell = Rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = Id).Cells(0)
+    ' What a user's click does on a control that has no PerformClick (a label, a text box).
+    Private Shared Sub Clic(control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
     <Fact>
-    Public Sub Lista_muestra_ficha_fotos_y_pdf()
-        Ejecutar(Sub()
-                     F.FrmMDIPrincipal.YacimientosToolStripMenuItem.PerformClick()
-                     Dim Y = F.FrmYacimientos
-                     Assert.Equal("4", Y.lblTotalObjects.Text)
-                     Seleccionar(Y.DataGridView1, 1)
-                     Assert.Equal({"1", "Mina La Unión", "Mina A", "La Unión", "Cartagena", "Murcia", "Murcia", "España", "Galena", "Notas", "37.6, -0.9"},
-                                  {Y.TextNumero.Text, Y.TextYacimiento.Text, Y.TextMina.Text, Y.TextLocalidad.Text, Y.TextMunicipio.Text, Y.TextProvincia.Text, Y.TextRegion.Text, Y.TextPais.Text, Y.TextMineralogia.Text, Y.TextNotas.Text, Y.TextCoordenadas.Text})
-                     Assert.Equal("union.png", Y.TextFotojpg.Text)
-                     Assert.Equal("Vista general", Y.TextFotoNotas.Text)
-                     Assert.NotNull(Y.PictureBoxFoto.Image)
-                     Assert.Equal("union.pdf", Y.DataGridViewPDF.Rows(0).Cells("Pdf").Value)
-                     Seleccionar(Y.DataGridView1, 2)
-                     Assert.Equal(0, Y.DataGridViewFotos.Rows.Count)
-                     Assert.Null(Y.PictureBoxFoto.Image)
-                     Assert.Empty(Mensajes)
-                 End Sub)
+    Public Sub Lista_muestra_la_ficha_sus_fotos_y_sus_pdf()
+        Run(Sub()
+                Preparar().YacimientosToolStripMenuItem.PerformClick()
+                Dim y = Formularios.FrmYacimientos
+                Assert.Equal("4", y.lblTotalObjects.Text)
+                Seleccionar(y.DataGridView1, 1)
+                Assert.Equal({"1", "Mina La Unión", "Mina A", "La Unión", "Cartagena", "Murcia", "Murcia", "España", "Galena", "Notas", "37.6, -0.9"},
+                             {y.TextNumero.Text, y.TextYacimiento.Text, y.TextMina.Text, y.TextLocalidad.Text, y.TextMunicipio.Text, y.TextProvincia.Text, y.TextRegion.Text, y.TextPais.Text, y.TextMineralogia.Text, y.TextNotas.Text, y.TextCoordenadas.Text})
+                Assert.Equal("union.png", y.TextFotojpg.Text)
+                Assert.Equal("Vista general", y.TextFotoNotas.Text)
+                Assert.NotNull(y.PictureBoxFoto.Image)
+                Assert.Equal("union.pdf", y.DataGridViewPDF.Rows(0).Cells("Pdf").Value)
+                Seleccionar(y.DataGridView1, 2)
+                Assert.Equal(0, y.DataGridViewFotos.Rows.Count)
+                Assert.Null(y.PictureBoxFoto.Image)
+                Assert.Empty(Mensajes)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub Nuevo_y_editar_guardan_el_yacimiento_y_sus_fotos()
-        Ejecutar(Sub()
-                     F.FrmMDIPrincipal.YacimientosToolStripMenuItem.PerformClick()
-                     Dim Origen As String = Path.Combine(Carpeta, "nueva.jpg")
-                     Using Foto As New Bitmap(4, 4)
-                         Foto.Save(Origen, Imaging.ImageFormat.Jpeg)
-                     End Using
-                     AddHandler F.FrmYacimientoNuevo.Shown, Sub()
-                                                                Dim N = F.FrmYacimientoNuevo
-                                                                Assert.Equal("5", N.TextId.Text)
-                                                                Assert.False(N.ButtonAgregarFoto.Enabled)
-                                                                N.TextYacimiento.Text = "Mina Nueva"
-                                                                N.TextPais.Text = "Portugal"
-                                                                N.ButtonOK.PerformClick()
-                                                                N.AgregarFoto(Origen)
-                                                                N.RichTextBoxFotoNotas.Text = "Frente"
-                                                                N.ButtonGuardarFoto.PerformClick()
-                                                                N.ButtonCancel.PerformClick()
-                                                            End Sub
-                     F.FrmYacimientos.btnAddObject.PerformClick()
-                     Assert.Equal("5", F.FrmYacimientos.lblTotalObjects.Text)
-                     Assert.Equal("Portugal", Valor("SELECT Pais FROM Yacimientos WHERE Id = 5 AND Yacimiento = 'Mina Nueva'"))
-                     Assert.Equal("Frente", Valor("SELECT Notas FROM [Fotos de Yacimientos] WHERE IdYac = 5 AND Foto = 'nueva.jpg'"))
-                     Assert.True(File.Exists(Path.Combine(Carpeta, "YAC", "nueva.jpg")))
+        Run(Sub()
+                Preparar().YacimientosToolStripMenuItem.PerformClick()
+                Dim y = Formularios.FrmYacimientos
+                Dim origen = Path.Combine(Carpeta, "nueva.png")
+                Foto(origen)
+                AlAbrir("FrmYacimientoNuevo", Sub(f)
+                                                  Dim n As FrmYacimientoNuevo = f
+                                                  Assert.Equal("5", n.TextId.Text)
+                                                  Assert.False(n.ButtonAgregarFoto.Enabled)
+                                                  n.TextYacimiento.Text = "Mina Nueva"
+                                                  n.TextPais.Text = "Portugal"
+                                                  n.ButtonOK.PerformClick()
+                                                  n.AgregarFoto(origen)
+                                                  n.RichTextBoxFotoNotas.Text = "Frente"
+                                                  n.ButtonGuardarFoto.PerformClick()
+                                                  n.ButtonCancel.PerformClick()
+                                              End Sub)
+                y.btnAddObject.PerformClick()
+                Assert.Equal("5", y.lblTotalObjects.Text)
+                Assert.Equal("Portugal", Consulta("SELECT Pais FROM Yacimientos WHERE Id = 5 AND Yacimiento = 'Mina Nueva'").Rows(0)(0))
+                Assert.Equal("Frente", Consulta("SELECT Notas FROM [Fotos de Yacimientos] WHERE IdYac = 5 AND Foto = 'nueva.png'").Rows(0)(0))
+                Assert.True(File.Exists(Path.Combine(Carpeta, "YAC", "nueva.png")))
 
-                     Seleccionar(F.FrmYacimientos.DataGridView1, 1)
-                     AddHandler F.FrmYacimientoNuevo.Shown, Sub()
-                                                                Dim N = F.FrmYacimientoNuevo
-                                                                Assert.Equal("Mina A", N.TextMina.Text)
-                                                                N.TextMina.Text = "Mina B"
-                                                                N.ButtonOK.PerformClick()
-                                                                N.ButtonEliminarFoto.PerformClick()
-                                                                N.ButtonCancel.PerformClick()
-                                                            End Sub
-                     F.FrmYacimientos.btnModifyObject.PerformClick()
-                     Assert.Equal("Mina B", Valor("SELECT Mina FROM Yacimientos WHERE Id = 1"))
-                     Assert.Equal(0L, Valor("SELECT Count(*) FROM [Fotos de Yacimientos] WHERE IdYac = 1"))
-                     Assert.Equal(5L, Valor("SELECT Count(*) FROM Yacimientos"))
-                     Assert.Empty(Mensajes)
-                 End Sub)
+                Seleccionar(y.DataGridView1, 1)
+                AlAbrir("FrmYacimientoNuevo", Sub(f)
+                                                  Dim n As FrmYacimientoNuevo = f
+                                                  Assert.Equal("Mina A", n.TextMina.Text)
+                                                  n.TextMina.Text = "Mina B"
+                                                  n.ButtonOK.PerformClick()
+                                                  n.ButtonEliminarFoto.PerformClick()
+                                                  n.ButtonCancel.PerformClick()
+                                              End Sub)
+                y.btnModifyObject.PerformClick()
+                Assert.Equal("Mina B", Consulta("SELECT Mina FROM Yacimientos WHERE Id = 1").Rows(0)(0))
+                Assert.Equal(0, Consulta("SELECT * FROM [Fotos de Yacimientos] WHERE IdYac = 1").Rows.Count)
+                Assert.Equal(5, Consulta("SELECT * FROM Yacimientos").Rows.Count)
+                Assert.Empty(Mensajes)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub Borrar_pregunta_y_quita_el_yacimiento_y_sus_fotos()
-        Ejecutar(Sub()
-                     F.FrmMDIPrincipal.YacimientosToolStripMenuItem.PerformClick()
-                     Seleccionar(F.FrmYacimientos.DataGridView1, 1)
-                     F.FrmYacimientos.btnDeleteObject.PerformClick()
-                     Assert.Contains("eliminar este yacimiento", Assert.Single(Mensajes))
-                     Assert.Equal("3", F.FrmYacimientos.lblTotalObjects.Text)
-                     Assert.Equal(0L, Valor("SELECT Count(*) FROM Yacimientos WHERE Id = 1"))
-                     Assert.Equal(0L, Valor("SELECT Count(*) FROM [Fotos de Yacimientos]"))
-                 End Sub)
+        Run(Sub()
+                Preparar().YacimientosToolStripMenuItem.PerformClick()
+                Dim y = Formularios.FrmYacimientos
+                Seleccionar(y.DataGridView1, 1)
+                Respuesta = DialogResult.Yes
+                y.btnDeleteObject.PerformClick()
+                Assert.Equal("¿Desea realmente eliminar este yacimiento de la base de datos?", Assert.Single(Mensajes))
+                Assert.Equal("3", y.lblTotalObjects.Text)
+                Assert.Equal(0, Consulta("SELECT * FROM Yacimientos WHERE Id = 1").Rows.Count)
+                Assert.Equal(0, Consulta("SELECT * FROM [Fotos de Yacimientos]").Rows.Count)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub Buscar_filtra_la_lista_hasta_desmarcar_el_filtro()
-        Ejecutar(Sub()
-                     F.FrmMDIPrincipal.YacimientosToolStripMenuItem.PerformClick()
-                     AddHandler F.FrmBuscarYacimiento.Shown, Sub()
-                                                                 F.FrmBuscarYacimiento.CheckBoxPais.Checked = True
-                                                                 F.FrmBuscarYacimiento.ComboBoxPais.Text = "España"
-                                                                 F.FrmBuscarYacimiento.Button1.PerformClick()
-                                                             End Sub
-                     F.FrmYacimientos.btnFindObject.PerformClick()
-                     Dim Y = F.FrmYacimientos
-                     Assert.Equal("3", Y.lblTotalObjects.Text)
-                     Assert.True(Y.CheckBoxFilter.Visible And Y.CheckBoxFilter.Checked)
-                     Y.CheckBoxFilter.Checked = False
-                     Assert.Equal("4", Y.lblTotalObjects.Text)
-                     Assert.False(Y.CheckBoxFilter.Visible)
-                 End Sub)
+        Run(Sub()
+                Preparar().YacimientosToolStripMenuItem.PerformClick()
+                Dim y = Formularios.FrmYacimientos
+                AlAbrir("FrmBuscarYacimiento", Sub(f)
+                                                   Dim b As FrmBuscarYacimiento = f
+                                                   b.CheckBoxPais.Checked = True
+                                                   b.ComboBoxPais.Text = "España"
+                                                   b.Button1.PerformClick()
+                                               End Sub)
+                y.btnFindObject.PerformClick()
+                Assert.Equal("3", y.lblTotalObjects.Text)
+                Assert.True(y.CheckBoxFilter.Visible And y.CheckBoxFilter.Checked)
+                y.CheckBoxFilter.Checked = False
+                Assert.Equal("4", y.lblTotalObjects.Text)
+                Assert.False(y.CheckBoxFilter.Visible)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub El_filtro_se_forma_con_las_casillas_marcadas()
-        Ejecutar(Sub()
-                     Dim B = F.FrmBuscarYacimiento
-                     B.Show()
-                     B.CheckBoxMina.Checked = True
-                     B.TextMina.Text = "mina"
-                     B.CheckBoxRegion.Checked = True
-                     B.TextRegion.Text = "MURCIA"
-                     B.TextLocalidad.Text = "sin marcar"
-                     B.ButtonFiltro.PerformClick()
-                     Assert.Equal("2", B.lblTotalObjects.Text)
-                     Assert.Equal({"%mina%", "%MURCIA%"}, B.ValoresFiltro)
-                     Assert.DoesNotContain("Localidad", SQLFiltroYacimiento)
-                     B.CheckBoxMina.Checked = False
-                     B.CheckBoxRegion.Checked = False
-                     B.ButtonFiltro.PerformClick()
-                     Assert.Equal("4", B.lblTotalObjects.Text)
-                     B.ButtonCancel2.PerformClick()
-                     Assert.Equal("", SQLFiltroYacimiento)
-                 End Sub)
+        Run(Sub()
+                Preparar()
+                Dim b = Formularios.FrmBuscarYacimiento
+                b.Show()
+                b.CheckBoxMina.Checked = True
+                b.TextMina.Text = "mina"
+                b.CheckBoxRegion.Checked = True
+                b.TextRegion.Text = "MURCIA"
+                b.TextLocalidad.Text = "sin marcar"
+                b.ButtonFiltro.PerformClick()
+                Assert.Equal("2", b.lblTotalObjects.Text)
+                Assert.Equal({"%mina%", "%MURCIA%"}, b.ValoresFiltro)
+                Assert.DoesNotContain("Localidad", SQLFiltroYacimiento)
+                b.CheckBoxMina.Checked = False
+                b.CheckBoxRegion.Checked = False
+                b.ButtonFiltro.PerformClick()
+                Assert.Equal("4", b.lblTotalObjects.Text)
+                b.ButtonCancel2.PerformClick()
+                Assert.Equal("", SQLFiltroYacimiento)
+            End Sub)
     End Sub
 
     <Fact>
-    Public Sub Exportar_escribe_un_libro_que_la_importacion_lee()
-        Ejecutar(Sub()
-                     F.FrmMDIPrincipal.YacimientosToolStripMenuItem.PerformClick()
-                     Dim Libro As String = Path.Combine(Carpeta, "Yacimientos.xlsx")
-                     F.FrmYacimientos.ExportarYacimientos(Libro)
-                     Dim Original As String = BD
-                     RutaBD = NuevaBD(Path.Combine(Carpeta, "vacia.accdb"))
-                     F.FrmMDIPrincipal.ImportarDatosDeVersiónAnteriorToolStripMenuItem.PerformClick()
-                     Dim A = F.FrmActualizarBD
-                     A.RadioButton2.PerformClick()
-                     A.OpenFileDialog1.FileName = Libro
-                     GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(A.OpenFileDialog1, {New ComponentModel.CancelEventArgs()})
-                     A.Button3.PerformClick()
-                     Assert.Contains("importar estos registros", Assert.Single(Mensajes))
-                     Dim Tabla As String = "SELECT group_concat(Id || '|' || ifnull(Yacimiento, '') || '|' || ifnull(Mina, '') || '|' || ifnull(Localidad, '') || '|' || ifnull(Municipio, '') || '|' || ifnull(Provincia, '') || '|' || ifnull(Region, '') || '|' || ifnull(Pais, '') || '|' || ifnull(Mineralogia, '') || '|' || ifnull(Notas, '') || '|' || ifnull(Coordenadas, ''), ';') FROM (SELECT * FROM Yacimientos ORDER BY Id)"
-                     BD = RutaBD
-                     Dim Importado As Object = Valor(Tabla)
-                     BD = Original
-                     Assert.Equal(Valor(Tabla), Importado)
-                 End Sub)
+    Public Sub Exportar_escribe_el_libro_que_la_importacion_lee()
+        Run(Sub()
+                Dim principal = Preparar()
+                principal.YacimientosToolStripMenuItem.PerformClick()
+                Dim libro = Path.Combine(Carpeta, "Yacimientos.xlsx")
+                Formularios.FrmYacimientos.ExportarYacimientos(libro)
+                Dim todos = "SELECT Id, Yacimiento, Mina, Localidad, Municipio, Provincia, Region, Pais, Mineralogia, ifnull(Notas, ''), Coordenadas FROM Yacimientos ORDER BY Id"
+                Dim esperado = Consulta(todos)
+                NuevaBD()
+                Global.AgMiner.Principal.RutaBD = RutaBD
+                principal.ImportarDatosDeVersiónAnteriorToolStripMenuItem.PerformClick()
+                Dim a = Formularios.FrmActualizarBD
+                a.RadioButton2.PerformClick()
+                a.OpenFileDialog1.FileName = libro
+                GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(a.OpenFileDialog1, {New ComponentModel.CancelEventArgs()})
+                Respuesta = DialogResult.Yes
+                a.Button3.PerformClick()
+                Assert.Equal("¿Desea importar estos registros?", Assert.Single(Mensajes))
+                Dim leido = Consulta(todos)
+                Assert.Equal(esperado.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)),
+                             leido.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+            End Sub)
     End Sub
 
     <Fact>
-    Public Sub Los_formularios_salen_en_ingles()
-        Ejecutar(Sub()
-                     AgMiner.My.MySettings.Default.Lenguaje = 2
-                     F.FrmMDIPrincipal.YacimientosToolStripMenuItem.PerformClick()
-                     Assert.Equal("Localities", F.FrmYacimientos.Text)
-                     Assert.Equal("Export Localities", F.FrmYacimientos.Label30.Text)
-                     AddHandler F.FrmYacimientoNuevo.Shown, Sub()
-                                                                Assert.Equal("Save", F.FrmYacimientoNuevo.ButtonOK.Text)
-                                                                F.FrmYacimientoNuevo.ButtonCancel.PerformClick()
-                                                            End Sub
-                     F.FrmYacimientos.btnAddObject.PerformClick()
-                     AddHandler F.FrmBuscarYacimiento.Shown, Sub()
-                                                                 Assert.Equal("Apply", F.FrmBuscarYacimiento.Button1.Text)
-                                                                 F.FrmBuscarYacimiento.ButtonCancel2.PerformClick()
-                                                             End Sub
-                     F.FrmYacimientos.btnFindObject.PerformClick()
-                     F.FrmMDIPrincipal.GeolocalizadorToolStripMenuItem.PerformClick()
-                     Assert.Equal("Geo Map", F.FrmGoogle.Text)
-                     Assert.Equal("All", F.FrmGoogle.Label1.Text)
-                 End Sub)
+    Public Sub Los_cuatro_formularios_salen_en_ingles()
+        Run(Sub()
+                Ajustes.Lenguaje = 2
+                Dim principal = Preparar()
+                principal.YacimientosToolStripMenuItem.PerformClick()
+                Dim y = Formularios.FrmYacimientos
+                Assert.Equal("Localities", y.Text)
+                Assert.Equal("Export Localities", y.Label30.Text)
+                AlAbrir("FrmYacimientoNuevo", Sub(f)
+                                                  Assert.Equal("Save", CType(f, FrmYacimientoNuevo).ButtonOK.Text)
+                                                  CType(f, FrmYacimientoNuevo).ButtonCancel.PerformClick()
+                                              End Sub)
+                y.btnAddObject.PerformClick()
+                AlAbrir("FrmBuscarYacimiento", Sub(f)
+                                                   Assert.Equal("Apply", CType(f, FrmBuscarYacimiento).Button1.Text)
+                                                   CType(f, FrmBuscarYacimiento).ButtonCancel2.PerformClick()
+                                               End Sub)
+                y.btnFindObject.PerformClick()
+                principal.GeolocalizadorToolStripMenuItem.PerformClick()
+                Assert.Equal("Geo Map", Formularios.FrmGoogle.Text)
+                Assert.Equal("All", Formularios.FrmGoogle.Label1.Text)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub Geolocalizador_lista_los_yacimientos_con_coordenadas()
-        Ejecutar(Sub()
-                     F.FrmMDIPrincipal.GeolocalizadorToolStripMenuItem.PerformClick()
-                     Dim G = F.FrmGoogle
-                     Assert.Equal("2", G.lblTotalObjects.Text)
-                     G.ComboBoxPais.Text = "Francia"
-                     G.CheckBoxPais.Checked = True
-                     Assert.Equal("1", G.lblTotalObjects.Text)
-                     Assert.Equal("Les Farges", G.DataGridView1.Rows(0).Cells("Yacimiento").Value)
-                     G.ComboBoxRegion.Text = "Murcia"
-                     G.CheckBoxRegion.Checked = True
-                     Assert.Equal("0", G.lblTotalObjects.Text)
-                     Clic(G.Label1)
-                     Assert.Equal("2", G.lblTotalObjects.Text)
-                 End Sub)
+        Run(Sub()
+                Preparar().GeolocalizadorToolStripMenuItem.PerformClick()
+                Dim g = Formularios.FrmGoogle
+                Assert.Equal("2", g.lblTotalObjects.Text)
+                g.ComboBoxPais.Text = "Francia"
+                g.CheckBoxPais.Checked = True
+                Assert.Equal("1", g.lblTotalObjects.Text)
+                Assert.Equal("Les Farges", g.DataGridView1.Rows(0).Cells("Yacimiento").Value)
+                g.ComboBoxRegion.Text = "Murcia"
+                g.CheckBoxRegion.Checked = True
+                Assert.Equal("0", g.lblTotalObjects.Text)
+                Clic(g.Label1)
+                Assert.Equal("2", g.lblTotalObjects.Text)
+            End Sub)
     End Sub
 
     <Fact>
-    Public Sub Geolocalizador_da_la_direccion_del_mapa_con_las_coordenadas()
-        Ejecutar(Sub()
-                     F.FrmMDIPrincipal.GeolocalizadorToolStripMenuItem.PerformClick()
-                     Assert.Equal("https://www.google.com/maps/dir/45.55,2.3/37.6,-0.9", F.FrmGoogle.TextLink.Text)
-                     Clic(F.FrmGoogle.TextLink)
-                     Assert.Empty(Mensajes)
-                 End Sub)
+    Public Sub Geolocalizador_da_al_navegador_la_direccion_del_mapa()
+        Run(Sub()
+                Preparar().GeolocalizadorToolStripMenuItem.PerformClick()
+                Assert.Equal("https://www.google.com/maps/dir/45.55,2.3/37.6,-0.9", Formularios.FrmGoogle.TextLink.Text)
+                Clic(Formularios.FrmGoogle.TextLink)
+                Assert.Empty(Mensajes)
+            End Sub)
     End Sub
 
 End Class
