@@ -403,18 +403,18 @@ Partial Public Class FrmMinerales
         'Filtrafotos
         '
         Me.Filtrafotos.AutoCheck = False
-        Me.Filtrafotos.AutoSize = True
-        Me.Filtrafotos.Location = New System.Drawing.Point(250, 7)
+        Me.Filtrafotos.Location = New System.Drawing.Point(250, 4)
         Me.Filtrafotos.Name = "Filtrafotos"
+        Me.Filtrafotos.Size = New System.Drawing.Size(85, 24)
         Me.Filtrafotos.Text = "Fotos"
         Me.Filtrafotos.Visible = False
         '
         'Filtravideos
         '
         Me.Filtravideos.AutoCheck = False
-        Me.Filtravideos.AutoSize = True
-        Me.Filtravideos.Location = New System.Drawing.Point(330, 7)
+        Me.Filtravideos.Location = New System.Drawing.Point(340, 4)
         Me.Filtravideos.Name = "Filtravideos"
+        Me.Filtravideos.Size = New System.Drawing.Size(85, 24)
         Me.Filtravideos.Text = "Vídeos"
         Me.Filtravideos.Visible = False
         '
