@@ -1,0 +1,70 @@
+''' <summary>The start, the language switch and the window arrangement of the main window.</summary>
+Public Class InicioTests
+
+    <Fact>
+    Public Sub ArrancaConLaVentanaPrincipalYElColeccionista()
+        Ui.Run(Sub()
+                   Dim foto = Path.Combine(Carpeta, "inicio.png")
+                   Using imagen As New Bitmap(8, 8)
+                       imagen.Save(foto)
+                   End Using
+                   Sql("UPDATE Configuracion SET Usuario = ?, Fotoinicio = ? WHERE Id = 1", "Ana Pérez", foto)
+                   Dim principal = Arrancar()
+                   Assert.True(principal.IsMdiContainer)
+                   Assert.Equal(Date.Now.ToString("d"), CDate(principal.ToolStripStatusLabel.Text).ToString("d"))
+                   Dim inicio = principal.MdiChildren.OfType(Of FrmInicio).Single()
+                   Assert.Equal("Ana Pérez", inicio.Label2.Text)
+                   Assert.Equal(8, inicio.BackgroundImage.Width)
+               End Sub)
+        Assert.Empty(Mensajes)
+    End Sub
+
+    <Fact>
+    Public Sub SinBaseDeDatosLoDice()
+        Ui.Run(Sub()
+                   File.Delete(RutaBD)
+                   Arrancar()
+               End Sub)
+        Assert.Contains("no encontrada", Mensajes.First())
+    End Sub
+
+    <Fact>
+    Public Sub ColorDeVentanaAplicadoAlArrancar()
+        Ui.Run(Sub()
+                   Sql("UPDATE Configuracion SET Boolcolorfondoventanas = -1, Colorfondoventanas = ? WHERE Id = 1", Color.Teal.ToArgb().ToString())
+                   Assert.Equal(Color.Teal.ToArgb(), Arrancar().BackColor.ToArgb())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub IdiomaCambiaLosTitulosYSeGuarda()
+        Ui.Run(Sub()
+                   Dim principal = Arrancar()
+                   principal.ColecciónDeMineralesToolStripMenuItem.PerformClick()
+                   principal.EnglishToolStripMenuItem.PerformClick()
+                   Assert.Equal("&File", principal.FileMenu.Text)
+                   Assert.Equal(2, Ajustes.Lenguaje)
+                   Assert.Equal("Minerals Collection", principal.MdiChildren.OfType(Of FrmMinerales).Single().Text)
+                   principal.Dispose()
+                   Assert.Equal("&File", Arrancar().FileMenu.Text)
+                   Formularios.FrmMDIPrincipal.EspañolToolStripMenuItem.PerformClick()
+                   Assert.Equal("&Archivo", Formularios.FrmMDIPrincipal.FileMenu.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VerYVentanas()
+        Ui.Run(Sub()
+                   Dim principal = Arrancar()
+                   principal.ToolBarToolStripMenuItem.PerformClick()
+                   principal.StatusBarToolStripMenuItem.PerformClick()
+                   Assert.False(principal.ToolStrip1.Visible)
+                   Assert.False(principal.StatusStrip.Visible)
+                   principal.ColecciónDeMineralesToolStripMenuItem.PerformClick()
+                   principal.TileVerticalToolStripMenuItem.PerformClick()
+                   Assert.All(principal.MdiChildren, Sub(f) Assert.Equal(FormWindowState.Normal, f.WindowState))
+                   principal.CloseAllToolStripMenuItem.PerformClick()
+                   Assert.Empty(principal.MdiChildren)
+               End Sub)
+    End Sub
+End Class
