@@ -120,10 +120,11 @@ Public Class FrmBiblio
                 ' throws OverflowException, which the Catch below reports.
                 FiltrarYac(Convert.ToInt16(DataGridViewPDF.CurrentRow.Cells(1).Value))
             End If
-            ' The viewer's src only changes when the file exists, so a missing file leaves the
-            ' previous document on screen.
+            ' A missing file empties the viewer rather than leaving the previous document on screen.
             If My.Computer.FileSystem.FileExists(RutaPDF + "\" + TextPDF.Text) Then
                 AxAcroPDF1.src = RutaPDF + "\" + TextPDF.Text
+            Else
+                AxAcroPDF1.src = ""
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -152,9 +153,8 @@ Public Class FrmBiblio
             ACCds = New DataSet(XTabla)
             ConsultaBD.Fill(ACCds, XTabla)
 
-            ' A deposit row with a null column 3 is shown as not found; if no row has this Id,
-            ' Rows(0) throws and the Catch reports it instead.
-            If ACCds.Tables(XTabla).Rows(0).Item(3) Is DBNull.Value Then
+            ' No deposit row with this Id is shown as not found.
+            If ACCds.Tables(XTabla).Rows.Count = 0 Then
                 Select Case My.Settings.Lenguaje
                     Case 1
                         TextYacimiento.Text = "Yacimiento no encontrado!!!"
@@ -212,6 +212,8 @@ Public Class FrmBiblio
 
     Private Sub BtnAddObject_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnAddObject.Click
         FrmBiblioNuevo.ShowDialog()
+        ' A closed modal dialog is only hidden; disposing it makes the next one load blank.
+        FrmBiblioNuevo.Dispose()
     End Sub
 
 End Class

@@ -19,6 +19,7 @@ Friend Module Ui
     ''' <summary>The temporary folder of the test: BD, MIN, YAC, SAL, PDF and TAGS.</summary>
     Public Carpeta As String
     Private ReadOnly Modales As New Dictionary(Of String, Action(Of Form))
+    Private FalloModal As Exception
 
     Public ReadOnly Property Ajustes As Global.AgMiner.My.MySettings
         Get
@@ -42,6 +43,7 @@ Friend Module Ui
         Mensajes.Clear()
         Modales.Clear()
         Respuesta = DialogResult.OK
+        FalloModal = Nothing
         Ajustes.Lenguaje = 1
         NuevaBD()
         Dim fallo As Exception = Nothing
@@ -63,6 +65,7 @@ Friend Module Ui
         hilo.Start()
         hilo.Join()
         Ajustes.Reset()
+        fallo = If(FalloModal, fallo)
         If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
     End Sub
 
@@ -74,9 +77,28 @@ Friend Module Ui
             ElseIf f.Modal AndAlso Modales.ContainsKey(f.Name) Then
                 Dim accion = Modales(f.Name)
                 Modales.Remove(f.Name)
-                accion(f)
+                ' Run after this tick, so that the message boxes the window opens are answered too.
+                f.BeginInvoke(Sub()
+                                  Try
+                                      accion(f)
+                                  Catch ex As Exception
+                                      ' A failed check closes the window, so the test ends and reports it.
+                                      FalloModal = If(FalloModal, ex)
+                                      f.Close()
+                                  End Try
+                              End Sub)
             End If
         Next
+    End Sub
+
+    ''' <summary>A control of a form by its name, wherever it sits (for the controls a form keeps private).</summary>
+    Public Function Ctl(Of T As Control)(formulario As Form, nombre As String) As T
+        Return DirectCast(formulario.Controls.Find(nombre, True).Single(), T)
+    End Function
+
+    ''' <summary>Raises a control's Click as a user's click does (for controls without PerformClick).</summary>
+    Public Sub Clic(control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
     ''' <summary>
