@@ -1,4 +1,77 @@
+Imports System.Data.OleDb
+
+''' <summary>
+''' Busca especies del glosario por las casillas marcadas y deja la consulta en SQLFiltroGlosario
+''' para FrmGlosario.
+''' </summary>
 Public Class FrmBuscarGlosario
+
+    ' Valores de los ? de la consulta, en su orden.
+    Private ValoresFiltro As New List(Of Object)
+
+    ''' <summary>
+    ''' Arma la consulta de especies con una condición Like por casilla marcada, la guarda en
+    ''' SQLFiltroGlosario y muestra cuántas especies devuelve.
+    ''' </summary>
+    Private Sub FiltrarGlosario()
+        Dim Casillas() As CheckBox = {CheckBoxEspecie, CheckBoxFormula, CheckBoxSistema, CheckBoxClase, CheckBoxSubclase}
+        Dim Textos() As TextBox = {TextEspecie, TextFormula, TextSistema, TextClase, TextSubclase}
+        ' La especie se busca por su nombre en el idioma elegido.
+        Dim Columnas() As String = {If(My.Settings.Lenguaje = 2, "Specie", "Especie"), "Formula", "Sistema", "Clase", "Subclase"}
+        Dim Sql As String = "SELECT Glosario.* FROM Glosario WHERE ((Glosario.Variedad Is Null) Or (Glosario.Variedad = ''))"
+        ValoresFiltro = New List(Of Object)
+        For i As Integer = 0 To Casillas.Length - 1
+            If Casillas(i).Checked Then
+                Sql &= " And (Glosario." & Columnas(i) & " Like ?)"
+                ValoresFiltro.Add("%" & Textos(i).Text & "%")
+            End If
+        Next
+        Sql &= " ORDER BY Glosario." & Columnas(0)
+        SQLFiltroGlosario = Sql
+
+        Dim Conexion As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
+        Dim Ds As New DataSet
+        Try
+            Conexion.Open()
+            Dim Ada As New OleDbDataAdapter(Sql, Conexion)
+            For Each Valor As Object In ValoresFiltro
+                Ada.SelectCommand.Parameters.AddWithValue("?", Valor)
+            Next
+            Ada.Fill(Ds)
+            lblTotalObjects.Text = Ds.Tables(0).Rows.Count
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            Conexion.Close()
+        End Try
+    End Sub
+
+    Private Sub Casilla_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxEspecie.CheckedChanged, CheckBoxFormula.CheckedChanged, CheckBoxSistema.CheckedChanged, CheckBoxClase.CheckedChanged, CheckBoxSubclase.CheckedChanged
+        TextEspecie.Visible = CheckBoxEspecie.Checked
+        TextFormula.Visible = CheckBoxFormula.Checked
+        TextSistema.Visible = CheckBoxSistema.Checked
+        TextClase.Visible = CheckBoxClase.Checked
+        TextSubclase.Visible = CheckBoxSubclase.Checked
+    End Sub
+
+    Private Sub ButtonFiltro_Click(sender As Object, e As EventArgs) Handles ButtonFiltro.Click
+        FiltrarGlosario()
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ' Se filtra antes, para que SQLFiltroGlosario responda a las casillas actuales.
+        FiltrarGlosario()
+        FrmGlosario.ValoresFiltroGlosario = ValoresFiltro
+        FrmGlosario.CheckBoxFilter.Visible = True
+        FrmGlosario.CheckBoxFilter.Checked = True
+        FrmGlosario.FiltraMDB()
+        Me.Close()
+    End Sub
+
+    Private Sub ButtonCancel2_Click(sender As Object, e As EventArgs) Handles ButtonCancel2.Click
+        SQLFiltroGlosario = ""
+        Me.Close()
+    End Sub
 
     Private Sub FrmBuscarGlosario_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If TrueColorVentana = True Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
@@ -8,6 +81,7 @@ Public Class FrmBuscarGlosario
             Case 2
                 Idioma_en()
         End Select
+        FiltrarGlosario()
     End Sub
 
 End Class

@@ -1,4 +1,17 @@
+Imports System.Data.OleDb
+
+''' <summary>
+''' Modifica la fila del glosario (especie o variedad) que está seleccionada en FrmGlosario.
+''' </summary>
 Public Class FrmGlosarioModifica
+
+    ' IdMin de la fila que se edita.
+    Private IdGlosario As Object
+
+    ' Las cajas por posición de columna de Glosario; 0 (IdMin) y 20 (Link) no se editan.
+    Private Function Cajas() As TextBox()
+        Return {Nothing, TextEspecie, TextSpecie, TextFormula, TextDescrip, TextSistema, TextHabito, TextClaseSis, TextNotHM, TextElSim, TextClasSN, TextSubgrupo, TextGrupo, TextSupergrupo, TextFamilia, TextSubclase, TextClase, TextHistoria, TextEtimologia, TextYacTipo, Nothing, TextVariedad}
+    End Function
 
     Private Sub FrmGlosarioModifica_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If TrueColorVentana = True Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
@@ -8,6 +21,35 @@ Public Class FrmGlosarioModifica
             Case 2
                 Idioma_en()
         End Select
+        Dim Fila As DataGridViewRow = FrmGlosario.GridActual.CurrentRow
+        IdGlosario = Fila.Cells(0).Value
+        For i As Integer = 1 To 21
+            If Cajas()(i) IsNot Nothing Then Cajas()(i).Text = Convert.ToString(Fila.Cells(i).Value)
+        Next
+    End Sub
+
+    Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
+        Dim Connection As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
+        ' Las columnas en el orden de Cajas, que es el de la tabla.
+        Dim MyCommand As New OleDbCommand("UPDATE Glosario SET Especie = ?, Specie = ?, Formula = ?, Descripcion = ?, Sistema = ?, Habito = ?, ClaseSistema = ?, NotacionHM = ?, ElementosSimetria = ?, ClasificacionSN = ?, Subgrupo = ?, Grupo = ?, Supergrupo = ?, Familia = ?, Subclase = ?, Clase = ?, Historia = ?, Etimologia = ?, YacimientoTipo = ?, Variedad = ? WHERE IdMin = ?", Connection)
+        For Each Caja As TextBox In Cajas()
+            If Caja IsNot Nothing Then MyCommand.Parameters.AddWithValue("?", Caja.Text)
+        Next
+        MyCommand.Parameters.AddWithValue("?", IdGlosario)
+        Try
+            Connection.Open()
+            MyCommand.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show("Error al grabar el registro..." & ex.Message, "Modificar Glosario")
+        Finally
+            Connection.Close()
+        End Try
+        Me.Close()
+        FrmGlosario.Recarga()
+    End Sub
+
+    Private Sub ButtonCancel2_Click(sender As Object, e As EventArgs) Handles ButtonCancel2.Click
+        Me.Close()
     End Sub
 
 End Class
