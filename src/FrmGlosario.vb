@@ -53,11 +53,11 @@ Public Class FrmGlosario
             .AutoGenerateColumns = True
             .DataSource = ACCds
             .DataMember = XTabla
-            ' Solo se ve el nombre: columna 1 (Especie) o 2 (Specie) según el idioma.
+            ' Solo se ve el nombre, a todo el ancho: columna 1 (Especie) o 2 (Specie) según el idioma.
             For Each Columna As DataGridViewColumn In .Columns
                 Columna.Visible = (Columna.Index = If(My.Settings.Lenguaje = 2, 2, 1))
+                Columna.Width = .Width - SystemInformation.VerticalScrollBarWidth - 5
             Next
-            .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         End With
 
         lblTotalObjects.Text = ACCds.Tables(XTabla).Rows.Count
@@ -92,11 +92,11 @@ Public Class FrmGlosario
             .AutoGenerateColumns = True
             .DataSource = ACCds
             .DataMember = XTabla
-            ' Solo se ve la columna 21, Variedad.
+            ' Solo se ve la columna 21, Variedad, a todo el ancho.
             For Each Columna As DataGridViewColumn In .Columns
                 Columna.Visible = (Columna.Index = 21)
+                Columna.Width = .Width - SystemInformation.VerticalScrollBarWidth - 5
             Next
-            .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
             ' Sin celda actual, cualquier variedad que se pulse entra en CellEnter.
             .CurrentCell = Nothing
         End With
