@@ -34,6 +34,7 @@ Public Class FrmComprobarFotos
         ' once.
         SQL = "SELECT [Fotos de minerales].IdFoto, [Fotos de minerales].Foto FROM [Fotos de minerales] GROUP BY [Fotos de minerales].IdFoto, [Fotos de minerales].Foto"
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + BaseDatos + ";"
+        DataGridView1.Columns.Clear() ' a new check replaces the previous one's columns and rows
         DataGridView1.Columns.Add("IdFoto", "IdFoto")
         DataGridView1.Columns.Add("Foto", "Foto")
         DataGridView1.Columns(0).Width = 45
@@ -171,6 +172,7 @@ Public Class FrmComprobarFotos
         Tabla = "[Fotos de Yacimientos]"
         Dim SQL As String = "SELECT [Fotos de Yacimientos].IdFoto, [Fotos de Yacimientos].Foto FROM [Fotos de Yacimientos] GROUP BY [Fotos de Yacimientos].IdFoto, [Fotos de Yacimientos].Foto"
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + BaseDatos + ";"
+        DataGridView2.Columns.Clear() ' a new check replaces the previous one's columns and rows
         DataGridView2.Columns.Add("IdFoto", "IdFoto")
         DataGridView2.Columns.Add("Foto", "Foto")
         DataGridView2.Columns(0).Width = 45
@@ -291,6 +293,7 @@ Public Class FrmComprobarFotos
         Tabla = "[Fotos de salidas]"
         Dim SQL As String = "SELECT [Fotos de salidas].IdFoto, [Fotos de salidas].Foto FROM [Fotos de salidas] GROUP BY [Fotos de salidas].IdFoto, [Fotos de salidas].Foto"
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + BaseDatos + ";"
+        DataGridView3.Columns.Clear() ' a new check replaces the previous one's columns and rows
         DataGridView3.Columns.Add("IdFoto", "IdFoto")
         DataGridView3.Columns.Add("Foto", "Foto")
         DataGridView3.Columns(0).Width = 45
@@ -453,6 +456,7 @@ Public Class FrmComprobarFotos
                             MsgBox("This file can not be displayed!", vbInformation, "Atention")
                     End Select
                 End Try
+                ArchivoALEER.Close() ' the player branch and the Catch would otherwise keep the file open
                 ' The value is the number of the list box the file came from; 4 and 6 are used by
                 ' the other two handlers.
                 FrmVerFoto.listboxnumero = 2
@@ -502,6 +506,7 @@ Public Class FrmComprobarFotos
                             MsgBox("This file can not be displayed!", vbInformation, "Atention")
                     End Select
                 End Try
+                ArchivoALEER.Close() ' the player branch and the Catch would otherwise keep the file open
                 FrmVerFoto.listboxnumero = 4
             Else
                 Select Case My.Settings.Lenguaje
@@ -548,6 +553,7 @@ Public Class FrmComprobarFotos
                             MsgBox("This file can not be displayed!", vbInformation, "Atention")
                     End Select
                 End Try
+                ArchivoALEER.Close() ' the player branch and the Catch would otherwise keep the file open
                 FrmVerFoto.listboxnumero = 6
             Else
                 Select Case My.Settings.Lenguaje
@@ -633,7 +639,9 @@ Public Class FrmComprobarFotos
                         ' With AllDialogs the shell may show its own confirmation. If the user
                         ' cancels there, DeleteFile throws, the Catch ends the loop, and the
                         ' remaining files are left in place.
-                        My.Computer.FileSystem.DeleteFile(ruta, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        ' Called on FileIO.FileSystem, where My.Computer.FileSystem sends it: Mono's
+                        ' My.Computer.FileSystem.DeleteFile with these three arguments runs DeleteDirectory.
+                        FileIO.FileSystem.DeleteFile(ruta, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                     End If
                 Next
             Catch ex As Exception
@@ -666,7 +674,7 @@ Public Class FrmComprobarFotos
                 For ab = 0 To ListBox4.Items.Count - 1
                     ruta = Principal.RutaYAC & "\" & ListBox4.Items(ab)
                     If My.Computer.FileSystem.FileExists(ruta) Then
-                        My.Computer.FileSystem.DeleteFile(ruta, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(ruta, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                     End If
                 Next
             Catch ex As Exception
@@ -697,7 +705,7 @@ Public Class FrmComprobarFotos
                 For ab = 0 To ListBox6.Items.Count - 1
                     ruta = Principal.RutaSAL & "\" & ListBox6.Items(ab)
                     If My.Computer.FileSystem.FileExists(ruta) Then
-                        My.Computer.FileSystem.DeleteFile(ruta, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(ruta, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                     End If
                 Next
             Catch ex As Exception
@@ -791,6 +799,45 @@ Public Class FrmComprobarFotos
             DataGridView2.Rows.Clear()
             DataGridView2.Refresh()
             Button5.Visible = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same as Button4, for [Fotos de salidas] and the records listed in DataGridView3.
+    ''' </summary>
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        Dim i As Integer
+        Dim msg = MsgBoxResult.No
+        Select Case My.Settings.Lenguaje
+            Case 1
+                msg = MsgBox("¿Desea realmente eliminar estos registros de la base de datos?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atención")
+            Case 2
+                msg = MsgBox("Do you really want to delete these registers from the database?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atention")
+        End Select
+        If msg = MsgBoxResult.No Then
+            Exit Sub
+        Else
+            For i = 0 To DataGridView3.Rows.Count - 1
+                Try
+                    Dim Tabla As String = Principal.RutaBD
+                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Tabla + ";"
+                    Dim conexion As OleDbConnection
+                    Dim instruccion As OleDbCommand
+                    Dim sqlinsertmov As String
+                    conexion = New OleDbConnection(conex)
+                    conexion.Open()
+                    sqlinsertmov = "DELETE FROM [Fotos de salidas] WHERE(([Fotos de salidas].[IdFoto]) = ?)"
+                    instruccion = New OleDbCommand(sqlinsertmov, conexion)
+                    instruccion.Parameters.AddWithValue("@IdFoto", DataGridView3.Rows(i).Cells(0).Value)
+                    instruccion.ExecuteNonQuery()
+                    conexion.Close()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Information, "")
+                End Try
+            Next
+            DataGridView3.Rows.Clear()
+            DataGridView3.Refresh()
+            Button6.Visible = False
         End If
     End Sub
 End Class
