@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 Imports System.Drawing.Imaging
 
 ''' <summary>The main window's Herramientas menu: backup, compaction, photo check and Excel import.</summary>
@@ -48,6 +47,7 @@ Public Class HerramientasTests
         Run(Sub()
                 Dim principal = Arrancar()
                 principal.BibliotecaToolStripMenuItem.PerformClick()
+                Assert.Equal(2, principal.MdiChildren.Length)
                 principal.CopiaSeguridadBDToolStripMenuItem.PerformClick()
 
                 Assert.Equal({"FrmInicio"}, principal.MdiChildren.Select(Function(f) f.Name))
