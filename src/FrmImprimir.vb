@@ -245,7 +245,9 @@ Public Class FrmImprimir
             ' Columns are rebuilt on each load with AutoGenerateColumns off, so binding adds no
             ' extra columns. Their order fixes the positional indices used elsewhere: 0 Imprimir,
             ' 1 IdMin, 2 Mineral, 3 Variedad, 4 Yacimiento, 5 Pais, 6 Fecha, 7 Precio, 8
-            ' Dimensiones, 9 Info. The names also matter because cells are read by name.
+            ' Dimensiones, 9 Info. The names also matter because cells are read by name. On a
+            ' reopening the grid is unbound first, so no row stays current while its columns go.
+            DataGridView1.DataSource = Nothing
             DataGridView1.Columns.Clear()
             ' Configurar columnas manualmente
             DataGridView1.AutoGenerateColumns = False
