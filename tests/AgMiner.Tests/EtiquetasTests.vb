@@ -103,7 +103,7 @@ Public Class EtiquetasTests
                              Dim v = Formularios.FrmVisualizarReport.ReportViewer1
                              Dim hoja As DataTable = v.LocalReport.DataSources(0).Value
                              Assert.Equal("AgMiner.Etiquetasrev.rdlc", v.LocalReport.ReportEmbeddedResource)
-                             ' Rows 0-6 of the sheet (3, 1, 2 and four blanks) become its last column.
+                             ' Slots 0-6 (3, 1, 2 and four blanks) come last: the front's first column is the back's last.
                              Assert.Equal(Enumerable.Repeat(" ", 14).Concat({"3", "1", "2"}).Concat(Enumerable.Repeat(" ", 4)),
                                           hoja.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("IdMin"))))
                              Assert.Equal({"Ejemplar de dimensiones 40x30 mm." & vbCrLf & "Incorporado a la colección el 03/05/2019." & vbCrLf & "Buen ejemplar", "Precio: 12 €"},
