@@ -102,7 +102,7 @@ Public Class FrmMineralesVisualizador
         End Try
         For Each Foto As DataRow In Fotos.Rows
             Try
-                PictureBoxFoto.Image = Image.FromFile(RutaFOTOS & "\" & Foto("Foto"))
+                PictureBoxFoto.Image = Image.FromFile(RutaFOTOS & "/" & Foto("Foto"))
                 Exit For
             Catch ex As Exception
             End Try

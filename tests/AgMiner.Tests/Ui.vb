@@ -11,7 +11,7 @@ Imports Mono.Data.Sqlite
 ''' modal window can be handed to a test's own code; and the program works on a database made from the
 ''' shipped schema in a temporary folder, with its picture folders beside it.
 ''' </summary>
-Public Module Ui
+Friend Module Ui
     ''' <summary>The texts of the message boxes the program showed, in order.</summary>
     Public ReadOnly Mensajes As New List(Of String)
     ''' <summary>The answer every message box gets.</summary>
@@ -46,7 +46,7 @@ Public Module Ui
         NuevaBD()
         Dim fallo As Exception = Nothing
         Dim hilo As New Thread(Sub()
-                                   Dim reloj As New Timer With {.Interval = 20}
+                                   Dim reloj As New Windows.Forms.Timer With {.Interval = 20}
                                    AddHandler reloj.Tick, AddressOf Vigilar
                                    reloj.Start()
                                    Try
