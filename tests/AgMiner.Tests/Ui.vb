@@ -46,7 +46,7 @@ Friend Module Ui
         NuevaBD()
         Dim fallo As Exception = Nothing
         Dim hilo As New Thread(Sub()
-                                   Dim reloj As New Windows.Forms.Timer With {.Interval = 20}
+                                   Dim reloj As New System.Windows.Forms.Timer With {.Interval = 20}
                                    AddHandler reloj.Tick, AddressOf Vigilar
                                    reloj.Start()
                                    Try
@@ -62,6 +62,7 @@ Friend Module Ui
         hilo.SetApartmentState(ApartmentState.STA)
         hilo.Start()
         hilo.Join()
+        Ajustes.Reset()
         If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
     End Sub
 
