@@ -73,7 +73,7 @@ Public Class FrmMDIPrincipal
             End If
         End If
         If Not My.Computer.FileSystem.FileExists(CfgTag4) Then
-            CfgTag4 = My.Application.Info.DirectoryPath & "\TAGS\etiqueta 40x30.jpg"
+            CfgTag4 = My.Application.Info.DirectoryPath & "\TAGS\etiqueta 40x30.png"
             If Not My.Computer.FileSystem.FileExists(CfgTag4) Then
                 MessageBox.Show("¡Error en la imagen de la etiqueta 40x30", "Configuración", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -638,13 +638,13 @@ Public Class FrmMDIPrincipal
         Me.WindowState = FormWindowState.Maximized
         REVERSO = 1
         ToolStripStatusLabel.Text = Date.Now.ToString
-        If TrueColorVentana Then
-            Me.BackColor = System.Drawing.Color.FromArgb(CInt(ColorVentana))
-        End If
         ' This must run before Cargaconfiguracion, which opens the database at the RutaBD resolved
         ' here.
         Iniciarecogerdatos()
         Cargaconfiguracion()
+        If TrueColorVentana Then
+            Me.BackColor = System.Drawing.Color.FromArgb(CInt(ColorVentana))
+        End If
         ' FrmInicio is the child that CerrarFormularios never closes.
         FrmInicio.MdiParent = Me
         FrmInicio.Show()
