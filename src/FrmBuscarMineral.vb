@@ -104,26 +104,26 @@ Public Class FrmBuscarMineral
 
                 If CheckBoxFecha.Checked = True Then
 
-                    ' These strings are converted to Date with the current culture before the
-                    ' blank checks below run.
-                    fecha1 = TextFechainf.Text
-                    fecha2 = TextFechasup.Text
+                    ' A blank masked box holds "  /  /", not "": only a complete box counts as
+                    ' given, and only a given date is converted, with the current culture.
+                    If TextFechainf.MaskCompleted Then fecha1 = TextFechainf.Text
+                    If TextFechasup.MaskCompleted Then fecha2 = TextFechasup.Text
 
                     If p = True Then
                         ' Both bounds are inclusive. With only the upper date given, only <= is
                         ' used. Otherwise only the lower bound is used.
-                        If TextFechasup.Text <> "" And TextFechainf.Text <> "" Then
+                        If TextFechasup.MaskCompleted And TextFechainf.MaskCompleted Then
                             Sql = Sql & " And (([Coleccion de minerales].[Fecha])>= #" & fecha1.ToString("d", usa) & "# And ([Coleccion de minerales].Fecha)<=#" & fecha2.ToString("d", usa) & "#)"
-                        ElseIf TextFechasup.Text <> "" Then
+                        ElseIf TextFechasup.MaskCompleted Then
                             Sql = Sql & " And (([Coleccion de minerales].[Fecha])<= #" & fecha2.ToString("d", usa) & "#)"
                         Else
                             Sql = Sql & " And (([Coleccion de minerales].[Fecha])>= #" & fecha1.ToString("d", usa) & "#)"
                         End If
 
                     Else
-                        If TextFechasup.Text <> "" And TextFechainf.Text <> "" Then
+                        If TextFechasup.MaskCompleted And TextFechainf.MaskCompleted Then
                             Sql = Sql & " (([Coleccion de minerales].[Fecha])>= #" & fecha1.ToString("d", usa) & "# And ([Coleccion de minerales].Fecha)<=#" & fecha2.ToString("d", usa) & "#)"
-                        ElseIf TextFechasup.Text <> "" Then
+                        ElseIf TextFechasup.MaskCompleted Then
                             Sql = Sql & " (([Coleccion de minerales].[Fecha])<= #" & fecha2.ToString("d", usa) & "#)"
                         Else
                             Sql = Sql & " (([Coleccion de minerales].[Fecha])>= #" & fecha1.ToString("d", usa) & "#)"

@@ -278,6 +278,20 @@ Partial Public Class FrmMinerales
                 End If
         End Select
 
+        ' With no rows there is no CurrentRow, so the navigation and edit buttons are disabled as in
+        ' ConectaMDB, and the media of the previous mineral are dropped (a video stops).
+        Dim hayFilas As Boolean = DataGridView1.Rows.Count > 0
+        btnModifyObject.Enabled = hayFilas
+        Primero.Enabled = hayFilas
+        UnoAtras.Enabled = hayFilas
+        UnoAde.Enabled = hayFilas
+        Ultimo.Enabled = hayFilas
+        If Not hayFilas Then
+            btnDeleteObject.Enabled = False
+            ReDim MatrizFotos(0, 2)
+            PonFotoMin(0)
+        End If
+
         ' The previous selection is looked up by IdMin here too, so it survives the filter only if
         ' that record is still in the result.
         If filaselecionadaDatagrid <> 0 Then

@@ -76,6 +76,7 @@ Partial Public Class FrmMinerales
             ' early.
             If ds.Tables(nombretabla).Rows.Count = 0 Then
                 TextFormula.Text = ""
+                TextFormula2.Text = ""
                 TextDescrip.Text = ""
                 TextSistema.Text = ""
                 TextHabito.Text = ""

@@ -135,13 +135,11 @@ Partial Public Class FrmMinerales
             PanelFichaTecnica.Visible = False
             PanelCristalografia.Visible = False
             ' ALEA is always 0, so this branch runs whenever PanelFichaTecnica.Height is positive.
-            ' The chosen panel's visibility then flips on each call: hidden becomes VerGlos,
-            ' visible becomes hidden.
+            ' A hidden chosen panel becomes VerGlos and a visible one stays, so a repaint does not
+            ' hide it.
             If ALEA < (PanelFichaTecnica.Height) Then
                 If PanelClase.Visible = False Then
                     PanelClase.Visible = VerGlos
-                Else
-                    PanelClase.Visible = False
                 End If
             Else
                 PanelClase.Visible = True
@@ -152,8 +150,6 @@ Partial Public Class FrmMinerales
             If ALEA < (PanelFichaTecnica.Height) Then
                 If PanelCristalografia.Visible = False Then
                     PanelCristalografia.Visible = VerGlos
-                Else
-                    PanelCristalografia.Visible = False
                 End If
             Else
                 PanelCristalografia.Visible = True
@@ -164,8 +160,6 @@ Partial Public Class FrmMinerales
             If ALEA < (PanelFichaTecnica.Height) Then
                 If PanelFichaTecnica.Visible = False Then
                     PanelFichaTecnica.Visible = VerGlos
-                Else
-                    PanelFichaTecnica.Visible = False
                 End If
             Else
                 PanelFichaTecnica.Visible = True
@@ -176,10 +170,10 @@ Partial Public Class FrmMinerales
     End Sub
 
 
-    Private Sub TextLink_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextLink_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles TextLink.MouseMove
         Me.Cursor = Cursors.Hand
     End Sub
-    Private Sub TextLink_MouseLeave(sender As Object, e As System.EventArgs)
+    Private Sub TextLink_MouseLeave(sender As Object, e As System.EventArgs) Handles TextLink.MouseLeave
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -369,8 +363,9 @@ Partial Public Class FrmMinerales
                 grid.CurrentCell = grid.Rows(filtroPorCeldas.FirstOrDefault.Index).Cells.Item(0)
             End If
         Else 'Se ha indicado columna en la que buscar el registro
+            ' In the named column the whole value must match, so IdMin 12 does not select 112.
             Dim filtroPorColumna = From row As DataGridViewRow In grid.Rows
-                                   Where InStr(1, row.Cells(Columna).Value.ToString, TextoABuscar) > 0
+                                   Where row.Cells(Columna).Value.ToString = TextoABuscar
                                    Select row
             If filtroPorColumna.Any Then
                 'Poner foco en la primera columna de la fila
@@ -531,9 +526,9 @@ eFrmMinerales_paint:
     End Sub
 
     Private Sub Buttonmasmas_Click(sender As System.Object, e As System.EventArgs) Handles Buttonmasmas.Click
-        If Filtrafotos.Checked = False And Filtravideos.Checked = False Then
-            ' Each branch takes the index one below UBound. For an array with UBound 4 that is 3.
-            ' When no branch matches, iFoto is left unchanged.
+        If Filtrafotos.Checked = False And Filtravideos.Checked = False Or Filtrafotos.Visible = False Then
+            ' Each branch takes the index one below UBound. For an array with UBound 4 that is 3. A
+            ' filter left ticked while hidden is ignored, as in PonFotoMin.
             iFoto = UBound(MatrizFotos) - 1
         ElseIf Filtrafotos.Checked = True And Filtrafotos.Visible = True Then
             iFoto = UBound(MatrizFotosJPG) - 1

@@ -12,7 +12,8 @@ Partial Public Class FrmMinerales
 #Region "FOTOS COMUN"
 
     Private Sub Buttonmas_Click(sender As Object, e As EventArgs) Handles Buttonmas.Click
-        If Filtrafotos.Checked = False And Filtravideos.Checked = False Then
+        ' A filter left ticked while hidden is ignored, as in PonFotoMin, which shows the full list.
+        If Filtrafotos.Checked = False And Filtravideos.Checked = False Or Filtrafotos.Visible = False Then
             ' iFoto only advances while below the upper bound minus one. With rows 0 to 5 it stops
             ' at 4, and clicking again shows the same item.
             If iFoto < UBound(MatrizFotos, 1) - 1 Then
@@ -73,7 +74,7 @@ Partial Public Class FrmMinerales
             End If
         End If
     End Sub
-    Private Sub TextLink_Click(sender As Object, e As EventArgs)
+    Private Sub TextLink_Click(sender As Object, e As EventArgs) Handles TextLink.Click
         If Not TextLink.Text = "" Then
             Try
                 ' Process.Start hands the text to the shell, so a link or path opens in its

@@ -33,8 +33,8 @@ Partial Public Class FrmMinerales
         Me.LabelFoto = New System.Windows.Forms.Label()
         Me.Buttonmas = New System.Windows.Forms.Button()
         Me.Buttonmasmas = New System.Windows.Forms.Button()
-        Me.Filtrafotos = New System.Windows.Forms.RadioButton()
-        Me.Filtravideos = New System.Windows.Forms.RadioButton()
+        Me.Filtrafotos = New System.Windows.Forms.CheckBox()
+        Me.Filtravideos = New System.Windows.Forms.CheckBox()
         Me.Buttonzoommas = New System.Windows.Forms.Button()
         Me.Buttonzoommenos = New System.Windows.Forms.Button()
         Me.LabelPic = New System.Windows.Forms.Label()
@@ -1343,8 +1343,8 @@ Partial Public Class FrmMinerales
     Friend WithEvents ImageList1 As ImageList
     Friend WithEvents PanelSubFoto As Panel
     Public WithEvents LabelPic As Label
-    Friend WithEvents Filtravideos As RadioButton
-    Friend WithEvents Filtrafotos As RadioButton
+    Friend WithEvents Filtravideos As CheckBox
+    Friend WithEvents Filtrafotos As CheckBox
     Friend WithEvents Buttonmasmas As Button
     Friend WithEvents Buttonmenosmenos As Button
     Private WithEvents Buttonzoommas As Button
