@@ -424,14 +424,14 @@ Partial Class FrmSalidas
 
     End Sub
     Private WithEvents panel1 As System.Windows.Forms.Panel
-    Private WithEvents BtnAddObject As System.Windows.Forms.Button
+    Friend WithEvents BtnAddObject As System.Windows.Forms.Button
     Public WithEvents labelNew As System.Windows.Forms.Label
-    Private WithEvents BtnModifyObject As System.Windows.Forms.Button
+    Friend WithEvents BtnModifyObject As System.Windows.Forms.Button
     Public WithEvents labelEditar As System.Windows.Forms.Label
-    Private WithEvents BtnDeleteObject As System.Windows.Forms.Button
+    Friend WithEvents BtnDeleteObject As System.Windows.Forms.Button
     Public WithEvents labelEliminar As System.Windows.Forms.Label
     Public WithEvents lblNumberObjects As System.Windows.Forms.Label
-    Private WithEvents lblTotalObjects As System.Windows.Forms.Label
+    Friend WithEvents lblTotalObjects As System.Windows.Forms.Label
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
