@@ -4,6 +4,7 @@ Option Explicit On
 Imports System.Drawing
 Imports System.Data
 Imports System.Data.OleDb
+Imports System.IO
 Imports Microsoft.Reporting.WinForms
 
 Partial Public Class FrmMineralNuevo
@@ -91,6 +92,8 @@ Partial Public Class FrmMineralNuevo
         ButtonGuardarFoto.Enabled = False
 
         ButtonNuevo.Visible = False
+        ' Once a sheet has been copied, in this opening or an earlier one, it can be pasted.
+        ButtonPegar.Visible = DatoMineral IsNot Nothing
 
         Call MirarsiesBloqueado()
         Call Cambiar_Idioma()
@@ -109,7 +112,7 @@ Partial Public Class FrmMineralNuevo
     End Sub
 
 
-    Private Sub Button3_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button3_Click_1(sender As Object, e As EventArgs) Handles Button3.Click
         TextFotojpg.Enabled = True
         RichTextBoxFotoNotas.Enabled = True
         Button4.Enabled = True
@@ -124,7 +127,7 @@ Partial Public Class FrmMineralNuevo
         ButtonGuardarFoto.Enabled = True
     End Sub
 
-    Private Sub MonthCalendar1_DateSelected(sender As Object, e As DateRangeEventArgs)
+    Private Sub MonthCalendar1_DateSelected(sender As Object, e As DateRangeEventArgs) Handles MonthCalendar1.DateSelected
         If MonthCalendar1.SelectionStart.ToShortDateString <> "" Then
             ' The date is stored in the current culture's short date format, and the calendar is
             ' hidden once a day is picked.
@@ -138,10 +141,10 @@ Partial Public Class FrmMineralNuevo
 
 
     ''' <summary>
-    ''' The copied values live in this form's public fields, so pasting only works within the same
-    ''' form instance. RichTextBox.Text takes plain text, so notes lose their formatting.
+    ''' The copied values live in this form's shared fields, so they can be pasted into another record
+    ''' opened later. RichTextBox.Text takes plain text, so notes lose their formatting.
     ''' </summary>
-    Private Sub ButtonCopiar_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonCopiar_Click(sender As Object, e As EventArgs) Handles ButtonCopiar.Click
 
         DatoMineral = TextMineral.Text
         DatoVariedad = TextVariedad.Text
@@ -157,7 +160,7 @@ Partial Public Class FrmMineralNuevo
 
     End Sub
 
-    Private Sub ButtonPegar_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonPegar_Click(sender As Object, e As EventArgs) Handles ButtonPegar.Click
 
         ' If nothing has been copied yet, the fields are Nothing and the boxes end up empty.
         TextMineral.Text = DatoMineral
@@ -171,7 +174,7 @@ Partial Public Class FrmMineralNuevo
 
     End Sub
 
-    Private Sub ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
         ' Si existe algún texto en el portapapeles activará la opción de pegar,
         ' si es otra cosa la desactivará
         If Clipboard.ContainsText() Then
@@ -181,7 +184,7 @@ Partial Public Class FrmMineralNuevo
         End If
     End Sub
 
-    Private Sub ToolStripMenuCopiar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuCopiar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuCopiar.Click
         ' Cogemos el control activo y lo comprobamos
         Dim tbox As Control = Me.ActiveControl
         ' Only a focused RichTextBox is copied from; plain TextBoxes are ignored.
@@ -191,7 +194,7 @@ Partial Public Class FrmMineralNuevo
         End If
     End Sub
 
-    Private Sub ToolStripMenuPegar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuPegar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuPegar.Click
         ' Cogemos el control activo y lo comprobamos
         Dim tbox As Control = Me.ActiveControl
         ' Pasting likewise targets only a focused RichTextBox.
@@ -242,6 +245,7 @@ Partial Public Class FrmMineralNuevo
         If TextValorFecha.Text <> "" Then TextValorFecha.Text = FormatDateTime(TextValorFecha.Text, DateFormat.ShortDate)
         CheckBoxProtegido.Checked = (fila.Cells(11).Value = True)
         CheckBoxLocTipo.Checked = (fila.Cells(17).Value = True)
+        CargaFotos()
     End Sub
 
     ''' <summary>
@@ -270,5 +274,216 @@ Partial Public Class FrmMineralNuevo
                 ToolStripMenuCopiar.Text = "Copy"
                 ToolStripMenuPegar.Text = "Paste"
         End Select
+    End Sub
+
+    Private Function Consulta(ByVal SentenciaSQL As String, ByVal ParamArray Valores() As Object) As DataTable
+        Dim ACCds As New DataSet
+        Dim ACCbdcon As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
+        Try
+            ACCbdcon.Open()
+            Dim ConsultaBD As New OleDbDataAdapter(SentenciaSQL, ACCbdcon)
+            For Each Valor As Object In Valores
+                ConsultaBD.SelectCommand.Parameters.AddWithValue("?", Valor)
+            Next
+            ConsultaBD.Fill(ACCds, "Tabla")
+        Finally
+            ACCbdcon.Close()
+        End Try
+        Return ACCds.Tables("Tabla")
+    End Function
+
+    ''' <summary>
+    ''' Runs one statement, its "?" marks taking Valores in order; an error reaches the caller.
+    ''' </summary>
+    Private Sub Ejecuta(ByVal SentenciaSQL As String, ByVal ParamArray Valores() As Object)
+        Dim AccesoBD As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
+        Try
+            AccesoBD.Open()
+            Dim Orden As New OleDbCommand(SentenciaSQL, AccesoBD)
+            For Each Valor As Object In Valores
+                Orden.Parameters.AddWithValue("?", Valor)
+            Next
+            Orden.ExecuteNonQuery()
+        Finally
+            AccesoBD.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An empty box is stored as Null; otherwise its text is turned into the column's type (a date or a
+    ''' number, read in the current culture as the boxes show them).
+    ''' </summary>
+    Private Function ValorONulo(ByVal Texto As String, ByVal Tipo As Type) As Object
+        If Texto = "" Then Return DBNull.Value
+        Return CTypeDynamic(Texto, Tipo)
+    End Function
+
+    ''' <summary>
+    ''' A new mineral is inserted unless its number is empty or already taken; an edited one is updated
+    ''' under its number. The collection is then reloaded, with its filter if one is on.
+    ''' </summary>
+    Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
+        If TextNumero.Text = "" Then
+            Select Case My.Settings.Lenguaje
+                Case 1
+                    MessageBox.Show("¡El número del mineral no puede ser nulo!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Case 2
+                    MessageBox.Show("The number of the mineral can not be null!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End Select
+            TextNumero.Focus()
+            Exit Sub
+        End If
+
+        Dim SentenciaSQL As String
+        ' Both statements take the values in the same order, the number last.
+        If NuevoMineralCole = True Then
+            SentenciaSQL = "INSERT INTO [Coleccion de minerales] ( Mineral, Variedad, Min_asociado, Yacimiento, Pais, Fecha, Precio, Dimensiones, Cristal, Peso, Bloqueado, Notas, Info, ValorT, FechaT, Tasador, LocTipo, IdMin ) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
+        Else
+            SentenciaSQL = "UPDATE [Coleccion de minerales] SET Mineral = ?, Variedad = ?, Min_asociado = ?, Yacimiento = ?, Pais = ?, Fecha = ?, Precio = ?, Dimensiones = ?, Cristal = ?, Peso = ?, Bloqueado = ?, Notas = ?, Info = ?, ValorT = ?, FechaT = ?, Tasador = ?, LocTipo = ? WHERE(([Coleccion de minerales].[IdMin]) = ?)"
+        End If
+        Try
+            If NuevoMineralCole = True AndAlso Consulta("select * from [Coleccion de minerales] where [Coleccion de minerales].IdMin = ?", CLng(TextNumero.Text)).Rows.Count <> 0 Then
+                Select Case My.Settings.Lenguaje
+                    Case 1
+                        MessageBox.Show("¡El número del mineral, YA EXISTE!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Case 2
+                        MessageBox.Show("The number of the mineral ALREADY EXISTS!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                End Select
+                TextNumero.SelectAll()
+                TextNumero.Focus()
+                Exit Sub
+            End If
+            Ejecuta(SentenciaSQL, TextMineral.Text, TextVariedad.Text, TextMinasocia.Text, TextLocalidad.Text, ComboBoxPais1.Text,
+                    ValorONulo(TextFecha.Text, GetType(Date)), ValorONulo(TextPrecio.Text, GetType(Long)), TextBoxSize.Text,
+                    TextBoxCristal.Text, ValorONulo(TextBoxPeso.Text, GetType(Long)), CheckBoxProtegido.Checked, RichTextBoxNotas.Text,
+                    RichTextBoxInfo.Text, ValorONulo(TextValor.Text, GetType(Long)), ValorONulo(TextValorFecha.Text, GetType(Date)),
+                    TextBoxTasador.Text, CheckBoxLocTipo.Checked, CLng(TextNumero.Text))
+        Catch ex As Exception
+            MessageBox.Show("Error al grabar el registro..." & ex.Message, "Mineral")
+            Exit Sub
+        End Try
+
+        Me.Close()
+        If FrmMinerales.CheckBoxFilter.Checked Then
+            FrmMinerales.FiltraMDB()
+        Else
+            FrmMinerales.ConectaMDB()
+        End If
+    End Sub
+
+    Private Sub ButtonCancel_Click(sender As Object, e As EventArgs) Handles ButtonCancel.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Proposes the next number, Max(IdMin) + 1 (1 on an empty table). An edited record keeps its own.
+    ''' </summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        If TextNumero.ReadOnly Then Exit Sub
+        Try
+            Dim Maximo As Object = Consulta("Select Max([Coleccion de minerales].[IdMin]) As MaxDeIdMin FROM [Coleccion de minerales]").Rows(0)(0)
+            TextNumero.Text = If(IsDBNull(Maximo), 1, Maximo + 1)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Its Seleccionar fills TextLocalidad and ComboBoxPais1. Disposed after use, so that each opening
+    ''' starts with its own Load.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        FrmBuscarYacimientoMineral.ShowDialog()
+        FrmBuscarYacimientoMineral.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Each date box opens its calendar (placed under the acquisition date and over the appraisal
+    ''' date), and a second click closes it again.
+    ''' </summary>
+    Private Sub TextFecha_Click(sender As Object, e As EventArgs) Handles TextFecha.Click
+        MonthCalendar1.Visible = Not MonthCalendar1.Visible
+    End Sub
+
+    Private Sub TextValorFecha_Click(sender As Object, e As EventArgs) Handles TextValorFecha.Click
+        MonthCalendar2.Visible = Not MonthCalendar2.Visible
+    End Sub
+
+    Private Sub MonthCalendar2_DateSelected(sender As Object, e As DateRangeEventArgs) Handles MonthCalendar2.DateSelected
+        TextValorFecha.Text = MonthCalendar2.SelectionStart.ToShortDateString
+        MonthCalendar2.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Lists the specimen's photos and videos with no row chosen, so that picking any row fills the
+    ''' photo fields.
+    ''' </summary>
+    Private Sub CargaFotos()
+        DataGridView1.DataSource = Consulta("SELECT [Fotos de minerales].* FROM [Fotos de minerales] WHERE ((([Fotos de minerales].Idminer)=?))", CLng(TextNumero.Text))
+        DataGridView1.AllowUserToAddRows = False
+        DataGridView1.RowHeadersVisible = False
+        DataGridView1.CurrentCell = Nothing
+        TextBoxId.Text = ""
+        TextFotojpg.Text = ""
+        RichTextBoxFotoNotas.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' The chosen row can have its notes changed (Guardar Archivo) or be removed (Eliminar Archivo).
+    ''' </summary>
+    Private Sub DataGridView1_CurrentCellChanged(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellChanged
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        TextBoxId.Text = Convert.ToString(DataGridView1.CurrentRow.Cells("IdFoto").Value)
+        TextFotojpg.Text = Convert.ToString(DataGridView1.CurrentRow.Cells("Foto").Value)
+        RichTextBoxFotoNotas.Text = Convert.ToString(DataGridView1.CurrentRow.Cells("Observaciones").Value)
+        RichTextBoxFotoNotas.Enabled = True
+        ButtonGuardarFoto.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' ButtonAgregarFoto starts a new entry, as Button3 does, and picks its file; Button4 picks the file
+    ''' of the entry being prepared. TextFotojpg holds the file's full path until it is saved.
+    ''' </summary>
+    Private Sub ButtonAgregarFoto_Click(sender As Object, e As EventArgs) Handles ButtonAgregarFoto.Click, Button4.Click
+        OpenFileDialog1.FileName = ""
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        If sender Is ButtonAgregarFoto Then Button3_Click_1(sender, e)
+        TextFotojpg.Text = OpenFileDialog1.FileName
+    End Sub
+
+    ''' <summary>
+    ''' A new entry (no TextBoxId) is inserted with its notes; a file picked from elsewhere is first
+    ''' copied into RutaFOTOS unless a file of that name is already there, and the row keeps only its
+    ''' name. A chosen row gets its notes updated.
+    ''' </summary>
+    Private Sub ButtonGuardarFoto_Click(sender As Object, e As EventArgs) Handles ButtonGuardarFoto.Click
+        If TextFotojpg.Text = "" Then Exit Sub
+        Try
+            If TextBoxId.Text = "" Then
+                Dim Foto As String = Path.GetFileName(TextFotojpg.Text)
+                If Path.IsPathRooted(TextFotojpg.Text) AndAlso Not File.Exists(Path.Combine(RutaFOTOS, Foto)) Then
+                    File.Copy(TextFotojpg.Text, Path.Combine(RutaFOTOS, Foto))
+                End If
+                Ejecuta("INSERT INTO [Fotos de minerales] ( Idminer, Foto, Observaciones ) VALUES (?, ?, ?)", CLng(TextNumero.Text), Foto, RichTextBoxFotoNotas.Text)
+            Else
+                Ejecuta("UPDATE [Fotos de minerales] SET Observaciones = ? WHERE(([Fotos de minerales].[IdFoto]) = ?)", RichTextBoxFotoNotas.Text, CLng(TextBoxId.Text))
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Error al grabar el archivo..." & ex.Message, "Fotos")
+        End Try
+        CargaFotos()
+    End Sub
+
+    ''' <summary>
+    ''' Removes the chosen row; the file stays in RutaFOTOS (FrmComprobarFotos lists such files).
+    ''' </summary>
+    Private Sub ButtonEliminarFoto_Click(sender As Object, e As EventArgs) Handles ButtonEliminarFoto.Click
+        If TextBoxId.Text = "" Then Exit Sub
+        Try
+            Ejecuta("DELETE FROM [Fotos de minerales] WHERE(([Fotos de minerales].[IdFoto]) = ?)", CLng(TextBoxId.Text))
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        CargaFotos()
     End Sub
 End Class
