@@ -556,9 +556,11 @@ Partial Public Class FrmMinerales
 
     Private Sub BtnModifyObject_Click(sender As Object, e As EventArgs) Handles btnModifyObject.Click
         ' False means edit. The selected row index is stored before the modal dialog opens, so the
-        ' dialog can tell which record to edit.
+        ' dialog can tell which record to edit; its IdMin too, so the reload after saving selects it
+        ' again (a row reached without a mouse click has not stored it).
         NuevoMineralCole = False
         filaselecionadaDatagrid = DataGridView1.CurrentRow.Index
+        NumSeleccionado = DataGridView1.CurrentRow.Cells(0).Value
         FrmMineralNuevo.ShowDialog()
         FrmMineralNuevo.Dispose()
     End Sub

@@ -228,6 +228,8 @@ Public Class MineralNuevoTests
                                 n.TextMineral.Text = "Marcasita"
                                 n.ButtonOK.PerformClick()
                             End Sub, 1)
+                   Assert.Equal("- 12 -", f.TextNumero.Text)
+                   Assert.Equal("MARCASITA", f.TextMineral.Text)
                End Sub)
         Assert.Equal(3, Filas("1 = 1"))
         Assert.Equal(1, Filas("IdMin = 12 AND Mineral = 'Marcasita'"))
