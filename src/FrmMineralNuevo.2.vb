@@ -85,7 +85,7 @@ Partial Public Class FrmMineralNuevo
             Call NuevoregistroenBlanco()
         End If
 
-        ' The photo fields stay locked until Button3_Click_1 unlocks them.
+        ' The photo fields stay locked until a new entry (Button3_Click_1) or a chosen row unlocks them.
         TextFotojpg.Enabled = False
         RichTextBoxFotoNotas.Enabled = False
         Button4.Enabled = False

@@ -61,6 +61,25 @@ Public Class MineralNuevoTests
     End Sub
 
     <Fact>
+    Public Sub ConUnFiltroPuestoLaColeccionSeVuelveAFiltrar()
+        Ui.Run(Sub()
+                   Dim f = Abrir()
+                   SQLFiltroMinerales = "SELECT * FROM [Coleccion de minerales] WHERE Mineral Like '%ita%'"
+                   f.CheckBoxFilter.Visible = True
+                   f.CheckBoxFilter.Checked = True
+                   f.FiltraMDB()
+                   Nuevo(f, Sub(n)
+                                n.TextNumero.Text = "7"
+                                n.TextMineral.Text = "Azurita"
+                                n.ButtonOK.PerformClick()
+                            End Sub)
+                   Assert.True(f.CheckBoxFilter.Checked)
+                   Assert.Equal(3, f.DataGridView1.Rows.Count)
+               End Sub)
+        Assert.Empty(Mensajes)
+    End Sub
+
+    <Fact>
     Public Sub EditarCargaElRegistroYLoActualiza()
         Ui.Run(Sub()
                    Dim f = Abrir()
