@@ -8,7 +8,7 @@ Public Class FrmBuscarYacimiento
     Private Sub FrmBuscarYacimiento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If TrueColorVentana = True Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
         Try
-            ComboBoxPais.DataSource = ConsultaYac("SELECT Yacimientos.Pais FROM Yacimientos GROUP BY Yacimientos.Pais HAVING(((Yacimientos.Pais) Is Not Null)) ORDER BY Yacimientos.Pais")
+            ComboBoxPais.DataSource = Consulta("SELECT Yacimientos.Pais FROM Yacimientos GROUP BY Yacimientos.Pais HAVING(((Yacimientos.Pais) Is Not Null)) ORDER BY Yacimientos.Pais")
             ComboBoxPais.DisplayMember = "Pais"
             ComboBoxPais.SelectedIndex = -1
         Catch ex As Exception
@@ -41,7 +41,7 @@ Public Class FrmBuscarYacimiento
         Next
         SQLFiltroYacimiento = "SELECT [Yacimientos].* FROM [Yacimientos]" & If(Condiciones.Count = 0, "", " WHERE(" & String.Join(" And ", Condiciones) & ")") & " ORDER BY [Yacimientos].Id " & If(OrdenDES, "DESC", "ASC")
         Try
-            DataGridView1.DataSource = ConsultaYac(SQLFiltroYacimiento, ValoresFiltro.ToArray())
+            DataGridView1.DataSource = Consulta(SQLFiltroYacimiento, ValoresFiltro.ToArray())
         Catch ex As Exception
             MessageBox.Show("Error al hacer la consulta..." & ex.Message, "Filtrar")
         End Try

@@ -11,9 +11,9 @@ Public Class FrmGoogle
                 Idioma_en()
         End Select
         Try
-            ComboBoxPais.DataSource = ConsultaYac("SELECT Yacimientos.Pais FROM Yacimientos GROUP BY Yacimientos.Pais HAVING(((Yacimientos.Pais) Is Not Null)) ORDER BY Yacimientos.Pais")
+            ComboBoxPais.DataSource = Consulta("SELECT Yacimientos.Pais FROM Yacimientos GROUP BY Yacimientos.Pais HAVING(((Yacimientos.Pais) Is Not Null)) ORDER BY Yacimientos.Pais")
             ComboBoxPais.DisplayMember = "Pais"
-            ComboBoxRegion.DataSource = ConsultaYac("SELECT Yacimientos.Region FROM Yacimientos GROUP BY Yacimientos.Region HAVING(((Yacimientos.Region) Is Not Null)) ORDER BY Yacimientos.Region")
+            ComboBoxRegion.DataSource = Consulta("SELECT Yacimientos.Region FROM Yacimientos GROUP BY Yacimientos.Region HAVING(((Yacimientos.Region) Is Not Null)) ORDER BY Yacimientos.Region")
             ComboBoxRegion.DisplayMember = "Region"
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -50,7 +50,7 @@ Public Class FrmGoogle
         End If
         Dim Tabla As New DataTable
         Try
-            Tabla = ConsultaYac(SQL & " ORDER BY Yacimientos.Yacimiento", Valores.ToArray())
+            Tabla = Consulta(SQL & " ORDER BY Yacimientos.Yacimiento", Valores.ToArray())
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

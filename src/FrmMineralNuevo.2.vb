@@ -276,38 +276,7 @@ Partial Public Class FrmMineralNuevo
         End Select
     End Sub
 
-    Private Function Consulta(ByVal SentenciaSQL As String, ByVal ParamArray Valores() As Object) As DataTable
-        Dim ACCds As New DataSet
-        Dim ACCbdcon As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
-        Try
-            ACCbdcon.Open()
-            Dim ConsultaBD As New OleDbDataAdapter(SentenciaSQL, ACCbdcon)
-            For Each Valor As Object In Valores
-                ConsultaBD.SelectCommand.Parameters.AddWithValue("?", Valor)
-            Next
-            ConsultaBD.Fill(ACCds, "Tabla")
-        Finally
-            ACCbdcon.Close()
-        End Try
-        Return ACCds.Tables("Tabla")
-    End Function
 
-    ''' <summary>
-    ''' Runs one statement, its "?" marks taking Valores in order; an error reaches the caller.
-    ''' </summary>
-    Private Sub Ejecuta(ByVal SentenciaSQL As String, ByVal ParamArray Valores() As Object)
-        Dim AccesoBD As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
-        Try
-            AccesoBD.Open()
-            Dim Orden As New OleDbCommand(SentenciaSQL, AccesoBD)
-            For Each Valor As Object In Valores
-                Orden.Parameters.AddWithValue("?", Valor)
-            Next
-            Orden.ExecuteNonQuery()
-        Finally
-            AccesoBD.Close()
-        End Try
-    End Sub
 
     ''' <summary>
     ''' An empty box is stored as Null; otherwise its text is turned into the column's type (a date or a

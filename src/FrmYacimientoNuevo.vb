@@ -35,7 +35,7 @@ Public Class FrmYacimientoNuevo
             Caja.Text = ""
         Next
         Try
-            Dim Maximo As Object = ConsultaYac("SELECT Max([Yacimientos].[Id]) AS MaxDeId FROM [Yacimientos]").Rows(0)(0)
+            Dim Maximo As Object = Consulta("SELECT Max([Yacimientos].[Id]) AS MaxDeId FROM [Yacimientos]").Rows(0)(0)
             TextId.Text = If(IsDBNull(Maximo), 1, Maximo + 1)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -60,7 +60,7 @@ Public Class FrmYacimientoNuevo
     ''' </summary>
     Private Sub CargaFotos()
         Try
-            DataGridView1.DataSource = ConsultaYac("SELECT * FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdYac]) = ?) ORDER BY [Fotos de Yacimientos].IdFoto", TextId.Text)
+            DataGridView1.DataSource = Consulta("SELECT * FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdYac]) = ?) ORDER BY [Fotos de Yacimientos].IdFoto", TextId.Text)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -91,12 +91,12 @@ Public Class FrmYacimientoNuevo
         Valores.Add(TextId.Text)
         Try
             If NuevoYacimiento = True Then
-                EjecutaYac("INSERT INTO [Yacimientos] ( Yacimiento, Mina, Localidad, Municipio, Provincia, Region, Pais, Mineralogia, Notas, Coordenadas, Id ) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valores.ToArray())
+                Ejecuta("INSERT INTO [Yacimientos] ( Yacimiento, Mina, Localidad, Municipio, Provincia, Region, Pais, Mineralogia, Notas, Coordenadas, Id ) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valores.ToArray())
                 NuevoYacimiento = False
                 TextId.ReadOnly = True
                 CargaFotos()
             Else
-                EjecutaYac("UPDATE [Yacimientos] SET Yacimiento = ?, Mina = ?, Localidad = ?, Municipio = ?, Provincia = ?, Region = ?, Pais = ?, Mineralogia = ?, Notas = ?, Coordenadas = ? WHERE(([Yacimientos].[Id]) = ?)", Valores.ToArray())
+                Ejecuta("UPDATE [Yacimientos] SET Yacimiento = ?, Mina = ?, Localidad = ?, Municipio = ?, Provincia = ?, Region = ?, Pais = ?, Mineralogia = ?, Notas = ?, Coordenadas = ? WHERE(([Yacimientos].[Id]) = ?)", Valores.ToArray())
             End If
         Catch ex As Exception
             MessageBox.Show("Error al grabar el registro..." & ex.Message, "Yacimiento")
@@ -126,7 +126,7 @@ Public Class FrmYacimientoNuevo
         Dim Nombre As String = Path.GetFileName(Archivo)
         Try
             If Not File.Exists(RutaYAC & "\" & Nombre) Then File.Copy(Archivo, RutaYAC & "\" & Nombre)
-            EjecutaYac("INSERT INTO [Fotos de Yacimientos] ( IdYac, Foto, Notas ) VALUES (?, ?, ?)", TextId.Text, Nombre, "")
+            Ejecuta("INSERT INTO [Fotos de Yacimientos] ( IdYac, Foto, Notas ) VALUES (?, ?, ?)", TextId.Text, Nombre, "")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -135,7 +135,7 @@ Public Class FrmYacimientoNuevo
 
     Private Sub ButtonGuardarFoto_Click(sender As Object, e As EventArgs) Handles ButtonGuardarFoto.Click
         Try
-            EjecutaYac("UPDATE [Fotos de Yacimientos] SET Notas = ? WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)", RichTextBoxFotoNotas.Text, DataGridView1.CurrentRow.Cells("IdFoto").Value)
+            Ejecuta("UPDATE [Fotos de Yacimientos] SET Notas = ? WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)", RichTextBoxFotoNotas.Text, DataGridView1.CurrentRow.Cells("IdFoto").Value)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -147,7 +147,7 @@ Public Class FrmYacimientoNuevo
     ''' </summary>
     Private Sub ButtonEliminarFoto_Click(sender As Object, e As EventArgs) Handles ButtonEliminarFoto.Click
         Try
-            EjecutaYac("DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)", DataGridView1.CurrentRow.Cells("IdFoto").Value)
+            Ejecuta("DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)", DataGridView1.CurrentRow.Cells("IdFoto").Value)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

@@ -31,7 +31,7 @@ Public Class FrmYacimientos
 
     Private Sub MostrarYacimientos(ByVal SQL As String, ByVal ParamArray Valores() As Object)
         Try
-            DataGridView1.DataSource = ConsultaYac(SQL, Valores)
+            DataGridView1.DataSource = Consulta(SQL, Valores)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -55,8 +55,8 @@ Public Class FrmYacimientos
         Next
         Dim Id As Object = If(Fila Is Nothing, -1, Fila.Cells(0).Value)
         Try
-            DataGridViewFotos.DataSource = ConsultaYac("SELECT * FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdYac]) = ?) ORDER BY [Fotos de Yacimientos].IdFoto", Id)
-            DataGridViewPDF.DataSource = ConsultaYac("SELECT * FROM [Biblio] WHERE(([Biblio].[Idyac]) = ?) ORDER BY [Biblio].Id", Id)
+            DataGridViewFotos.DataSource = Consulta("SELECT * FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdYac]) = ?) ORDER BY [Fotos de Yacimientos].IdFoto", Id)
+            DataGridViewPDF.DataSource = Consulta("SELECT * FROM [Biblio] WHERE(([Biblio].[Idyac]) = ?) ORDER BY [Biblio].Id", Id)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -123,8 +123,8 @@ Public Class FrmYacimientos
         If respuesta = MsgBoxResult.No Then Exit Sub
         Dim Id As Object = DataGridView1.CurrentRow.Cells(0).Value
         Try
-            EjecutaYac("DELETE FROM [Yacimientos] WHERE(([Yacimientos].[Id]) = ?)", Id)
-            EjecutaYac("DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdYac]) = ?)", Id)
+            Ejecuta("DELETE FROM [Yacimientos] WHERE(([Yacimientos].[Id]) = ?)", Id)
+            Ejecuta("DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdYac]) = ?)", Id)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try

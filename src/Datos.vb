@@ -1,31 +1,31 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' Acceso a la base de datos de los formularios de yacimientos (FrmYacimientos, FrmYacimientoNuevo,
-''' FrmBuscarYacimiento y FrmGoogle). Cada orden abre su propia conexión a RutaBD y la cierra al acabar;
+''' Acceso a la base de datos de los formularios de yacimientos, de salidas y de la ficha de mineral.
+''' Cada orden abre su propia conexión a RutaBD y la cierra al acabar;
 ''' los ? de la sentencia toman los valores en el orden en que se pasan.
 ''' </summary>
-Module DatosYacimientos
+Module Datos
 
-    Function ConsultaYac(ByVal SQL As String, ByVal ParamArray Valores() As Object) As DataTable
+    Function Consulta(ByVal SQL As String, ByVal ParamArray Valores() As Object) As DataTable
         Dim Datos As New DataSet
         Using Conexion As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
-            Dim Adaptador As New OleDbDataAdapter(OrdenYac(SQL, Conexion, Valores))
+            Dim Adaptador As New OleDbDataAdapter(Orden(SQL, Conexion, Valores))
             Conexion.Open()
             Adaptador.Fill(Datos, "Tabla")
         End Using
         Return Datos.Tables("Tabla")
     End Function
 
-    Sub EjecutaYac(ByVal SQL As String, ByVal ParamArray Valores() As Object)
+    Sub Ejecuta(ByVal SQL As String, ByVal ParamArray Valores() As Object)
         Using Conexion As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
-            Dim Comando As OleDbCommand = OrdenYac(SQL, Conexion, Valores)
+            Dim Comando As OleDbCommand = Orden(SQL, Conexion, Valores)
             Conexion.Open()
             Comando.ExecuteNonQuery()
         End Using
     End Sub
 
-    Private Function OrdenYac(ByVal SQL As String, ByVal Conexion As OleDbConnection, ByVal Valores() As Object) As OleDbCommand
+    Private Function Orden(ByVal SQL As String, ByVal Conexion As OleDbConnection, ByVal Valores() As Object) As OleDbCommand
         Dim Comando As New OleDbCommand(SQL, Conexion)
         For Each Valor As Object In Valores
             Comando.Parameters.AddWithValue("?", Valor)
