@@ -229,6 +229,9 @@ Partial Public Class FrmMinerales
             Else
                 ReDim MatrizFotos(0, 2)
                 myConnection.Close()
+                ' With no media there is nothing to filter, so the filter buttons go too.
+                Filtrafotos.Visible = False
+                Filtravideos.Visible = False
                 ' Index 0 is passed even with no rows. PonFotoMin then takes its empty branch
                 ' because UBound is 0.
                 PonFotoMin(0)
