@@ -103,13 +103,6 @@ Namespace Global.Microsoft.Reporting.WinForms
             Controls.Add(Cabecera)
         End Sub
 
-        ''' <summary>The rows on show, read off the report's data source at the last refresh.</summary>
-        Public ReadOnly Property ShownRows As DataGridView
-            Get
-                Return Filas
-            End Get
-        End Property
-
         Public Sub Reset()
             LocalReport = New LocalReport
             Cabecera.Text = ""
