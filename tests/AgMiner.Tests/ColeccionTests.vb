@@ -48,19 +48,9 @@ Public Class ColeccionTests
         Return Formularios.FrmMinerales
     End Function
 
-    ' A control the form keeps Private, by its name.
-    Private Shared Function Privado(f As Form, nombre As String) As Object
-        Return f.Controls.Find(nombre, True).Single()
-    End Function
-
     ' Raises a control's event as the user would (OnClick, OnMouseMove...).
     Private Shared Sub Evento(c As Object, metodo As String, e As EventArgs)
         c.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
-    ' Ticks or unticks a check box as a click does (setting Checked raises no CheckStateChanged on Mono).
-    Private Shared Sub Marcar(casilla As Control)
-        Evento(casilla, "OnClick", EventArgs.Empty)
     End Sub
 
     Private Shared Sub IrA(f As FrmMinerales, fila As Integer)
@@ -71,7 +61,7 @@ Public Class ColeccionTests
     ' Opens the search window from the collection's search button and works in it.
     Private Shared Sub Buscar(f As FrmMinerales, accion As Action(Of FrmBuscarMineral))
         AlAbrir("FrmBuscarMineral", Sub(b) accion(DirectCast(b, FrmBuscarMineral)))
-        Privado(f, "btnFindObject").PerformClick()
+        Ctl(Of Button)(f, "btnFindObject").PerformClick()
     End Sub
 
     <Fact>
@@ -99,7 +89,7 @@ Public Class ColeccionTests
                    Assert.Equal("", f.TextVariedad.Text)
                    Assert.True(f.PBLocNo.Visible)
                    Assert.True(f.CheckBoxProtegido.Checked)
-                   Assert.False(Privado(f, "btnDeleteObject").Enabled)
+                   Assert.False(Ctl(Of Control)(f, "btnDeleteObject").Enabled)
                    Assert.Equal("Registro nº" & vbCrLf & "4 / 4", f.TextRegistro.Text)
                End Sub)
         Assert.Empty(Mensajes)
@@ -147,7 +137,8 @@ Public Class ColeccionTests
     Public Sub FotosYVideosDelEjemplar()
         Ui.Run(Sub()
                    Dim f = Abrir()
-                   Assert.Equal("1 / 3", Privado(f, "LabelFoto").Text)
+                   Dim cuenta = Ctl(Of Label)(f, "LabelFoto")
+                   Assert.Equal("1 / 3", cuenta.Text)
                    Assert.Equal("Cara A", f.RichTextBoxFotoNotas.Text)
                    Assert.Equal(30, f.PictureBoxFoto.Image.Width)
                    f.Buttonmas.PerformClick()
@@ -156,34 +147,34 @@ Public Class ColeccionTests
                    Assert.Equal(RutaFOTOS & "\cuarzo.mp4", f.wmpPLAYER.URL)
                    Assert.True(f.wmpPLAYER.Ctlcontrols.Playing)
                    f.Buttonmasmas.PerformClick()
-                   Assert.Equal("3 / 3", Privado(f, "LabelFoto").Text)
+                   Assert.Equal("3 / 3", cuenta.Text)
                    Assert.False(f.wmpPLAYER.Ctlcontrols.Playing)
                    Assert.Equal(40, f.PictureBoxFoto.Image.Height)
                    f.Buttonmenos.PerformClick()
-                   Assert.Equal("2 / 3", Privado(f, "LabelFoto").Text)
+                   Assert.Equal("2 / 3", cuenta.Text)
                    f.Buttonmenosmenos.PerformClick()
-                   Assert.Equal("1 / 3", Privado(f, "LabelFoto").Text)
-                   Marcar(f.Filtrafotos)
+                   Assert.Equal("1 / 3", cuenta.Text)
+                   Clic(f.Filtrafotos)
                    Assert.True(f.Filtrafotos.Checked)
                    f.Buttonmasmas.PerformClick()
-                   Assert.Equal("2 / 2", Privado(f, "LabelFoto").Text)
+                   Assert.Equal("2 / 2", cuenta.Text)
                    Assert.Equal("cuarzo2.png", f.TextFotojpg.Text)
-                   Marcar(f.Filtravideos)
+                   Clic(f.Filtravideos)
                    Assert.False(f.Filtrafotos.Checked)
-                   Assert.Equal("1 / 1", Privado(f, "LabelFoto").Text)
+                   Assert.Equal("1 / 1", cuenta.Text)
                    Assert.Equal("cuarzo.mp4", f.TextFotojpg.Text)
-                   Privado(f, "Buttonzoommas").PerformClick()
+                   Ctl(Of Button)(f, "Buttonzoommas").PerformClick()
                    Assert.False(f.DataGridView1.Visible)
-                   Privado(f, "Buttonzoommenos").PerformClick()
+                   Ctl(Of Button)(f, "Buttonzoommenos").PerformClick()
                    Assert.True(f.DataGridView1.Visible)
                    IrA(f, 2)
-                   Assert.Equal("0 / 0", Privado(f, "LabelFoto").Text)
+                   Assert.Equal("0 / 0", cuenta.Text)
                    Assert.Equal(4, f.PictureBoxFoto.Image.Width)
                    Assert.False(f.wmpPLAYER.Visible)
                    Assert.False(f.Filtrafotos.Visible Or f.Filtravideos.Visible)
                    IrA(f, 1)
                    f.Buttonmas.PerformClick()
-                   Assert.Equal("2 / 2", Privado(f, "LabelFoto").Text)
+                   Assert.Equal("2 / 2", cuenta.Text)
                End Sub)
         Assert.Empty(Mensajes)
     End Sub
@@ -221,29 +212,29 @@ Public Class ColeccionTests
                    Buscar(f, Sub(b)
                                  Dim cuenta = Function() b.Controls.Find("lblTotalObjects", True).Single().Text
                                  Assert.Equal("4", cuenta())
-                                 Marcar(b.CheckBoxN)
+                                 Clic(b.CheckBoxN)
                                  b.TextNum.Text = "12"
                                  Assert.Equal("1", cuenta())
-                                 Marcar(b.CheckBoxN)
-                                 Marcar(b.CheckBoxMineral)
+                                 Clic(b.CheckBoxN)
+                                 Clic(b.CheckBoxMineral)
                                  b.TextMineral.Text = "ita"
                                  Assert.Equal("2", cuenta())
-                                 Marcar(b.CheckBloqueados)
+                                 Clic(b.CheckBloqueados)
                                  Assert.Equal("1", cuenta())
-                                 Marcar(b.CheckBloqueados)
-                                 Marcar(b.CheckBoxMineral)
-                                 Marcar(b.CheckBoxVariedad)
+                                 Clic(b.CheckBloqueados)
+                                 Clic(b.CheckBoxMineral)
+                                 Clic(b.CheckBoxVariedad)
                                  b.TextVariedad.Text = "amat"
                                  Assert.Equal("1", cuenta())
-                                 Marcar(b.CheckBoxVariedad)
-                                 Marcar(b.CheckBoxYacimiento)
+                                 Clic(b.CheckBoxVariedad)
+                                 Clic(b.CheckBoxYacimiento)
                                  b.TextBoxYac.Text = "farges"
                                  Assert.Equal("1", cuenta())
-                                 Marcar(b.CheckBoxYacimiento)
-                                 Marcar(b.CheckBoxPais)
+                                 Clic(b.CheckBoxYacimiento)
+                                 Clic(b.CheckBoxPais)
                                  b.ComboBoxPais.Text = "España"
                                  Assert.Equal("3", cuenta())
-                                 Marcar(b.CheckBoxFecha)
+                                 Clic(b.CheckBoxFecha)
                                  b.TextFechainf.Text = "01/01/2018"
                                  b.TextFechasup.Text = "31/12/2019"
                                  b.Button1.PerformClick()
@@ -264,7 +255,7 @@ Public Class ColeccionTests
                    Thread.CurrentThread.CurrentCulture = New CultureInfo("es-ES")
                    Dim f = Abrir()
                    Buscar(f, Sub(b)
-                                 Marcar(b.CheckBoxFecha)
+                                 Clic(b.CheckBoxFecha)
                                  b.TextFechainf.Text = "01/01/2019"
                                  b.Button1.PerformClick()
                              End Sub)
@@ -285,23 +276,23 @@ Public Class ColeccionTests
                    Dim f = Abrir()
                    f.Buttonmas.PerformClick()
                    Buscar(f, Sub(b)
-                                 Marcar(b.CheckBoxMineral)
+                                 Clic(b.CheckBoxMineral)
                                  b.TextMineral.Text = "oro"
                                  b.Button1.PerformClick()
                              End Sub)
                    Assert.Equal(0, f.DataGridView1.Rows.Count)
-                   Assert.All({"btnModifyObject", "btnDeleteObject"}, Sub(n) Assert.False(Privado(f, n).Enabled))
+                   Assert.All({"btnModifyObject", "btnDeleteObject"}, Sub(n) Assert.False(Ctl(Of Control)(f, n).Enabled))
                    Assert.All({f.Primero, f.UnoAtras, f.UnoAde, f.Ultimo}, Sub(b) Assert.False(b.Enabled))
                    Assert.False(f.wmpPLAYER.Ctlcontrols.Playing)
                    f.Buttonmas.PerformClick()
-                   Assert.Equal("0 / 0", Privado(f, "LabelFoto").Text)
+                   Assert.Equal("0 / 0", Ctl(Of Control)(f, "LabelFoto").Text)
                    Assert.Equal("", f.TextFotojpg.Text)
                    Buscar(f, Sub(b)
                                  b.TextMineral.Text = "galena"
                                  b.Button1.PerformClick()
                              End Sub)
                    Assert.True(f.UnoAde.Enabled)
-                   Assert.True(Privado(f, "btnDeleteObject").Enabled)
+                   Assert.True(Ctl(Of Control)(f, "btnDeleteObject").Enabled)
                End Sub)
         Assert.Empty(Mensajes)
     End Sub
@@ -323,7 +314,7 @@ Public Class ColeccionTests
         Ui.Run(Sub()
                    Dim f = Abrir()
                    Respuesta = DialogResult.Yes
-                   Privado(f, "btnDeleteObject").PerformClick()
+                   Ctl(Of Button)(f, "btnDeleteObject").PerformClick()
                    Assert.Equal(3, f.DataGridView1.Rows.Count)
                    Assert.Equal(0, Consulta("SELECT * FROM [Coleccion de minerales] WHERE IdMin = 112").Rows.Count)
                    Assert.Equal(0, Consulta("SELECT * FROM [Fotos de minerales] WHERE Idminer = 112").Rows.Count)
@@ -336,9 +327,9 @@ Public Class ColeccionTests
     Public Sub UnRegistroProtegidoNoSeElimina()
         Ui.Run(Sub()
                    Dim f = Abrir()
-                   Privado(f, "btnBloquearegistros").PerformClick()
+                   Ctl(Of Button)(f, "btnBloquearegistros").PerformClick()
                    Mensajes.Clear()
-                   Privado(f, "btnDeleteObject").PerformClick()
+                   Ctl(Of Button)(f, "btnDeleteObject").PerformClick()
                    Assert.Equal(4, Consulta("SELECT * FROM [Coleccion de minerales]").Rows.Count)
                End Sub)
         Assert.Equal({"¡El registro se encuentra bloqueado!. ¡No se puede eliminar!"}, Mensajes)
@@ -348,7 +339,7 @@ Public Class ColeccionTests
     Public Sub ProtegerTodosDiceCuantos()
         Ui.Run(Sub()
                    Dim f = Abrir()
-                   Privado(f, "btnBloquearegistros").PerformClick()
+                   Ctl(Of Button)(f, "btnBloquearegistros").PerformClick()
                    Assert.True(f.CheckBoxProtegido.Checked)
                    Assert.Equal(4, Consulta("SELECT * FROM [Coleccion de minerales] WHERE Bloqueado = -1").Rows.Count)
                End Sub)

@@ -21,17 +21,7 @@ Public Class EtiquetasTests
                                    accion(f)
                                    f.Close()
                                End Sub)
-        Control(Of Button)(Formularios.FrmMinerales, "Button1").PerformClick()
-    End Sub
-
-    ' A control the form keeps Private, found by its name.
-    Private Shared Function Control(Of T As Control)(f As Form, nombre As String) As T
-        Return f.Controls.Find(nombre, True).Single()
-    End Function
-
-    ' What a user's click does on a check box (it has no PerformClick).
-    Private Shared Sub Clic(c As CheckBox)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Ctl(Of Button)(Formularios.FrmMinerales, "Button1").PerformClick()
     End Sub
 
     ' What the viewer was handed: the report, its parameter values, then one line per row.
@@ -50,7 +40,7 @@ Public Class EtiquetasTests
         Run(Sub()
                 Ajustes.CfgImprimeFecha = False
                 Imprimir(Sub(f)
-                             Dim total = Control(Of Label)(f, "lblTotalObjects")
+                             Dim total = Ctl(Of Label)(f, "lblTotalObjects")
                              Assert.Equal({"-1 3", "-1 1", "0 2"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value))
                              Assert.Equal("2", total.Text)
                              Assert.EndsWith("|False", Visor(f.ReportViewer1)(1))
