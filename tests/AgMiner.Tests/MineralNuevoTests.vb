@@ -139,7 +139,6 @@ Public Class MineralNuevoTests
     <Fact>
     Public Sub CopiarLaFichaYPegarlaEnOtroRegistro()
         Ui.Run(Sub()
-                   FrmMineralNuevo.DatoMineral = Nothing
                    Dim f = Abrir()
                    Nuevo(f, Sub(n)
                                 Assert.False(n.ButtonPegar.Visible)
