@@ -235,6 +235,9 @@ Public Class FrmImprimir
             End If
 
             Dim DS As New DataSet
+            ' Imprimir is read into a Yes/No column: the check box cell draws a tick only for True,
+            ' not for the -1 the expression gives.
+            DS.Tables.Add("Table").Columns.Add("Imprimir", GetType(Boolean))
 
 
             Conexion.Open()

@@ -41,7 +41,7 @@ Public Class EtiquetasTests
                 Ajustes.CfgImprimeFecha = False
                 Imprimir(Sub(f)
                              Dim total = Ctl(Of Label)(f, "lblTotalObjects")
-                             Assert.Equal({"-1 3", "-1 1", "0 2"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value))
+                             Assert.Equal({"True 3", "True 1", "False 2"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value))
                              Assert.Equal("2", total.Text)
                              Assert.EndsWith("|False", Visor(f.ReportViewer1)(1))
                              f.CheckFecha.Checked = True
