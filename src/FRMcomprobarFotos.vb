@@ -71,8 +71,7 @@ Public Class FrmComprobarFotos
         Dim SQL2 As String
         Tabla = "[Fotos de minerales]"
         ' The LEFT JOIN with IdMin Is Null keeps only photo records whose Idminer matches no
-        ' mineral. A record that also lacks its file was already added above, so it appears twice
-        ' and cont2 counts it twice.
+        ' mineral.
         SQL2 = "SELECT [Fotos de minerales].IdFoto, [Fotos de minerales].Foto, [Fotos de minerales].Idminer FROM [Fotos de minerales] LEFT JOIN [Coleccion de minerales] ON [Fotos de minerales].[Idminer] = [Coleccion de minerales].[IdMin] WHERE ((([Coleccion de minerales].IdMin) Is Null))"
 
         Try
@@ -90,8 +89,11 @@ Public Class FrmComprobarFotos
         ' With no orphans the loop is skipped and cont2 keeps the count from the file check.
         If Ds.Tables(0).Rows.Count > 0 Then
             For Each R As DataRow In Ds.Tables(0).Rows
-                DataGridView1.Rows.Add(Ds.Tables(0).Rows(cont)("IdFoto"), Ds.Tables(0).Rows(cont)("Foto"))
-                cont2 += 1
+                ' A record whose file is missing is listed above already.
+                If System.IO.File.Exists(Principal.RutaFOTOS & "\" & Ds.Tables(0).Rows(cont)("Foto")) Then
+                    DataGridView1.Rows.Add(Ds.Tables(0).Rows(cont)("IdFoto"), Ds.Tables(0).Rows(cont)("Foto"))
+                    cont2 += 1
+                End If
                 cont += 1
             Next
         End If
@@ -220,8 +222,11 @@ Public Class FrmComprobarFotos
         cont = 0
         If Ds.Tables(0).Rows.Count > 0 Then
             For Each R As DataRow In Ds.Tables(0).Rows
-                DataGridView2.Rows.Add(Ds.Tables(0).Rows(cont)("IdFoto"), Ds.Tables(0).Rows(cont)("Foto"))
-                cont2 += 1
+                ' A record whose file is missing is listed above already.
+                If System.IO.File.Exists(Principal.RutaYAC & "\" & Ds.Tables(0).Rows(cont)("Foto")) Then
+                    DataGridView2.Rows.Add(Ds.Tables(0).Rows(cont)("IdFoto"), Ds.Tables(0).Rows(cont)("Foto"))
+                    cont2 += 1
+                End If
                 cont += 1
             Next
         End If
@@ -340,8 +345,11 @@ Public Class FrmComprobarFotos
         cont = 0
         If Ds.Tables(0).Rows.Count > 0 Then
             For Each R As DataRow In Ds.Tables(0).Rows
-                DataGridView3.Rows.Add(Ds.Tables(0).Rows(cont)("IdFoto"), Ds.Tables(0).Rows(cont)("Foto"))
-                cont2 += 1
+                ' A record whose file is missing is listed above already.
+                If System.IO.File.Exists(Principal.RutaSAL & "\" & Ds.Tables(0).Rows(cont)("Foto")) Then
+                    DataGridView3.Rows.Add(Ds.Tables(0).Rows(cont)("IdFoto"), Ds.Tables(0).Rows(cont)("Foto"))
+                    cont2 += 1
+                End If
                 cont += 1
             Next
         End If

@@ -116,17 +116,18 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
-    Public Sub ChequeoDeFotos_halla_la_foto_de_una_salida_que_ya_no_existe_y_Button6_la_borra()
+    Public Sub ChequeoDeFotos_halla_una_vez_las_fotos_de_una_salida_que_ya_no_existe_y_Button6_las_borra()
         Run(Sub()
                 Sql("INSERT INTO Salidas (IdSal) VALUES (5)")
-                Sql("INSERT INTO [Fotos de salidas] (IdFoto, IdSal, Foto) VALUES (1, 5, 's.jpg'), (2, 9, 'h.jpg')")
+                Sql("INSERT INTO [Fotos de salidas] (IdFoto, IdSal, Foto) VALUES (1, 5, 's.jpg'), (2, 9, 'h.jpg'), (3, 9, 'sin archivo.jpg')")
                 Foto("SAL", "s.jpg")
                 Foto("SAL", "h.jpg")
                 Arrancar().ChequeoDeFotosToolStripMenuItem.PerformClick()
                 Dim frm = Formularios.FrmComprobarFotos
                 frm.ButtonCalcular.PerformClick()
 
-                Assert.Equal({"2 h.jpg"}, frm.DataGridView3.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value))
+                Assert.Equal({"3 sin archivo.jpg", "2 h.jpg"}, frm.DataGridView3.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value))
+                Assert.Equal("2 registros", Texto(frm, "lbl5"))
                 Assert.Empty(frm.ListBox6.Items)
                 Respuesta = DialogResult.Yes
                 frm.Button6.PerformClick()
