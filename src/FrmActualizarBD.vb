@@ -575,7 +575,7 @@ Public Class FrmActualizarBD
         Dim longitudRegistro As Long
         Dim longitudRegistro2 As Long = 0
 
-        Dim Mineral As String, Variedad As String, Min_asociado As String, Yacimiento As String, Pais As String, Fecha As String, Precio As Long, Dimensiones As String, Cristal As String, Peso As Integer, Info As String, ValorT As Integer, FechaT As String, Tasador As String, Notas As String, Bloqueado As Boolean
+        Dim Mineral As String, Variedad As String, Min_asociado As String, Yacimiento As String, Pais As String, Fecha As String, Precio As Long, Dimensiones As String, Cristal As String, Peso As Integer, Info As String, ValorT As Integer, FechaT As String, Tasador As String, Notas As String, Bloqueado As Boolean, LocTipo As Boolean
 
         For Each row As DataGridViewRow In DataGridView1.Rows
 
@@ -614,8 +614,7 @@ Public Class FrmActualizarBD
                 Exit Sub
             Else
                 ' Cells map to table columns by position, not by header: cell 0 is IdMin, up to
-                ' cell 16 for Tasador. The sheet therefore needs at least 17 columns in this
-                ' order.
+                ' cell 17 for LocTipo, in the order of the table.
                 longitudRegistro = CType(row.Cells(0).Value, Long)
             End If
 
@@ -687,15 +686,15 @@ Public Class FrmActualizarBD
             ' below, it gives True or False, which Access SQL takes as literals.
             Bloqueado = CType(row.Cells(11).Value, Boolean)
 
-            If String.IsNullOrEmpty(row.Cells(12).FormattedValue.ToString()) Then
+            If String.IsNullOrEmpty(row.Cells(13).FormattedValue.ToString()) Then
                 Info = ""
             Else
-                Info = CType(row.Cells(12).Value, String)
+                Info = CType(row.Cells(13).Value, String)
             End If
-            If String.IsNullOrEmpty(row.Cells(13).FormattedValue.ToString()) Then
+            If String.IsNullOrEmpty(row.Cells(12).FormattedValue.ToString()) Then
                 Notas = ""
             Else
-                Notas = CType(row.Cells(13).Value, String)
+                Notas = CType(row.Cells(12).Value, String)
             End If
 
             If String.IsNullOrEmpty(row.Cells(14).FormattedValue.ToString()) Then
@@ -716,6 +715,9 @@ Public Class FrmActualizarBD
             Else
                 Tasador = CType(row.Cells(16).Value, String)
             End If
+
+            ' Like Bloqueado, with no empty check.
+            LocTipo = CType(row.Cells(17).Value, Boolean)
 
             ' An Id of zero or below stops the import like an empty one, but without reloading the
             ' table or updating the counter.
@@ -846,10 +848,10 @@ Public Class FrmActualizarBD
                     parametros.Add(Tasador)
                 End If
 
-                ' Bloqueado is always written and closes both lists, which is why it has no
-                ' trailing comma.
-                sql0 = sql0 & "Bloqueado"
-                sql2 = sql2 & Bloqueado
+                ' Bloqueado and LocTipo are always written and close both lists, which is why
+                ' they have no trailing comma.
+                sql0 = sql0 & "Bloqueado, LocTipo"
+                sql2 = sql2 & Bloqueado & ", " & LocTipo
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 

@@ -187,6 +187,18 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub Importar_minerales_lleva_cada_celda_a_su_columna()
+        Run(Sub()
+                Dim frm = Importar("Minerales.xlsx", False)
+                Respuesta = DialogResult.Yes
+                frm.Button3.PerformClick()
+
+                Assert.Equal("1 / 1", Texto(frm, "lblTotalObjects2"))
+                Assert.Equal({"Pirita", "nota", "info", True}, Consulta("SELECT Mineral, Notas, Info, LocTipo FROM [Coleccion de minerales] WHERE IdMin = 3").Rows(0).ItemArray)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Importar_rechaza_una_hoja_con_otro_numero_de_columnas()
         Run(Sub()
                 Dim frm = Importar("Salidas.xlsx", False)
