@@ -130,6 +130,8 @@ Public Class FrmGlosario
 
     Private Sub BtnModifyObject_Click(sender As Object, e As EventArgs) Handles btnModifyObject.Click
         FrmGlosarioModifica.ShowDialog()
+        ' Cerrado, el diálogo modal solo se oculta; descartado, su Load carga otra vez la fila actual.
+        FrmGlosarioModifica.Dispose()
     End Sub
 
     Private Sub BtnDeleteObject_Click(sender As Object, e As EventArgs) Handles btnDeleteObject.Click
