@@ -122,7 +122,7 @@ Public Class FrmYacimientoNuevo
     ''' Copia el fichero a la carpeta YAC, salvo que ya haya allí uno con ese nombre, y lo añade a las
     ''' fotos del yacimiento.
     ''' </summary>
-    Public Sub AgregarFoto(ByVal Archivo As String)
+    Private Sub AgregarFoto(ByVal Archivo As String)
         Dim Nombre As String = Path.GetFileName(Archivo)
         Try
             If Not File.Exists(RutaYAC & "\" & Nombre) Then File.Copy(Archivo, RutaYAC & "\" & Nombre)

@@ -150,7 +150,7 @@ Public Class FrmYacimientos
     ''' orden de la tabla, sin fila de títulos: así es la hoja que "Importar datos de Archivos Excel" lee
     ''' para Yacimientos, que toma la primera fila como datos (HDR=NO).
     ''' </summary>
-    Public Sub ExportarYacimientos(ByVal Ruta As String)
+    Private Sub ExportarYacimientos(ByVal Ruta As String)
         Try
             MiniExcel.SaveAs(Ruta, DataGridView1.DataSource, printHeader:=False, sheetName:="Yacimientos", overwriteFile:=True)
         Catch ex As Exception

@@ -3,14 +3,6 @@ Imports System.Drawing.Imaging
 ''' <summary>The main window's Herramientas menu: backup, compaction, photo check and Excel import.</summary>
 Public Class HerramientasTests
 
-    ''' <summary>Answers the next file dialog with ruta, typed in its file name box, and Open.</summary>
-    Private Shared Sub ElegirArchivo(ruta As String)
-        AlAbrir("", Sub(f)
-                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
-                        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
-                    End Sub)
-    End Sub
-
     Private Shared Function Datos(nombre As String) As String
         Dim dir = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
         Do Until File.Exists(Path.Combine(dir.FullName, "tests", "AgMiner.Tests", "Datos", nombre))

@@ -96,6 +96,14 @@ Friend Module Ui
         Return DirectCast(formulario.Controls.Find(nombre, True).Single(), T)
     End Function
 
+    ''' <summary>Answers the next file dialog with ruta, typed in its file name box, and Open or Save.</summary>
+    Public Sub ElegirArchivo(ruta As String)
+        AlAbrir("", Sub(f)
+                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
+                        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                    End Sub)
+    End Sub
+
     ''' <summary>Raises a control's Click as a user's click does (for controls without PerformClick).</summary>
     Public Sub Clic(control As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})

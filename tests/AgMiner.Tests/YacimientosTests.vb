@@ -1,5 +1,4 @@
 Imports System.Drawing.Imaging
-Imports System.Reflection
 
 ''' <summary>
 ''' Módulos → Yacimientos (FrmYacimientos, FrmYacimientoNuevo, FrmBuscarYacimiento) and Módulos →
@@ -26,11 +25,6 @@ Public Class YacimientosTests
 
     Private Shared Sub Seleccionar(rejilla As DataGridView, id As Integer)
         rejilla.CurrentCell = rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = id).Cells(0)
-    End Sub
-
-    ' What a user's click does on a control that has no PerformClick (a label, a text box).
-    Private Shared Sub Clic(control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
     <Fact>
@@ -67,7 +61,8 @@ Public Class YacimientosTests
                                                   n.TextYacimiento.Text = "Mina Nueva"
                                                   n.TextPais.Text = "Portugal"
                                                   n.ButtonOK.PerformClick()
-                                                  n.AgregarFoto(origen)
+                                                  ElegirArchivo(origen)
+                                                  n.ButtonAgregarFoto.PerformClick()
                                                   n.RichTextBoxFotoNotas.Text = "Frente"
                                                   n.ButtonGuardarFoto.PerformClick()
                                                   n.ButtonCancel.PerformClick()
@@ -160,7 +155,8 @@ Public Class YacimientosTests
                 Dim principal = Preparar()
                 principal.YacimientosToolStripMenuItem.PerformClick()
                 Dim libro = Path.Combine(Carpeta, "Yacimientos.xlsx")
-                Formularios.FrmYacimientos.ExportarYacimientos(libro)
+                ElegirArchivo(libro)
+                Formularios.FrmYacimientos.BtnExportar.PerformClick()
                 Dim todos = "SELECT Id, Yacimiento, Mina, Localidad, Municipio, Provincia, Region, Pais, Mineralogia, ifnull(Notas, ''), Coordenadas FROM Yacimientos ORDER BY Id"
                 Dim esperado = Consulta(todos)
                 NuevaBD()
@@ -168,8 +164,8 @@ Public Class YacimientosTests
                 principal.ImportarDatosDeVersiónAnteriorToolStripMenuItem.PerformClick()
                 Dim a = Formularios.FrmActualizarBD
                 a.RadioButton2.PerformClick()
-                a.OpenFileDialog1.FileName = libro
-                GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(a.OpenFileDialog1, {New ComponentModel.CancelEventArgs()})
+                ElegirArchivo(libro)
+                a.Button4.PerformClick()
                 Respuesta = DialogResult.Yes
                 a.Button3.PerformClick()
                 Assert.Equal("¿Desea importar estos registros?", Assert.Single(Mensajes))
