@@ -34,7 +34,8 @@ Public Class BiblioTests
                                                  Dim nuevo = DirectCast(f, FrmBiblioNuevo)
                                                  nuevo.Button2.PerformClick()
                                                  Assert.Equal("3", nuevo.TextId.Text)
-                                                 nuevo.TextBoxPdf.Text = "union.pdf"
+                                                 ElegirArchivo("union.pdf")
+                                                 nuevo.Button4.PerformClick()
                                                  nuevo.TextYacimiento.Text = "unión"
                                                  Clic(nuevo.DataGridView1)
                                                  Assert.Equal("7", nuevo.TextIdYac.Text)
@@ -48,7 +49,7 @@ Public Class BiblioTests
                                              End Sub)
                    Ctl(Of Button)(biblio, "BtnAddObject").PerformClick()
                End Sub)
-        Assert.Equal(7L, Consulta("SELECT Idyac FROM Biblio WHERE Id = 3").Rows(0)(0))
+        Assert.Equal({7, "union.pdf"}, Consulta("SELECT Idyac, Pdf FROM Biblio WHERE Id = 3").Rows(0).ItemArray)
     End Sub
 
     <Fact>
