@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports System.IO
 Public Class FrmSalidaNueva
 
@@ -34,8 +33,6 @@ Public Class FrmSalidaNueva
             CargaFotos()
         End If
     End Sub
-
-
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
         Dim SentenciaSQL As String

@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports System.IO
 Public Class FrmSalidas
 
@@ -7,33 +6,17 @@ Public Class FrmSalidas
     ''' [Notas 2]); the grid shows the first three, the card the rest of the current row.
     ''' </summary>
     Public Sub ConectaMDB()
-        Dim XTabla As String = "[Salidas]"
-        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
-        Dim ACCds As New DataSet(XTabla)
-
-        'Sentencia de ordenación de la consulta.
-        Dim SentenciaSQL As String
-        If OrdenDES = True Then
-            SentenciaSQL = "Select * from " & XTabla & " ORDER BY [Salidas].IdSal DESC"
-        Else
-            SentenciaSQL = "Select * from " & XTabla & " ORDER BY [Salidas].IdSal ASC"
-        End If
-
-        Dim ACCbdcon As New OleDbConnection(CadenaConOLE)
+        Dim Tabla As DataTable
         Try
-            ACCbdcon.Open()
-            Dim ConsultaBD As OleDbDataAdapter = New OleDbDataAdapter(SentenciaSQL, ACCbdcon)
-            ConsultaBD.Fill(ACCds, XTabla)
+            Tabla = Consulta("Select * from [Salidas] ORDER BY [Salidas].IdSal " & If(OrdenDES, "DESC", "ASC"))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
             Exit Sub
-        Finally
-            ACCbdcon.Close()
         End Try
 
-        lblTotalObjects.Text = ACCds.Tables(XTabla).Rows.Count
+        lblTotalObjects.Text = Tabla.Rows.Count
         ' With no rows the grid is unbound, and Edit and Delete, which read CurrentRow, are disabled.
-        If ACCds.Tables(XTabla).Rows.Count = 0 Then
+        If Tabla.Rows.Count = 0 Then
             DataGridView1.DataSource = Nothing
             For Each caja As Control In {TextNumero, TextFecha, TextSalida, TextCompañeros, TextMinerales, TextNotas1, TextNotas2}
                 caja.Text = ""
@@ -47,8 +30,7 @@ Public Class FrmSalidas
         BtnDeleteObject.Enabled = True
 
         With DataGridView1
-            .DataSource = ACCds
-            .DataMember = XTabla
+            .DataSource = Tabla
             .Columns(0).Width = 45
             .Columns(1).Width = 80
             .Columns(1).DefaultCellStyle.Format = "d"
@@ -74,24 +56,12 @@ Public Class FrmSalidas
     ''' Lists the photos and videos of the trip (files in RutaSAL); the grid shows the file name.
     ''' </summary>
     Private Sub CargaFotos(ByVal IdSal As Long)
-        Dim XTabla As String = "[Fotos de salidas]"
-        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
-        Dim ACCds As New DataSet(XTabla)
-        Dim ACCbdcon As New OleDbConnection(CadenaConOLE)
         Try
-            ACCbdcon.Open()
-            Dim ConsultaBD As New OleDbDataAdapter("SELECT * FROM [Fotos de salidas] WHERE [Fotos de salidas].IdSal = ? ORDER BY [Fotos de salidas].IdFoto", ACCbdcon)
-            ConsultaBD.SelectCommand.Parameters.AddWithValue("@IdSal", IdSal)
-            ConsultaBD.Fill(ACCds, XTabla)
+            DataGridViewFotos.DataSource = Consulta("SELECT * FROM [Fotos de salidas] WHERE [Fotos de salidas].IdSal = ? ORDER BY [Fotos de salidas].IdFoto", IdSal)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
             Exit Sub
-        Finally
-            ACCbdcon.Close()
         End Try
-
-        DataGridViewFotos.DataSource = ACCds
-        DataGridViewFotos.DataMember = XTabla
         For Each columna As DataGridViewColumn In DataGridViewFotos.Columns
             columna.Visible = (columna.Name = "Foto")
         Next
@@ -141,7 +111,6 @@ Public Class FrmSalidas
     ''' Deletes the current trip and its photo rows; the files stay in RutaSAL.
     ''' </summary>
     Private Sub BtnDeleteObject_Click(sender As Object, e As EventArgs) Handles BtnDeleteObject.Click
-        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim Respuesta = MsgBoxResult.No
         Select Case My.Settings.Lenguaje
             Case 1
@@ -151,18 +120,12 @@ Public Class FrmSalidas
         End Select
         If Respuesta = MsgBoxResult.No Then Exit Sub
 
-        Dim AccesoBD As New OleDbConnection(CadenaConOLE)
+        Dim IdSal As Object = DataGridView1.CurrentRow.Cells(0).Value
         Try
-            AccesoBD.Open()
-            For Each SentenciaSQL As String In {"DELETE FROM [Salidas] WHERE [Salidas].IdSal = ?", "DELETE FROM [Fotos de salidas] WHERE [Fotos de salidas].IdSal = ?"}
-                Dim Orden As New OleDbCommand(SentenciaSQL, AccesoBD)
-                Orden.Parameters.AddWithValue("@IdSal", DataGridView1.CurrentRow.Cells(0).Value)
-                Orden.ExecuteNonQuery()
-            Next
+            Ejecuta("DELETE FROM [Salidas] WHERE [Salidas].IdSal = ?", IdSal)
+            Ejecuta("DELETE FROM [Fotos de salidas] WHERE [Fotos de salidas].IdSal = ?", IdSal)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
-        Finally
-            AccesoBD.Close()
         End Try
         ConectaMDB()
     End Sub
