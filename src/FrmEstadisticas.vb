@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Public Class FrmEstadisticas
 
     ''' <summary>
@@ -8,19 +7,12 @@ Public Class FrmEstadisticas
     ''' los IdMin de cada valor para el doble clic.
     ''' </summary>
     Private Sub Calcular()
-        Dim NombreTabla As String = "[Coleccion de minerales]"
-        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
-        Dim Conexion As New OleDbConnection(Cadena)
-        Dim Ds As New DataSet(NombreTabla)
+        Dim Tabla As DataTable
         Try
-            Conexion.Open()
-            Dim Ada As New OleDbDataAdapter("Select * from " & NombreTabla, Conexion)
-            Ada.Fill(Ds, NombreTabla)
+            Tabla = Consulta("Select * from [Coleccion de minerales]")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Exit Sub
-        Finally
-            Conexion.Close()
         End Try
 
         Dim Serie As New DataTable("Serie")
@@ -30,7 +22,7 @@ Public Class FrmEstadisticas
         Serie.PrimaryKey = {Serie.Columns("X")}
 
         ' Columnas de Select *: 0 IdMin, 5 Pais, 6 Fecha, 7 Precio.
-        For Each Fila As DataRow In Ds.Tables(NombreTabla).Rows
+        For Each Fila As DataRow In Tabla.Rows
             If CheckBox1.Checked Then
                 If IsDBNull(Fila(6)) Then Continue For
                 If CDate(Fila(6)).Date < DateTimePicker1.Value.Date Or CDate(Fila(6)).Date > DateTimePicker2.Value.Date Then Continue For

@@ -1,7 +1,6 @@
-Imports System.Data.OleDb
 Public Class FrmMineralesVisualizador
 
-    Dim Ds As DataSet
+    Dim Tabla As DataTable
     ' Columna de Select * de cada opción de "Ordenar por": IdMin, Mineral, Yacimiento, Pais y Fecha.
     Dim ColumnasOrden() As Integer = {0, 1, 4, 5, 6}
 
@@ -27,25 +26,16 @@ Public Class FrmMineralesVisualizador
     End Sub
 
     Private Sub ConectaMDB()
-        Dim NombreTabla As String = "[Coleccion de minerales]"
-        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
-        Dim Conexion As New OleDbConnection(Cadena)
-        Ds = New DataSet(NombreTabla)
         Try
-            Conexion.Open()
-            Dim Ada As New OleDbDataAdapter("Select * from " & NombreTabla, Conexion)
-            Ada.Fill(Ds, NombreTabla)
+            Tabla = Consulta("Select * from [Coleccion de minerales]")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            Ds = Nothing
             Exit Sub
-        Finally
-            Conexion.Close()
         End Try
 
         ' La rejilla muestra la vista de la tabla (DefaultView), que Aplicar filtra y ordena. Solo se
         ' ven número, especie y variedad; la ficha muestra el resto.
-        DataGridView1.DataSource = Ds.Tables(NombreTabla)
+        DataGridView1.DataSource = Tabla
         For i As Integer = 3 To DataGridView1.Columns.Count - 1
             DataGridView1.Columns(i).Visible = False
         Next
@@ -57,15 +47,15 @@ Public Class FrmMineralesVisualizador
     ''' "Ordenar por" (en el sentido de OrdenDES).
     ''' </summary>
     Private Sub Aplicar() Handles ToolStripComboBoxOrden.SelectedIndexChanged, ToolStripComboBoxFiltro.SelectedIndexChanged
-        If Ds Is Nothing OrElse ToolStripComboBoxOrden.SelectedIndex < 0 OrElse ToolStripComboBoxFiltro.SelectedIndex < 0 Then Exit Sub
+        If Tabla Is Nothing OrElse ToolStripComboBoxOrden.SelectedIndex < 0 OrElse ToolStripComboBoxFiltro.SelectedIndex < 0 Then Exit Sub
         BuscarLocTipo = (ToolStripComboBoxFiltro.SelectedIndex = 1)
-        Dim Vista As DataView = Ds.Tables(0).DefaultView
+        Dim Vista As DataView = Tabla.DefaultView
         If BuscarLocTipo = True Then
-            Vista.RowFilter = "[" & Ds.Tables(0).Columns(17).ColumnName & "] = True"
+            Vista.RowFilter = "[" & Tabla.Columns(17).ColumnName & "] = True"
         Else
             Vista.RowFilter = ""
         End If
-        Vista.Sort = "[" & Ds.Tables(0).Columns(ColumnasOrden(ToolStripComboBoxOrden.SelectedIndex)).ColumnName & "]" & If(OrdenDES, " DESC", " ASC")
+        Vista.Sort = "[" & Tabla.Columns(ColumnasOrden(ToolStripComboBoxOrden.SelectedIndex)).ColumnName & "]" & If(OrdenDES, " DESC", " ASC")
         SeleccionaMineral()
     End Sub
 
@@ -86,19 +76,11 @@ Public Class FrmMineralesVisualizador
         PictureBoxFoto.Image = My.Resources.Fotografia
         If Fila Is Nothing Then Exit Sub
 
-        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
-        Dim Conexion As New OleDbConnection(Cadena)
         Dim Fotos As New DataTable
         Try
-            Conexion.Open()
-            Dim Comando As New OleDbCommand("Select [Fotos de minerales].[Foto] FROM [Fotos de minerales] WHERE((([Fotos de minerales].[Idminer]) = ?))", Conexion)
-            Comando.Parameters.AddWithValue("?", Fila(0))
-            Dim Ada As New OleDbDataAdapter(Comando)
-            Ada.Fill(Fotos)
+            Fotos = Consulta("Select [Fotos de minerales].[Foto] FROM [Fotos de minerales] WHERE((([Fotos de minerales].[Idminer]) = ?))", Fila(0))
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-        Finally
-            Conexion.Close()
         End Try
         For Each Foto As DataRow In Fotos.Rows
             Try
