@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' Options dialog. It shows the user settings (all but Lenguaje) and the collector's row of
 ''' Configuracion (Id 1). Aceptar writes both, updates the globals of the Principal module and
@@ -125,22 +123,10 @@ Public Class FrmOpciones
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
         ' La fila Id 1 de Configuracion se graba en la base de datos en uso; si falla no se cambia nada.
-        Dim cn As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
         Try
-            cn.Open()
-            Dim cmd As New OleDbCommand("UPDATE Configuracion SET [Usuario] = ?, [Contraseña] = ?, [Fotoinicio] = ?, [Colorfondoinicio] = ?, [Colorfondoventanas] = ?, [Boolcolorfondoinicio] = ?, [Boolcolorfondoventanas] = ?, [BoolPeso] = ?, [BoolTasacion] = ?, [BoolLocTipo] = ? WHERE [Id] = 1", cn)
-            cmd.Parameters.AddWithValue("@Usuario", TextBoxUsuario.Text)
-            cmd.Parameters.AddWithValue("@Contraseña", TextBoxFuente.Text)
-            cmd.Parameters.AddWithValue("@Fotoinicio", TextBoxFotoInicio.Text)
-            cmd.Parameters.AddWithValue("@Colorfondoinicio", CStr(ButtonColorInicio.BackColor.ToArgb()))
-            cmd.Parameters.AddWithValue("@Colorfondoventanas", CStr(ButtonColorVentana.BackColor.ToArgb()))
-            cmd.Parameters.AddWithValue("@Boolcolorfondoinicio", CheckBoxColorInicio.Checked)
-            cmd.Parameters.AddWithValue("@Boolcolorfondoventanas", CheckBoxColorVentana.Checked)
-            cmd.Parameters.AddWithValue("@BoolPeso", CheckBoxPeso.Checked)
-            cmd.Parameters.AddWithValue("@BoolTasacion", CheckBoxTasacion.Checked)
-            cmd.Parameters.AddWithValue("@BoolLocTipo", CheckBoxLocTipo.Checked)
-            cmd.ExecuteNonQuery()
-            cn.Close()
+            Ejecuta("UPDATE Configuracion SET [Usuario] = ?, [Contraseña] = ?, [Fotoinicio] = ?, [Colorfondoinicio] = ?, [Colorfondoventanas] = ?, [Boolcolorfondoinicio] = ?, [Boolcolorfondoventanas] = ?, [BoolPeso] = ?, [BoolTasacion] = ?, [BoolLocTipo] = ? WHERE [Id] = 1",
+                    TextBoxUsuario.Text, TextBoxFuente.Text, TextBoxFotoInicio.Text, CStr(ButtonColorInicio.BackColor.ToArgb()), CStr(ButtonColorVentana.BackColor.ToArgb()),
+                    CheckBoxColorInicio.Checked, CheckBoxColorVentana.Checked, CheckBoxPeso.Checked, CheckBoxTasacion.Checked, CheckBoxLocTipo.Checked)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Configuration", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
