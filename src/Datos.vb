@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' Acceso a la base de datos de los formularios nuevos (yacimientos, salidas, ficha de mineral,
+''' Acceso a la base de datos de los formularios nuevos (glosario, yacimientos, salidas, ficha de mineral,
 ''' visualizador, estadísticas y opciones).
 ''' Cada orden abre su propia conexión a RutaBD y la cierra al acabar;
 ''' los ? de la sentencia toman los valores en el orden en que se pasan.

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' Busca especies del glosario por las casillas marcadas y deja la consulta en SQLFiltroGlosario
 ''' para FrmGlosario.
@@ -29,20 +27,10 @@ Public Class FrmBuscarGlosario
         Sql &= " ORDER BY Glosario." & Columnas(0)
         SQLFiltroGlosario = Sql
 
-        Dim Conexion As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
-        Dim Ds As New DataSet
         Try
-            Conexion.Open()
-            Dim Ada As New OleDbDataAdapter(Sql, Conexion)
-            For Each Valor As Object In ValoresFiltro
-                Ada.SelectCommand.Parameters.AddWithValue("?", Valor)
-            Next
-            Ada.Fill(Ds)
-            lblTotalObjects.Text = Ds.Tables(0).Rows.Count
+            lblTotalObjects.Text = Consulta(Sql, ValoresFiltro.ToArray()).Rows.Count
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-        Finally
-            Conexion.Close()
         End Try
     End Sub
 

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' Glosario de especies (tabla Glosario). La lista muestra las especies, que son las filas sin
 ''' Variedad; la rejilla de variedades, las filas de la especie actual que sí la tienen.
@@ -15,11 +13,11 @@ Public Class FrmGlosario
 
     Public Sub ConectaMDB()
         ' Las especies, ordenadas por su nombre en el idioma elegido.
-        CargaEspecies("SELECT Glosario.* FROM Glosario WHERE ((Glosario.Variedad Is Null) Or (Glosario.Variedad = '')) ORDER BY Glosario." & If(My.Settings.Lenguaje = 2, "Specie", "Especie"), New List(Of Object))
+        CargaEspecies("SELECT Glosario.* FROM Glosario WHERE ((Glosario.Variedad Is Null) Or (Glosario.Variedad = '')) ORDER BY Glosario." & If(My.Settings.Lenguaje = 2, "Specie", "Especie"))
     End Sub
 
     Public Sub FiltraMDB()
-        CargaEspecies(SQLFiltroGlosario, ValoresFiltroGlosario)
+        CargaEspecies(SQLFiltroGlosario, ValoresFiltroGlosario.ToArray())
     End Sub
 
     ''' <summary>
@@ -29,30 +27,20 @@ Public Class FrmGlosario
         If CheckBoxFilter.Checked Then FiltraMDB() Else ConectaMDB()
     End Sub
 
-    Private Sub CargaEspecies(SentenciaSQL As String, Valores As List(Of Object))
-        Dim XTabla As String = "[Glosario]"
-        Dim ACCbdcon As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
-        Dim ACCds As New DataSet(XTabla)
-        Dim Variedades As New DataSet
+    Private Sub CargaEspecies(SentenciaSQL As String, ParamArray Valores() As Object)
+        Dim Especies, Variedades As DataTable
         Try
-            ACCbdcon.Open()
+            Especies = Consulta(SentenciaSQL, Valores)
+            ' La especie de cada variedad, para contar las de las especies listadas.
+            Variedades = Consulta("SELECT Glosario.Especie FROM Glosario WHERE (Glosario.Variedad <> '')")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            Exit Sub
         End Try
-        Dim ConsultaBD As New OleDbDataAdapter(SentenciaSQL, ACCbdcon)
-        For Each Valor As Object In Valores
-            ConsultaBD.SelectCommand.Parameters.AddWithValue("?", Valor)
-        Next
-        ConsultaBD.Fill(ACCds, XTabla)
-        ' La especie de cada variedad, para contar las de las especies listadas.
-        Dim ConsultaVar As New OleDbDataAdapter("SELECT Glosario.Especie FROM Glosario WHERE (Glosario.Variedad <> '')", ACCbdcon)
-        ConsultaVar.Fill(Variedades)
-        ACCbdcon.Close()
 
         With DataGridView1
             .AutoGenerateColumns = True
-            .DataSource = ACCds
-            .DataMember = XTabla
+            .DataSource = Especies
             ' Solo se ve el nombre, a todo el ancho: columna 1 (Especie) o 2 (Specie) según el idioma.
             For Each Columna As DataGridViewColumn In .Columns
                 Columna.Visible = (Columna.Index = If(My.Settings.Lenguaje = 2, 2, 1))
@@ -60,38 +48,29 @@ Public Class FrmGlosario
             Next
         End With
 
-        lblTotalObjects.Text = ACCds.Tables(XTabla).Rows.Count
+        lblTotalObjects.Text = Especies.Rows.Count
         Dim NumVariedades As Integer = 0
-        For Each Fila As DataRow In Variedades.Tables(0).Rows
-            If ACCds.Tables(XTabla).Select("Especie = '" & Convert.ToString(Fila(0)).Replace("'", "''") & "'").Length > 0 Then NumVariedades += 1
+        For Each Fila As DataRow In Variedades.Rows
+            If Especies.Select("Especie = '" & Convert.ToString(Fila(0)).Replace("'", "''") & "'").Length > 0 Then NumVariedades += 1
         Next
         lblTotalVariedades.Text = NumVariedades
 
         ' Sin especies no hay fila actual: se vacía la ficha y no se puede editar ni eliminar.
-        If ACCds.Tables(XTabla).Rows.Count = 0 Then
+        If Especies.Rows.Count = 0 Then
             GridActual = Nothing
             MuestraFila(Nothing)
             DataGridView2.DataSource = Nothing
         End If
-        btnModifyObject.Enabled = ACCds.Tables(XTabla).Rows.Count > 0
-        btnDeleteObject.Enabled = ACCds.Tables(XTabla).Rows.Count > 0
+        btnModifyObject.Enabled = Especies.Rows.Count > 0
+        btnDeleteObject.Enabled = Especies.Rows.Count > 0
     End Sub
 
     Private Sub CargaVariedades(Especie As String)
-        Dim XTabla As String = "[Glosario]"
-        Dim ACCbdcon As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
-        Dim ACCds As New DataSet(XTabla)
-        ACCbdcon.Open()
-        Dim ConsultaBD As New OleDbDataAdapter("SELECT Glosario.* FROM Glosario WHERE ((Glosario.Especie = ?) And (Glosario.Variedad <> '')) ORDER BY Glosario.Variedad", ACCbdcon)
-        ConsultaBD.SelectCommand.Parameters.AddWithValue("?", Especie)
-        ConsultaBD.Fill(ACCds, XTabla)
-        ACCbdcon.Close()
-
+        Dim Variedades As DataTable = Consulta("SELECT Glosario.* FROM Glosario WHERE ((Glosario.Especie = ?) And (Glosario.Variedad <> '')) ORDER BY Glosario.Variedad", Especie)
         CargandoVariedades = True
         With DataGridView2
             .AutoGenerateColumns = True
-            .DataSource = ACCds
-            .DataMember = XTabla
+            .DataSource = Variedades
             ' Solo se ve la columna 21, Variedad, a todo el ancho.
             For Each Columna As DataGridViewColumn In .Columns
                 Columna.Visible = (Columna.Index = 21)
@@ -145,13 +124,8 @@ Public Class FrmGlosario
         End Select
         If Respuesta = MsgBoxResult.No Then Exit Sub
         Try
-            Dim dbLocalCnn As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
-            dbLocalCnn.Open()
-            Dim LocalCmd As New OleDbCommand("DELETE FROM Glosario WHERE ((Glosario.IdMin) = ?)", dbLocalCnn)
             ' Se elimina solo la fila actual: una especie no arrastra sus variedades.
-            LocalCmd.Parameters.AddWithValue("@IdMin", GridActual.CurrentRow.Cells(0).Value)
-            LocalCmd.ExecuteNonQuery()
-            dbLocalCnn.Close()
+            Ejecuta("DELETE FROM Glosario WHERE ((Glosario.IdMin) = ?)", GridActual.CurrentRow.Cells(0).Value)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try

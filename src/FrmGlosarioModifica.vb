@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' Modifica la fila del glosario (especie o variedad) que está seleccionada en FrmGlosario.
 ''' </summary>
@@ -29,20 +27,16 @@ Public Class FrmGlosarioModifica
     End Sub
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
-        Dim Connection As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";")
-        ' Las columnas en el orden de Cajas, que es el de la tabla.
-        Dim MyCommand As New OleDbCommand("UPDATE Glosario SET Especie = ?, Specie = ?, Formula = ?, Descripcion = ?, Sistema = ?, Habito = ?, ClaseSistema = ?, NotacionHM = ?, ElementosSimetria = ?, ClasificacionSN = ?, Subgrupo = ?, Grupo = ?, Supergrupo = ?, Familia = ?, Subclase = ?, Clase = ?, Historia = ?, Etimologia = ?, YacimientoTipo = ?, Variedad = ? WHERE IdMin = ?", Connection)
+        Dim Valores As New List(Of Object)
         For Each Caja As TextBox In Cajas()
-            If Caja IsNot Nothing Then MyCommand.Parameters.AddWithValue("?", Caja.Text)
+            If Caja IsNot Nothing Then Valores.Add(Caja.Text)
         Next
-        MyCommand.Parameters.AddWithValue("?", IdGlosario)
+        Valores.Add(IdGlosario)
         Try
-            Connection.Open()
-            MyCommand.ExecuteNonQuery()
+            ' Las columnas en el orden de Cajas, que es el de la tabla.
+            Ejecuta("UPDATE Glosario SET Especie = ?, Specie = ?, Formula = ?, Descripcion = ?, Sistema = ?, Habito = ?, ClaseSistema = ?, NotacionHM = ?, ElementosSimetria = ?, ClasificacionSN = ?, Subgrupo = ?, Grupo = ?, Supergrupo = ?, Familia = ?, Subclase = ?, Clase = ?, Historia = ?, Etimologia = ?, YacimientoTipo = ?, Variedad = ? WHERE IdMin = ?", Valores.ToArray())
         Catch ex As Exception
             MessageBox.Show("Error al grabar el registro..." & ex.Message, "Modificar Glosario")
-        Finally
-            Connection.Close()
         End Try
         Me.Close()
         FrmGlosario.Recarga()
