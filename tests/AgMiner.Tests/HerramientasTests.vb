@@ -3,14 +3,6 @@ Imports System.Drawing.Imaging
 ''' <summary>The main window's Herramientas menu: backup, compaction, photo check and Excel import.</summary>
 Public Class HerramientasTests
 
-    ''' <summary>Answers the next file dialog with ruta, typed in its file name box, and Open.</summary>
-    Private Shared Sub ElegirArchivo(ruta As String)
-        AlAbrir("", Sub(f)
-                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
-                        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
-                    End Sub)
-    End Sub
-
     Private Shared Function Datos(nombre As String) As String
         Dim dir = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
         Do Until File.Exists(Path.Combine(dir.FullName, "tests", "AgMiner.Tests", "Datos", nombre))
@@ -116,17 +108,18 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
-    Public Sub ChequeoDeFotos_halla_la_foto_de_una_salida_que_ya_no_existe_y_Button6_la_borra()
+    Public Sub ChequeoDeFotos_halla_una_vez_las_fotos_de_una_salida_que_ya_no_existe_y_Button6_las_borra()
         Run(Sub()
                 Sql("INSERT INTO Salidas (IdSal) VALUES (5)")
-                Sql("INSERT INTO [Fotos de salidas] (IdFoto, IdSal, Foto) VALUES (1, 5, 's.jpg'), (2, 9, 'h.jpg')")
+                Sql("INSERT INTO [Fotos de salidas] (IdFoto, IdSal, Foto) VALUES (1, 5, 's.jpg'), (2, 9, 'h.jpg'), (3, 9, 'sin archivo.jpg')")
                 Foto("SAL", "s.jpg")
                 Foto("SAL", "h.jpg")
                 Arrancar().ChequeoDeFotosToolStripMenuItem.PerformClick()
                 Dim frm = Formularios.FrmComprobarFotos
                 frm.ButtonCalcular.PerformClick()
 
-                Assert.Equal({"2 h.jpg"}, frm.DataGridView3.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value))
+                Assert.Equal({"3 sin archivo.jpg", "2 h.jpg"}, frm.DataGridView3.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value))
+                Assert.Equal("2 registros", Texto(frm, "lbl5"))
                 Assert.Empty(frm.ListBox6.Items)
                 Respuesta = DialogResult.Yes
                 frm.Button6.PerformClick()
@@ -182,6 +175,18 @@ Public Class HerramientasTests
                 Dim filas = Consulta("SELECT * FROM Salidas ORDER BY IdSal").Rows
                 Assert.Equal({7L, "2021-02-03 00:00:00", "Navajún", "Ana", "Pirita", "n1", "n2"}, filas(0).ItemArray.Select(Function(v) If(TypeOf v Is Date, CDate(v).ToString("yyyy-MM-dd HH:mm:ss"), v)))
                 Assert.Equal({8L, "Ojén", "Luis"}, {filas(1)("IdSal"), filas(1)("Salida"), filas(1)("Compañeros")})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Importar_minerales_lleva_cada_celda_a_su_columna()
+        Run(Sub()
+                Dim frm = Importar("Minerales.xlsx", False)
+                Respuesta = DialogResult.Yes
+                frm.Button3.PerformClick()
+
+                Assert.Equal("1 / 1", Texto(frm, "lblTotalObjects2"))
+                Assert.Equal({"Pirita", "nota", "info", True}, Consulta("SELECT Mineral, Notas, Info, LocTipo FROM [Coleccion de minerales] WHERE IdMin = 3").Rows(0).ItemArray)
             End Sub)
     End Sub
 
