@@ -92,6 +92,8 @@ Partial Public Class FrmMineralNuevo
         ButtonGuardarFoto.Enabled = False
 
         ButtonNuevo.Visible = False
+        ' Once a sheet has been copied, in this opening or an earlier one, it can be pasted.
+        ButtonPegar.Visible = DatoMineral IsNot Nothing
 
         Call MirarsiesBloqueado()
         Call Cambiar_Idioma()
@@ -139,8 +141,8 @@ Partial Public Class FrmMineralNuevo
 
 
     ''' <summary>
-    ''' The copied values live in this form's public fields, so pasting only works within the same
-    ''' form instance. RichTextBox.Text takes plain text, so notes lose their formatting.
+    ''' The copied values live in this form's shared fields, so they can be pasted into another record
+    ''' opened later. RichTextBox.Text takes plain text, so notes lose their formatting.
     ''' </summary>
     Private Sub ButtonCopiar_Click(sender As Object, e As EventArgs) Handles ButtonCopiar.Click
 
@@ -356,10 +358,12 @@ Partial Public Class FrmMineralNuevo
     End Sub
 
     ''' <summary>
-    ''' Its Seleccionar fills TextLocalidad and ComboBoxPais1.
+    ''' Its Seleccionar fills TextLocalidad and ComboBoxPais1. Disposed after use, so that each opening
+    ''' starts with its own Load.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         FrmBuscarYacimientoMineral.ShowDialog()
+        FrmBuscarYacimientoMineral.Dispose()
     End Sub
 
     ''' <summary>

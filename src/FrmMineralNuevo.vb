@@ -116,8 +116,9 @@ Partial Public Class FrmMineralNuevo
 
     ''' <summary>
     ''' These public fields start as Nothing, so a caller that reads one before it has been assigned
-    ''' gets Nothing, not an empty string.
+    ''' gets Nothing, not an empty string. They are Shared, so a sheet copied in one opening of the
+    ''' dialog (each opening is a new instance) can be pasted in a later one.
     ''' </summary>
-    Public DatoMineral, DatoVariedad, DatoMinasocia, DatoLocalidad, DatoPais, DatoFecha, DatoNotas, DatoInfo As String
+    Public Shared DatoMineral, DatoVariedad, DatoMinasocia, DatoLocalidad, DatoPais, DatoFecha, DatoNotas, DatoInfo As String
 
 End Class

@@ -455,9 +455,10 @@ Partial Public Class FrmMinerales
 
     Private Sub BtnAddObject_Click(sender As Object, e As EventArgs) Handles btnAddObject.Click
         ' True tells FrmMineralNuevo to add a new mineral. The dialog is modal, so this form waits
-        ' until it closes.
+        ' until it closes; it is then disposed, so that the next opening runs its Load again.
         NuevoMineralCole = True
         FrmMineralNuevo.ShowDialog()
+        FrmMineralNuevo.Dispose()
     End Sub
     Private Sub BtnAddObject_MouseMove(sender As Object, e As MouseEventArgs) Handles btnAddObject.MouseMove
         labelNew.ForeColor = Color.FromArgb(200, 0, 0)
@@ -564,12 +565,14 @@ Partial Public Class FrmMinerales
         filaselecionadaDatagrid = DataGridView1.CurrentRow.Index
         NumSeleccionado = DataGridView1.CurrentRow.Cells(0).Value
         FrmMineralNuevo.ShowDialog()
+        FrmMineralNuevo.Dispose()
     End Sub
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         ' Double-clicking a cell opens the same edit path as the modify button.
         NuevoMineralCole = False
         filaselecionadaDatagrid = DataGridView1.CurrentRow.Index
         FrmMineralNuevo.ShowDialog()
+        FrmMineralNuevo.Dispose()
     End Sub
 
 End Class

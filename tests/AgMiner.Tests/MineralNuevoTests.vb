@@ -139,6 +139,7 @@ Public Class MineralNuevoTests
     <Fact>
     Public Sub CopiarLaFichaYPegarlaEnOtroRegistro()
         Ui.Run(Sub()
+                   FrmMineralNuevo.DatoMineral = Nothing
                    Dim f = Abrir()
                    Nuevo(f, Sub(n)
                                 Assert.False(n.ButtonPegar.Visible)
