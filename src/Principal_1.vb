@@ -282,6 +282,8 @@ Module Principal
         FrmMDIPrincipal.ToolBarToolStripMenuItem.Text = My.Resources.Ingles.ToolBarToolStripMenuItem
         FrmMDIPrincipal.StatusBarToolStripMenuItem.Text = My.Resources.Ingles.StatusBarToolStripMenuItem
         FrmMDIPrincipal.WindowsMenu.Text = My.Resources.Ingles.WindowsMenu
+        FrmMDIPrincipal.ViewMenu.Text = My.Resources.Ingles.ViewMenu
+        FrmMDIPrincipal.BibliotecaToolStripMenuItem.Text = My.Resources.Ingles.BibliotecaToolStripMenuItem
         FrmMDIPrincipal.CascadeToolStripMenuItem.Text = My.Resources.Ingles.CascadeToolStripMenuItem
         FrmMDIPrincipal.TileVerticalToolStripMenuItem.Text = My.Resources.Ingles.TileVerticalToolStripMenuItem
         FrmMDIPrincipal.TileHorizontalToolStripMenuItem.Text = My.Resources.Ingles.TileHorizontalToolStripMenuItem
@@ -626,8 +628,8 @@ Module Principal
         ' Salidas mineralogicas / Biblio
         If CheckSiFormAbierto("FrmBiblio") = True Then
             FrmBiblio.Text = "Library"
-            FrmBiblio.labelNew.Text = My.Resources.Español.labelNew
-            FrmBiblio.labelEliminar.Text = My.Resources.Español.labelEliminar
+            FrmBiblio.labelNew.Text = My.Resources.Ingles.labelNew
+            FrmBiblio.labelEliminar.Text = My.Resources.Ingles.labelEliminar
             FrmBiblio.lblNumberObjects.Text = "Number of files:"
             FrmBiblio.Label27.Text = "Library pdf files"
             FrmBiblio.Label2.Text = "Associated deposit:"
@@ -696,6 +698,8 @@ Module Principal
         FrmMDIPrincipal.ToolBarToolStripMenuItem.Text = My.Resources.Español.ToolBarToolStripMenuItem
         FrmMDIPrincipal.StatusBarToolStripMenuItem.Text = My.Resources.Español.StatusBarToolStripMenuItem
         FrmMDIPrincipal.WindowsMenu.Text = My.Resources.Español.WindowsMenu
+        FrmMDIPrincipal.ViewMenu.Text = My.Resources.Español.ViewMenu
+        FrmMDIPrincipal.BibliotecaToolStripMenuItem.Text = My.Resources.Español.BibliotecaToolStripMenuItem
         FrmMDIPrincipal.CascadeToolStripMenuItem.Text = My.Resources.Español.CascadeToolStripMenuItem
         FrmMDIPrincipal.TileVerticalToolStripMenuItem.Text = My.Resources.Español.TileVerticalToolStripMenuItem
         FrmMDIPrincipal.TileHorizontalToolStripMenuItem.Text = My.Resources.Español.TileHorizontalToolStripMenuItem
