@@ -1,10 +1,10 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' Acceso a la base de datos de los formularios nuevos (glosario, yacimientos, salidas, ficha de mineral,
-''' visualizador, estadísticas y opciones).
-''' Cada orden abre su propia conexión a RutaBD y la cierra al acabar;
-''' los ? de la sentencia toman los valores en el orden en que se pasan.
+''' Database access for the added forms (glossary, localities, trips, mineral record, viewer,
+''' statistics and options).
+''' Each call opens its own connection to RutaBD and closes it when done;
+''' the ? placeholders of the statement take the values in the order they are passed.
 ''' </summary>
 Module Datos
 

@@ -1,20 +1,20 @@
 ''' <summary>
-''' Busca especies del glosario por las casillas marcadas y deja la consulta en SQLFiltroGlosario
-''' para FrmGlosario.
+''' Searches the glossary species by the ticked boxes and leaves the query in SQLFiltroGlosario
+''' for FrmGlosario.
 ''' </summary>
 Public Class FrmBuscarGlosario
 
-    ' Valores de los ? de la consulta, en su orden.
+    ' Values for the ? of the query, in order.
     Private ValoresFiltro As New List(Of Object)
 
     ''' <summary>
-    ''' Arma la consulta de especies con una condición Like por casilla marcada, la guarda en
-    ''' SQLFiltroGlosario y muestra cuántas especies devuelve.
+    ''' Builds the species query with one Like condition per ticked box, stores it in
+    ''' SQLFiltroGlosario and shows how many species it returns.
     ''' </summary>
     Private Sub FiltrarGlosario()
         Dim Casillas() As CheckBox = {CheckBoxEspecie, CheckBoxFormula, CheckBoxSistema, CheckBoxClase, CheckBoxSubclase}
         Dim Textos() As TextBox = {TextEspecie, TextFormula, TextSistema, TextClase, TextSubclase}
-        ' La especie se busca por su nombre en el idioma elegido.
+        ' Species are matched by name in the chosen language.
         Dim Columnas() As String = {If(My.Settings.Lenguaje = 2, "Specie", "Especie"), "Formula", "Sistema", "Clase", "Subclase"}
         Dim Sql As String = "SELECT Glosario.* FROM Glosario WHERE ((Glosario.Variedad Is Null) Or (Glosario.Variedad = ''))"
         ValoresFiltro = New List(Of Object)
@@ -47,7 +47,7 @@ Public Class FrmBuscarGlosario
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Se filtra antes, para que SQLFiltroGlosario responda a las casillas actuales.
+        ' Filter first, so that SQLFiltroGlosario matches the boxes as they are now.
         FiltrarGlosario()
         FrmGlosario.ValoresFiltroGlosario = ValoresFiltro
         FrmGlosario.CheckBoxFilter.Visible = True

@@ -1,7 +1,7 @@
 Public Class FrmBuscarYacimiento
 
     ''' <summary>
-    ''' Valores de los ? de SQLFiltroYacimiento, en orden; FrmYacimientos.FiltraMDB los pasa a la consulta.
+    ''' Values for the ? of SQLFiltroYacimiento, in order; FrmYacimientos.FiltraMDB uses them in the query.
     ''' </summary>
     Public ValoresFiltro As New List(Of Object)
 
@@ -23,9 +23,9 @@ Public Class FrmBuscarYacimiento
     End Sub
 
     ''' <summary>
-    ''' Una condición Like '%texto%' por cada casilla marcada, unidas con And (ninguna: todos los
-    ''' yacimientos). La consulta queda en SQLFiltroYacimiento y sus valores en ValoresFiltro; la rejilla
-    ''' muestra el resultado y su número.
+    ''' One Like '%text%' condition per ticked box, joined with And (none: all localities). The query
+    ''' is left in SQLFiltroYacimiento and its values in ValoresFiltro; the grid shows the result and
+    ''' its count.
     ''' </summary>
     Private Sub FiltrarYac()
         Dim Casillas() As CheckBox = {CheckBoxMina, CheckBoxLocalidad, CheckBoxMunicipio, CheckBoxRegion, CheckBoxPais, CheckBoxYacimiento}

@@ -1,10 +1,10 @@
 Public Class FrmEstadisticas
 
     ''' <summary>
-    ''' Calcula la serie sobre [Coleccion de minerales] y la muestra en la rejilla: eje X por años
-    ''' (Fecha) o por países (Pais), eje Y número de ejemplares o total de Precio. Con CheckBox1 solo
-    ''' cuentan las fechas entre los dos DateTimePicker, ambos incluidos. La columna oculta Ids guarda
-    ''' los IdMin de cada valor para el doble clic.
+    ''' Computes the series over [Coleccion de minerales] and shows it in the grid: X by year (Fecha)
+    ''' or by country (Pais), Y the number of specimens or the total Precio. With CheckBox1 only dates
+    ''' between the two DateTimePickers count, both included. The hidden Ids column keeps the IdMin
+    ''' values of each point for the double click.
     ''' </summary>
     Private Sub Calcular()
         Dim Tabla As DataTable
@@ -21,7 +21,7 @@ Public Class FrmEstadisticas
         Serie.Columns.Add("Ids", GetType(String))
         Serie.PrimaryKey = {Serie.Columns("X")}
 
-        ' Columnas de Select *: 0 IdMin, 5 Pais, 6 Fecha, 7 Precio.
+        ' Select * columns: 0 IdMin, 5 Pais, 6 Fecha, 7 Precio.
         For Each Fila As DataRow In Tabla.Rows
             If CheckBox1.Checked Then
                 If IsDBNull(Fila(6)) Then Continue For
@@ -58,13 +58,13 @@ Public Class FrmEstadisticas
     End Sub
 
     Private Sub Opciones_Changed(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged, RadioButton3.CheckedChanged, CheckBox1.CheckedChanged, DateTimePicker1.ValueChanged, DateTimePicker2.ValueChanged
-        ' InitializeComponent marca los RadioButton antes de que exista la ventana; Load hace el primer cálculo.
+        ' InitializeComponent ticks the radio buttons before the window exists; Load does the first calculation.
         If IsHandleCreated Then Calcular()
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         If e.RowIndex < 0 Then Exit Sub
-        ' Como FrmBuscarMineral: la consulta queda en SQLFiltroMinerales y FrmMinerales la aplica.
+        ' As in FrmBuscarMineral: the query goes to SQLFiltroMinerales and FrmMinerales runs it.
         SQLFiltroMinerales = "Select * from [Coleccion de minerales] WHERE [Coleccion de minerales].IdMin IN (" & DataGridView1.Rows(e.RowIndex).Cells(2).Value & ")"
         If OrdenDES = True Then
             SQLFiltroMinerales = SQLFiltroMinerales & " ORDER BY [Coleccion de minerales].IdMin DESC"

@@ -1,18 +1,18 @@
 ''' <summary>
-''' Glosario de especies (tabla Glosario). La lista muestra las especies, que son las filas sin
-''' Variedad; la rejilla de variedades, las filas de la especie actual que sí la tienen.
+''' Species glossary (Glosario table). The list shows the species, which are the rows without a
+''' Variedad; the varieties grid shows the rows of the current species that have one.
 ''' </summary>
 Public Class FrmGlosario
 
-    ' Rejilla de la fila actual (especie o variedad): la que editan y eliminan los botones.
+    ' Grid of the current row (species or variety): the one the buttons edit and delete.
     Public GridActual As DataGridView
-    ' Valores de los ? de SQLFiltroGlosario, en su orden; los escribe FrmBuscarGlosario.
+    ' Values for the ? of SQLFiltroGlosario, in order; FrmBuscarGlosario writes them.
     Public ValoresFiltroGlosario As New List(Of Object)
-    ' Mientras se enlaza la rejilla de variedades, su CellEnter no cambia la ficha.
+    ' While the varieties grid is bound, its CellEnter leaves the record alone.
     Private CargandoVariedades As Boolean
 
     Public Sub ConectaMDB()
-        ' Las especies, ordenadas por su nombre en el idioma elegido.
+        ' The species, sorted by their name in the chosen language.
         CargaEspecies("SELECT Glosario.* FROM Glosario WHERE ((Glosario.Variedad Is Null) Or (Glosario.Variedad = '')) ORDER BY Glosario." & If(My.Settings.Lenguaje = 2, "Specie", "Especie"))
     End Sub
 
@@ -21,7 +21,7 @@ Public Class FrmGlosario
     End Sub
 
     ''' <summary>
-    ''' Vuelve a cargar la lista tal como estaba: filtrada o entera.
+    ''' Reloads the list as it was: filtered or whole.
     ''' </summary>
     Public Sub Recarga()
         If CheckBoxFilter.Checked Then FiltraMDB() Else ConectaMDB()
@@ -31,7 +31,7 @@ Public Class FrmGlosario
         Dim Especies, Variedades As DataTable
         Try
             Especies = Consulta(SentenciaSQL, Valores)
-            ' La especie de cada variedad, para contar las de las especies listadas.
+            ' The species of each variety, to count those of the listed species.
             Variedades = Consulta("SELECT Glosario.Especie FROM Glosario WHERE (Glosario.Variedad <> '')")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
@@ -41,7 +41,7 @@ Public Class FrmGlosario
         With DataGridView1
             .AutoGenerateColumns = True
             .DataSource = Especies
-            ' Solo se ve el nombre, a todo el ancho: columna 1 (Especie) o 2 (Specie) según el idioma.
+            ' Only the name shows, full width: column 1 (Especie) or 2 (Specie) by language.
             For Each Columna As DataGridViewColumn In .Columns
                 Columna.Visible = (Columna.Index = If(My.Settings.Lenguaje = 2, 2, 1))
                 Columna.Width = .Width - SystemInformation.VerticalScrollBarWidth - 5
@@ -55,7 +55,7 @@ Public Class FrmGlosario
         Next
         lblTotalVariedades.Text = NumVariedades
 
-        ' Sin especies no hay fila actual: se vacía la ficha y no se puede editar ni eliminar.
+        ' No species, no current row: the record is cleared and edit and delete are disabled.
         If Especies.Rows.Count = 0 Then
             GridActual = Nothing
             MuestraFila(Nothing)
@@ -71,20 +71,20 @@ Public Class FrmGlosario
         With DataGridView2
             .AutoGenerateColumns = True
             .DataSource = Variedades
-            ' Solo se ve la columna 21, Variedad, a todo el ancho.
+            ' Only column 21, Variedad, shows, at full width.
             For Each Columna As DataGridViewColumn In .Columns
                 Columna.Visible = (Columna.Index = 21)
                 Columna.Width = .Width - SystemInformation.VerticalScrollBarWidth - 5
             Next
-            ' Sin celda actual, cualquier variedad que se pulse entra en CellEnter.
+            ' With no current cell, a click on any variety raises CellEnter.
             .CurrentCell = Nothing
         End With
         CargandoVariedades = False
     End Sub
 
     ''' <summary>
-    ''' Muestra una fila del glosario leyendo sus columnas por posición, como CargaGlosario de
-    ''' FrmMinerales; sin fila, vacía la ficha.
+    ''' Shows a glossary row, reading its columns by position as CargaGlosario of FrmMinerales
+    ''' does; with no row, clears the record.
     ''' </summary>
     Private Sub MuestraFila(Fila As DataGridViewRow)
         Dim Cajas() As TextBox = {Nothing, TextEspecie, TextSpecie, TextFormula, TextDescrip, TextSistema, TextHabito, TextClaseSis, TextNotHM, TextElSim, TextClasSN, TextSubgrupo, TextGrupo, TextSupergrupo, TextFamilia, TextSubclase, TextClase, TextHistoria, TextEtimologia, TextYacTipo}
@@ -93,7 +93,7 @@ Public Class FrmGlosario
         Next
     End Sub
 
-    ' Una especie: su ficha y sus variedades. El clic vuelve a ella después de ver una variedad.
+    ' A species: its record and its varieties. CellClick returns to it after a variety was shown.
     Private Sub DataGridView1_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellEnter, DataGridView1.CellClick
         If e.RowIndex < 0 Then Exit Sub
         GridActual = DataGridView1
@@ -109,12 +109,12 @@ Public Class FrmGlosario
 
     Private Sub BtnModifyObject_Click(sender As Object, e As EventArgs) Handles btnModifyObject.Click
         FrmGlosarioModifica.ShowDialog()
-        ' Cerrado, el diálogo modal solo se oculta; descartado, su Load carga otra vez la fila actual.
+        ' A closed modal dialog is only hidden; once disposed, its Load reads the current row again.
         FrmGlosarioModifica.Dispose()
     End Sub
 
     Private Sub BtnDeleteObject_Click(sender As Object, e As EventArgs) Handles btnDeleteObject.Click
-        ' Con un Lenguaje distinto de 1 o 2 no se pregunta y no se elimina.
+        ' With a Lenguaje other than 1 or 2 nothing is asked or deleted.
         Dim Respuesta = MsgBoxResult.No
         Select Case My.Settings.Lenguaje
             Case 1
@@ -124,7 +124,7 @@ Public Class FrmGlosario
         End Select
         If Respuesta = MsgBoxResult.No Then Exit Sub
         Try
-            ' Se elimina solo la fila actual: una especie no arrastra sus variedades.
+            ' Only the current row is deleted: a species' varieties stay.
             Ejecuta("DELETE FROM Glosario WHERE ((Glosario.IdMin) = ?)", GridActual.CurrentRow.Cells(0).Value)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")

@@ -1,12 +1,12 @@
 ''' <summary>
-''' Modifica la fila del glosario (especie o variedad) que está seleccionada en FrmGlosario.
+''' Edits the glossary row (species or variety) that is selected in FrmGlosario.
 ''' </summary>
 Public Class FrmGlosarioModifica
 
-    ' IdMin de la fila que se edita.
+    ' IdMin of the row being edited.
     Private IdGlosario As Object
 
-    ' Las cajas por posición de columna de Glosario; 0 (IdMin) y 20 (Link) no se editan.
+    ' The text boxes by Glosario column position; 0 (IdMin) and 20 (Link) are not edited.
     Private Function Cajas() As TextBox()
         Return {Nothing, TextEspecie, TextSpecie, TextFormula, TextDescrip, TextSistema, TextHabito, TextClaseSis, TextNotHM, TextElSim, TextClasSN, TextSubgrupo, TextGrupo, TextSupergrupo, TextFamilia, TextSubclase, TextClase, TextHistoria, TextEtimologia, TextYacTipo, Nothing, TextVariedad}
     End Function
@@ -33,7 +33,7 @@ Public Class FrmGlosarioModifica
         Next
         Valores.Add(IdGlosario)
         Try
-            ' Las columnas en el orden de Cajas, que es el de la tabla.
+            ' The columns in the order of Cajas, which is the table's.
             Ejecuta("UPDATE Glosario SET Especie = ?, Specie = ?, Formula = ?, Descripcion = ?, Sistema = ?, Habito = ?, ClaseSistema = ?, NotacionHM = ?, ElementosSimetria = ?, ClasificacionSN = ?, Subgrupo = ?, Grupo = ?, Supergrupo = ?, Familia = ?, Subclase = ?, Clase = ?, Historia = ?, Etimologia = ?, YacimientoTipo = ?, Variedad = ? WHERE IdMin = ?", Valores.ToArray())
         Catch ex As Exception
             MessageBox.Show("Error al grabar el registro..." & ex.Message, "Modificar Glosario")

@@ -26,7 +26,7 @@ Public Class FrmGoogle
     End Sub
 
     ''' <summary>
-    ''' "Todos": quita los dos filtros.
+    ''' "Todos" clears both filters.
     ''' </summary>
     Private Sub Label1_Click(sender As Object, e As EventArgs) Handles Label1.Click
         CheckBoxPais.Checked = False
@@ -34,8 +34,8 @@ Public Class FrmGoogle
     End Sub
 
     ''' <summary>
-    ''' Lista los yacimientos con coordenadas legibles, todos o los del país y/o la región marcados, con
-    ''' su número, y compone la dirección del mapa que los muestra a todos.
+    ''' Lists the localities with readable coordinates, all or those of the ticked country and/or
+    ''' region, with their count, and builds the address of a map that shows them all.
     ''' </summary>
     Private Sub CargaYacimientos()
         Dim SQL As String = "SELECT Yacimientos.Id, Yacimientos.Yacimiento, Yacimientos.Region, Yacimientos.Pais, Yacimientos.Coordenadas FROM Yacimientos WHERE (1 = 1)"
@@ -69,8 +69,8 @@ Public Class FrmGoogle
     End Sub
 
     ''' <summary>
-    ''' Lee "latitud, longitud" en grados decimales con punto (o separadas por "/" o ";", y entonces
-    ''' también con coma decimal) y la devuelve como "latitud,longitud" con punto; "" si no son dos números.
+    ''' Reads "latitude, longitude" in decimal degrees with a point (or split by "/" or ";", and then
+    ''' also with a decimal comma) and returns "latitude,longitude" with a point; "" if not two numbers.
     ''' </summary>
     Private Function LeerCoordenadas(ByVal Texto As String) As String
         Dim Partes() As String = Texto.Split(If(Texto.Contains("/") Or Texto.Contains(";"), {"/"c, ";"c}, {","c}))
@@ -82,8 +82,8 @@ Public Class FrmGoogle
     End Function
 
     ''' <summary>
-    ''' Process.Start entrega la dirección del mapa al navegador del sistema; los errores al lanzarlo se
-    ''' ignoran, como en los enlaces de FrmMinerales.
+    ''' Process.Start hands the map address to the system browser; errors in launching it are
+    ''' ignored, as in the links of FrmMinerales.
     ''' </summary>
     Private Sub TextLink_Click(sender As Object, e As EventArgs) Handles TextLink.Click
         If Not TextLink.Text = "" Then

@@ -1,12 +1,12 @@
 Public Class FrmMineralesVisualizador
 
     Dim Tabla As DataTable
-    ' Columna de Select * de cada opción de "Ordenar por": IdMin, Mineral, Yacimiento, Pais y Fecha.
+    ' Select * column of each "Ordenar por" option: IdMin, Mineral, Yacimiento, Pais and Fecha.
     Dim ColumnasOrden() As Integer = {0, 1, 4, 5, 6}
 
     ''' <summary>
-    ''' Carga las opciones de "Ordenar por" (y las de "Filtrar por") en el idioma actual y conserva la
-    ''' opción elegida. Idioma_es e Idioma_en la llaman en cada cambio de idioma.
+    ''' Loads the "Ordenar por" (and "Filtrar por") options in the current language and keeps the
+    ''' chosen option. Idioma_es and Idioma_en call it on every change of language.
     ''' </summary>
     Public Sub CargaOrdenarlistbox()
         Dim Orden As Integer = Math.Max(ToolStripComboBoxOrden.SelectedIndex, 0)
@@ -33,8 +33,8 @@ Public Class FrmMineralesVisualizador
             Exit Sub
         End Try
 
-        ' La rejilla muestra la vista de la tabla (DefaultView), que Aplicar filtra y ordena. Solo se
-        ' ven número, especie y variedad; la ficha muestra el resto.
+        ' The grid shows the table's view (DefaultView), which Aplicar filters and sorts. Only the
+        ' number, species and variety show; the record shows the rest.
         DataGridView1.DataSource = Tabla
         For i As Integer = 3 To DataGridView1.Columns.Count - 1
             DataGridView1.Columns(i).Visible = False
@@ -43,8 +43,8 @@ Public Class FrmMineralesVisualizador
     End Sub
 
     ''' <summary>
-    ''' Aplica "Filtrar por" (BuscarLocTipo: solo los ejemplares de localidad tipo, columna 17) y
-    ''' "Ordenar por" (en el sentido de OrdenDES).
+    ''' Applies "Filtrar por" (BuscarLocTipo: only type locality specimens, column 17) and
+    ''' "Ordenar por" (in the direction OrdenDES sets).
     ''' </summary>
     Private Sub Aplicar() Handles ToolStripComboBoxOrden.SelectedIndexChanged, ToolStripComboBoxFiltro.SelectedIndexChanged
         If Tabla Is Nothing OrElse ToolStripComboBoxOrden.SelectedIndex < 0 OrElse ToolStripComboBoxFiltro.SelectedIndex < 0 Then Exit Sub
@@ -60,13 +60,13 @@ Public Class FrmMineralesVisualizador
     End Sub
 
     ''' <summary>
-    ''' Muestra en la ficha el ejemplar de la fila actual y su primera foto de [Fotos de minerales]
-    ''' que se pueda abrir como imagen (los vídeos se saltan); sin foto queda la imagen Fotografia.
+    ''' Shows the current row's specimen in the record, with its first photo in [Fotos de minerales]
+    ''' that opens as an image (videos are skipped); with none, the Fotografia image stays.
     ''' </summary>
     Private Sub SeleccionaMineral() Handles DataGridView1.SelectionChanged
         Dim Fila As DataRowView = Nothing
         If DataGridView1.CurrentRow IsNot Nothing Then Fila = DataGridView1.CurrentRow.DataBoundItem
-        ' Columnas de Select *: 0 IdMin, 1 Mineral, 3 Min_asociado, 8 Dimensiones, 9 Cristal,
+        ' Select * columns: 0 IdMin, 1 Mineral, 3 Min_asociado, 8 Dimensiones, 9 Cristal,
         ' 10 Peso, 7 Precio, 12 Notas, 13 Info.
         Dim Cajas() As TextBox = {TextNumero, TextMineral, TextBoxMinaso, TextBoxSize, TextBoxCristal, TextBoxPeso, TextBoxPrecio, TextBoxNotas, TextBoxInfo}
         Dim Columnas() As Integer = {0, 1, 3, 8, 9, 10, 7, 12, 13}

@@ -3,7 +3,7 @@ Imports System.IO
 Public Class FrmYacimientoNuevo
 
     ''' <summary>
-    ''' NuevoYacimiento = True abre una ficha vacía; False carga la fila actual de FrmYacimientos.
+    ''' NuevoYacimiento = True opens a blank record; False loads the current row of FrmYacimientos.
     ''' </summary>
     Private Sub FrmYacimientoNuevo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If TrueColorVentana = True Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
@@ -21,14 +21,14 @@ Public Class FrmYacimientoNuevo
     End Sub
 
     ''' <summary>
-    ''' Las cajas de la ficha en el orden de las columnas de Yacimientos (sin Link).
+    ''' The record's text boxes in Yacimientos column order (without Link).
     ''' </summary>
     Private Function CajasFicha() As TextBox()
         Return {TextId, TextYacimiento, TextMina, TextLocalidad, TextMunicipio, TextProvincia, TextRegion, TextPais, TextMineralogia, TextNotas, TextCoordenadas}
     End Function
 
     ''' <summary>
-    ''' Ficha vacía con el Id siguiente al mayor de la tabla (1 si está vacía).
+    ''' Blank record with the Id after the table's highest (1 if it is empty).
     ''' </summary>
     Private Sub NuevoregistroenBlanco()
         For Each Caja As TextBox In CajasFicha()
@@ -55,8 +55,8 @@ Public Class FrmYacimientoNuevo
     End Sub
 
     ''' <summary>
-    ''' Fotos y vídeos del yacimiento. Solo se añaden una vez guardado el yacimiento, porque su fila lleva
-    ''' el Id.
+    ''' The locality's photos and videos. They can be added only once it is saved, as their rows
+    ''' hold its Id.
     ''' </summary>
     Private Sub CargaFotos()
         Try
@@ -81,7 +81,7 @@ Public Class FrmYacimientoNuevo
     End Sub
 
     ''' <summary>
-    ''' Inserta el yacimiento nuevo (y desde entonces la ficha es de edición) o actualiza el que se edita.
+    ''' Inserts the new locality (the record then switches to editing) or updates the one being edited.
     ''' </summary>
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
         Dim Valores As New List(Of Object)
@@ -119,8 +119,8 @@ Public Class FrmYacimientoNuevo
     End Sub
 
     ''' <summary>
-    ''' Copia el fichero a la carpeta YAC, salvo que ya haya allí uno con ese nombre, y lo añade a las
-    ''' fotos del yacimiento.
+    ''' Copies the file to the YAC folder, unless one with that name is already there, and adds it to
+    ''' the locality's photos.
     ''' </summary>
     Private Sub AgregarFoto(ByVal Archivo As String)
         Dim Nombre As String = Path.GetFileName(Archivo)
@@ -143,7 +143,7 @@ Public Class FrmYacimientoNuevo
     End Sub
 
     ''' <summary>
-    ''' Quita la foto o el vídeo del yacimiento; el fichero se queda en la carpeta YAC.
+    ''' Removes the photo or video from the locality; the file stays in the YAC folder.
     ''' </summary>
     Private Sub ButtonEliminarFoto_Click(sender As Object, e As EventArgs) Handles ButtonEliminarFoto.Click
         Try

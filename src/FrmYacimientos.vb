@@ -15,7 +15,7 @@ Public Class FrmYacimientos
     End Sub
 
     ''' <summary>
-    ''' Carga todos los yacimientos, por Id en el orden que pide OrdenDES, y oculta la casilla del filtro.
+    ''' Loads all the localities, by Id in the order OrdenDES asks for, and hides the filter box.
     ''' </summary>
     Public Sub ConectaMDB()
         CheckBoxFilter.Visible = False
@@ -23,7 +23,7 @@ Public Class FrmYacimientos
     End Sub
 
     ''' <summary>
-    ''' Carga el resultado de la búsqueda que FrmBuscarYacimiento dejó en SQLFiltroYacimiento.
+    ''' Loads the result of the search that FrmBuscarYacimiento left in SQLFiltroYacimiento.
     ''' </summary>
     Public Sub FiltraMDB()
         MostrarYacimientos(SQLFiltroYacimiento, FrmBuscarYacimiento.ValoresFiltro.ToArray())
@@ -44,8 +44,8 @@ Public Class FrmYacimientos
     End Sub
 
     ''' <summary>
-    ''' Muestra la ficha de la fila actual (celdas en el orden de SELECT *: Id, Yacimiento, Mina, Localidad,
-    ''' Municipio, Provincia, Region, Pais, Mineralogia, Notas, Coordenadas), sus fotos y sus pdf.
+    ''' Shows the record of the current row (cells in SELECT * order: Id, Yacimiento, Mina, Localidad,
+    ''' Municipio, Provincia, Region, Pais, Mineralogia, Notas, Coordenadas), its photos and its pdfs.
     ''' </summary>
     Private Sub SeleccionaYacimiento()
         Dim Fila As DataGridViewRow = DataGridView1.CurrentRow
@@ -68,8 +68,8 @@ Public Class FrmYacimientos
     End Sub
 
     ''' <summary>
-    ''' Muestra la foto actual, leída de la carpeta YAC, con sus notas. Un vídeo o un fichero que falta
-    ''' dejan el cuadro vacío.
+    ''' Shows the current photo, read from the YAC folder, and its notes. A video or missing file
+    ''' leaves the picture box empty.
     ''' </summary>
     Private Sub PonFoto()
         Dim Fila As DataGridViewRow = DataGridViewFotos.CurrentRow
@@ -100,7 +100,7 @@ Public Class FrmYacimientos
     End Sub
 
     ''' <summary>
-    ''' La ficha se abre modal y se descarta al cerrarla, para que su Load cargue el registro cada vez.
+    ''' The record opens modal and is disposed on closing, so that its Load reads the row every time.
     ''' </summary>
     Private Sub AbrirFicha()
         FrmYacimientoNuevo.ShowDialog()
@@ -109,7 +109,7 @@ Public Class FrmYacimientos
     End Sub
 
     ''' <summary>
-    ''' Elimina el yacimiento actual y sus filas de fotos; los ficheros de la carpeta YAC se quedan.
+    ''' Deletes the current locality and its photo rows; the files in the YAC folder stay.
     ''' </summary>
     Private Sub btnDeleteObject_Click(sender As Object, e As EventArgs) Handles btnDeleteObject.Click
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
@@ -146,9 +146,9 @@ Public Class FrmYacimientos
     End Sub
 
     ''' <summary>
-    ''' Escribe los yacimientos de la lista en un libro Excel, una fila por yacimiento y las columnas en el
-    ''' orden de la tabla, sin fila de títulos: así es la hoja que "Importar datos de Archivos Excel" lee
-    ''' para Yacimientos, que toma la primera fila como datos (HDR=NO).
+    ''' Writes the listed localities to an Excel workbook, one row per locality and the columns in
+    ''' table order, with no header row: that is the sheet "Importar datos de Archivos Excel" reads
+    ''' for Yacimientos, which takes the first row as data (HDR=NO).
     ''' </summary>
     Private Sub ExportarYacimientos(ByVal Ruta As String)
         Try
