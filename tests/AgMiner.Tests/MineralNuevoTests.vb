@@ -176,10 +176,7 @@ Public Class MineralNuevoTests
                    Nuevo(f, Sub(n)
                                 Assert.Equal(2, n.DataGridView1.Rows.Count)
                                 Assert.Equal("", n.TextBoxId.Text)
-                                AlAbrir("", Sub(d)
-                                                d.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = origen
-                                                d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
-                                            End Sub)
+                                ElegirArchivo(origen)
                                 n.ButtonAgregarFoto.PerformClick()
                                 n.RichTextBoxFotoNotas.Text = "Cara C"
                                 n.ButtonGuardarFoto.PerformClick()

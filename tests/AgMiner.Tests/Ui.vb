@@ -57,15 +57,19 @@ Friend Module Ui
                                        fallo = ex
                                    End Try
                                    reloj.Stop()
-                                   For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not x.InvokeRequired).ToList()
                                        f.Dispose()
                                    Next
                                End Sub)
+        ' A background thread, so that a body blocked for ever fails its test and doesn't keep the run alive.
+        hilo.IsBackground = True
         hilo.SetApartmentState(ApartmentState.STA)
         hilo.Start()
-        hilo.Join()
+        Dim terminado = hilo.Join(TimeSpan.FromSeconds(60))
         Ajustes.Reset()
+        If Not terminado Then Throw New TimeoutException("The test did not end within 60 s: a window it waits on never closed")
         fallo = If(FalloModal, fallo)
+        If fallo Is Nothing AndAlso Modales.Count > 0 Then fallo = New Exception("Never opened: " & String.Join(", ", Modales.Keys))
         If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
     End Sub
 
@@ -96,8 +100,13 @@ Friend Module Ui
         Return DirectCast(formulario.Controls.Find(nombre, True).Single(), T)
     End Function
 
-    ''' <summary>Answers the next file dialog with ruta, typed in its file name box, and Open or Save.</summary>
+    ''' <summary>
+    ''' Answers the next file dialog with ruta, typed in its file name box, and Open or Save. The dialog
+    ''' opens on the test's BD folder, which holds no pictures: Mono's dialog makes thumbnails of the
+    ''' pictures it lists on a thread that waits for the UI thread under a lock that Open takes too.
+    ''' </summary>
     Public Sub ElegirArchivo(ruta As String)
+        GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetMethod("SetValue").Invoke(Nothing, {"FileDialog", "LastFolder", Path.Combine(Carpeta, "BD")})
         AlAbrir("", Sub(f)
                         f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
                         f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
