@@ -1,15 +1,17 @@
 ''' <summary>
-''' Searches the glossary species by the ticked boxes and leaves the query in SQLFiltroGlosario
+''' Searches the glossary species by the ticked boxes; Aplicar leaves the query in SQLFiltroGlosario
 ''' for FrmGlosario.
 ''' </summary>
 Public Class FrmBuscarGlosario
 
     ' Values for the ? of the query, in order.
     Private ValoresFiltro As New List(Of Object)
+    ' The query of the last search.
+    Private SQLBusqueda As String
 
     ''' <summary>
     ''' Builds the species query with one Like condition per ticked box, stores it in
-    ''' SQLFiltroGlosario and shows how many species it returns.
+    ''' SQLBusqueda and shows how many species it returns.
     ''' </summary>
     Private Sub FiltrarGlosario()
         Dim Casillas() As CheckBox = {CheckBoxEspecie, CheckBoxFormula, CheckBoxSistema, CheckBoxClase, CheckBoxSubclase}
@@ -25,7 +27,7 @@ Public Class FrmBuscarGlosario
             End If
         Next
         Sql &= " ORDER BY Glosario." & Columnas(0)
-        SQLFiltroGlosario = Sql
+        SQLBusqueda = Sql
 
         Try
             lblTotalObjects.Text = Consulta(Sql, ValoresFiltro.ToArray()).Rows.Count
@@ -49,6 +51,7 @@ Public Class FrmBuscarGlosario
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Filter first, so that SQLFiltroGlosario matches the boxes as they are now.
         FiltrarGlosario()
+        SQLFiltroGlosario = SQLBusqueda
         FrmGlosario.ValoresFiltroGlosario = ValoresFiltro
         FrmGlosario.CheckBoxFilter.Visible = True
         FrmGlosario.CheckBoxFilter.Checked = True
@@ -57,7 +60,6 @@ Public Class FrmBuscarGlosario
     End Sub
 
     Private Sub ButtonCancel2_Click(sender As Object, e As EventArgs) Handles ButtonCancel2.Click
-        SQLFiltroGlosario = ""
         Me.Close()
     End Sub
 

@@ -4,9 +4,11 @@ Public Class FrmBuscarMineral
     Dim Dc As OleDb.OleDbCommand = New OleDb.OleDbCommand
     Dim Da As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter
     Dim Ds As DataSet = New DataSet
+    ' The query of the last search. Only Aplicar hands it to SQLFiltroMinerales.
+    Dim SQLBusqueda As String
 
     ''' <summary>
-    ''' Rebuilds the grid from the checked filters and stores the query in SQLFiltroMinerales. The
+    ''' Rebuilds the grid from the checked filters and stores the query in SQLBusqueda. The
     ''' CheckedChanged, CheckStateChanged and TextChanged handlers call it, so it runs on every
     ''' keystroke and tick.
     ''' </summary>
@@ -145,8 +147,8 @@ Public Class FrmBuscarMineral
 
             End If
 
-            ' Holds the exact query shown in the grid. Cancel clears it to an empty string.
-            SQLFiltroMinerales = Sql
+            ' Holds the exact query shown in the grid.
+            SQLBusqueda = Sql
             Com.Connection = Conexion
             Ada = New OleDb.OleDbDataAdapter(Sql, Conexion)
             ' The DataSet, the Fill table name, DataMember and the count below all use the same
@@ -210,8 +212,6 @@ Public Class FrmBuscarMineral
 
     Private Sub ButtonCancel2_Click(sender As Object, e As EventArgs) Handles ButtonCancel2.Click
 
-        ' Clears the stored query so an earlier search is not kept after closing.
-        SQLFiltroMinerales = ""
         Me.Close()
 
     End Sub
@@ -305,6 +305,7 @@ Public Class FrmBuscarMineral
         ' Runs the search first so SQLFiltroMinerales matches the current checkboxes before the
         ' main form is told to filter.
         FiltrarMineral()
+        SQLFiltroMinerales = SQLBusqueda
         FrmMinerales.CheckBoxFilter.Visible = True
         FrmMinerales.CheckBoxFilter.Checked = True
         FrmMinerales.FiltraMDB()

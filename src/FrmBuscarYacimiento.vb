@@ -1,9 +1,10 @@
 Public Class FrmBuscarYacimiento
 
     ''' <summary>
-    ''' Values for the ? of SQLFiltroYacimiento, in order; FrmYacimientos.FiltraMDB uses them in the query.
+    ''' Values for the ? of SQLBusqueda, in order; Aplicar hands both to FrmYacimientos.
     ''' </summary>
     Public ValoresFiltro As New List(Of Object)
+    Private SQLBusqueda As String
 
     Private Sub FrmBuscarYacimiento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If TrueColorVentana = True Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
@@ -24,7 +25,7 @@ Public Class FrmBuscarYacimiento
 
     ''' <summary>
     ''' One Like '%text%' condition per ticked box, joined with And (none: all localities). The query
-    ''' is left in SQLFiltroYacimiento and its values in ValoresFiltro; the grid shows the result and
+    ''' is left in SQLBusqueda and its values in ValoresFiltro; the grid shows the result and
     ''' its count.
     ''' </summary>
     Private Sub FiltrarYac()
@@ -32,16 +33,16 @@ Public Class FrmBuscarYacimiento
         Dim Cajas() As Control = {TextMina, TextLocalidad, TextMunicipio, TextRegion, ComboBoxPais, TextYacimiento}
         Dim Columnas() As String = {"Mina", "Localidad", "Municipio", "Region", "Pais", "Yacimiento"}
         Dim Condiciones As New List(Of String)
-        ValoresFiltro.Clear()
+        ValoresFiltro = New List(Of Object)
         For i As Integer = 0 To Casillas.Length - 1
             If Casillas(i).Checked Then
                 Condiciones.Add("(([Yacimientos].[" & Columnas(i) & "]) Like ?)")
                 ValoresFiltro.Add("%" & Cajas(i).Text & "%")
             End If
         Next
-        SQLFiltroYacimiento = "SELECT [Yacimientos].* FROM [Yacimientos]" & If(Condiciones.Count = 0, "", " WHERE(" & String.Join(" And ", Condiciones) & ")") & " ORDER BY [Yacimientos].Id " & If(OrdenDES, "DESC", "ASC")
+        SQLBusqueda = "SELECT [Yacimientos].* FROM [Yacimientos]" & If(Condiciones.Count = 0, "", " WHERE(" & String.Join(" And ", Condiciones) & ")") & " ORDER BY [Yacimientos].Id " & If(OrdenDES, "DESC", "ASC")
         Try
-            DataGridView1.DataSource = Consulta(SQLFiltroYacimiento, ValoresFiltro.ToArray())
+            DataGridView1.DataSource = Consulta(SQLBusqueda, ValoresFiltro.ToArray())
         Catch ex As Exception
             MessageBox.Show("Error al hacer la consulta..." & ex.Message, "Filtrar")
         End Try
@@ -54,6 +55,8 @@ Public Class FrmBuscarYacimiento
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         FiltrarYac()
+        SQLFiltroYacimiento = SQLBusqueda
+        FrmYacimientos.ValoresFiltroYacimiento = ValoresFiltro
         FrmYacimientos.CheckBoxFilter.Visible = True
         FrmYacimientos.CheckBoxFilter.Checked = True
         FrmYacimientos.FiltraMDB()
@@ -61,7 +64,6 @@ Public Class FrmBuscarYacimiento
     End Sub
 
     Private Sub ButtonCancel2_Click(sender As Object, e As EventArgs) Handles ButtonCancel2.Click
-        SQLFiltroYacimiento = ""
         Me.Close()
     End Sub
 

@@ -84,7 +84,9 @@ Public Class FrmMineralesVisualizador
         End Try
         For Each Foto As DataRow In Fotos.Rows
             Try
-                PictureBoxFoto.Image = Image.FromFile(RutaFOTOS & "/" & Foto("Foto"))
+                Using Archivo As New IO.FileStream(RutaFOTOS & "/" & Foto("Foto"), IO.FileMode.Open, IO.FileAccess.Read)
+                    PictureBoxFoto.Image = New Bitmap(Image.FromStream(Archivo))
+                End Using
                 Exit For
             Catch ex As Exception
             End Try

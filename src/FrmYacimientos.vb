@@ -3,6 +3,9 @@ Imports MiniExcelLibs
 
 Public Class FrmYacimientos
 
+    ' Values for the ? of SQLFiltroYacimiento, in order; FrmBuscarYacimiento writes them.
+    Public ValoresFiltroYacimiento As New List(Of Object)
+
     Private Sub FrmYacimientos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If TrueColorVentana = True Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
         Select Case My.Settings.Lenguaje
@@ -26,7 +29,7 @@ Public Class FrmYacimientos
     ''' Loads the result of the search that FrmBuscarYacimiento left in SQLFiltroYacimiento.
     ''' </summary>
     Public Sub FiltraMDB()
-        MostrarYacimientos(SQLFiltroYacimiento, FrmBuscarYacimiento.ValoresFiltro.ToArray())
+        MostrarYacimientos(SQLFiltroYacimiento, ValoresFiltroYacimiento.ToArray())
     End Sub
 
     Private Sub MostrarYacimientos(ByVal SQL As String, ByVal ParamArray Valores() As Object)
@@ -105,7 +108,7 @@ Public Class FrmYacimientos
     Private Sub AbrirFicha()
         FrmYacimientoNuevo.ShowDialog()
         FrmYacimientoNuevo.Dispose()
-        ConectaMDB()
+        If CheckBoxFilter.Checked Then FiltraMDB() Else ConectaMDB()
     End Sub
 
     ''' <summary>

@@ -12,8 +12,11 @@ Namespace Global.AxAcroPDFLib
 
         Public Property OcxState As AxHost.State
 
+        ' Its own colours, as the viewer paints its own page: the form behind it is black.
         Public Sub New()
             TextAlign = ContentAlignment.MiddleCenter
+            BackColor = SystemColors.Window
+            ForeColor = SystemColors.WindowText
         End Sub
 
         Public Property src As String

@@ -19,6 +19,8 @@ Public Class BiblioTests
                    Assert.Equal("- 1 -", biblio.TextId.Text)
                    Assert.Equal("Mina La Unión.España", biblio.TextYacimiento.Text)
                    Assert.EndsWith("union.pdf", biblio.AxAcroPDF1.src)
+                   ' The viewer's text can be read on the black window.
+                   Assert.NotEqual(biblio.AxAcroPDF1.BackColor.ToArgb(), biblio.AxAcroPDF1.ForeColor.ToArgb())
                    biblio.DataGridViewPDF.CurrentCell = biblio.DataGridViewPDF.Rows(0).Cells(0)
                    Assert.Equal("falta.pdf", biblio.TextPDF.Text)
                    Assert.Equal("", biblio.AxAcroPDF1.src)

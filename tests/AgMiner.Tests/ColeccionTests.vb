@@ -242,6 +242,19 @@ Public Class ColeccionTests
                    Assert.True(f.CheckBoxFilter.Visible And f.CheckBoxFilter.Checked)
                    Assert.Equal(1, f.DataGridView1.Rows.Count)
                    Assert.Equal("PIRITA", f.TextMineral.Text)
+                   ' Another search, filtered but cancelled, leaves the applied one to the refresh after an edit.
+                   Buscar(f, Sub(b)
+                                 Clic(b.CheckBoxFecha)
+                                 b.ButtonFiltro.PerformClick()
+                                 b.ButtonCancel2.PerformClick()
+                             End Sub)
+                   AlAbrir("FrmMineralNuevo", Sub(n)
+                                                  DirectCast(n, FrmMineralNuevo).TextMineral.Text = "Marcasita"
+                                                  DirectCast(n, FrmMineralNuevo).ButtonOK.PerformClick()
+                                              End Sub)
+                   Ctl(Of Button)(f, "btnModifyObject").PerformClick()
+                   Assert.Equal(1, f.DataGridView1.Rows.Count)
+                   Assert.Equal("MARCASITA", f.TextMineral.Text)
                    f.CheckBoxFilter.Checked = False
                    Assert.Equal(4, f.DataGridView1.Rows.Count)
                    Assert.False(f.CheckBoxFilter.Visible)

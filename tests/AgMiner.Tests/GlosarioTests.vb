@@ -96,13 +96,25 @@ Public Class GlosarioTests
                    Assert.Equal({"Cuarzo"}, Columna(glosario.DataGridView1, 1))
                    Assert.Equal("2", glosario.lblTotalVariedades.Text)
                    Assert.True(glosario.CheckBoxFilter.Visible And glosario.CheckBoxFilter.Checked)
+                   ' Another search, filtered but cancelled, leaves the applied one to the refresh after an edit.
+                   AlAbrir("FrmBuscarGlosario", Sub(f)
+                                                    Dim buscar = CType(f, FrmBuscarGlosario)
+                                                    buscar.CheckBoxSubclase.Checked = False
+                                                    buscar.ButtonFiltro.PerformClick()
+                                                    buscar.ButtonCancel2.PerformClick()
+                                                End Sub)
+                   glosario.btnFindObject.PerformClick()
+                   AlAbrir("FrmGlosarioModifica", Sub(f)
+                                                      CType(f, FrmGlosarioModifica).TextFormula.Text = "SiO2 (Fe)"
+                                                      CType(f, FrmGlosarioModifica).ButtonOK.PerformClick()
+                                                  End Sub)
+                   glosario.btnModifyObject.PerformClick()
+                   Assert.Equal({"SiO2 (Fe)"}, Columna(glosario.DataGridView1, 3))
                    glosario.CheckBoxFilter.Checked = False
                    Assert.False(glosario.CheckBoxFilter.Visible)
                    Assert.Equal("3", glosario.lblTotalObjects.Text)
-                   AlAbrir("FrmBuscarGlosario", Sub(f) CType(f, FrmBuscarGlosario).ButtonCancel2.PerformClick())
-                   glosario.btnFindObject.PerformClick()
-                   Assert.Equal("", Global.AgMiner.Principal.SQLFiltroGlosario)
                End Sub)
+        Assert.Empty(Mensajes)
     End Sub
 
     <Fact>

@@ -21,6 +21,8 @@ Public Class VisualizadorEstadisticasTests
             imagen.Save(Path.Combine(Carpeta, "MIN", "cuarzo.png"), ImageFormat.Png)
         End Using
         Ajustes.CfgOrdenDES = True
+        ' The photo folder written as the program writes its default one, with a backslash.
+        Ajustes.CfgRutaFOTOS = Carpeta & "\MIN"
         Return Arrancar()
     End Function
 

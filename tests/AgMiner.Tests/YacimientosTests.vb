@@ -119,6 +119,25 @@ Public Class YacimientosTests
                 y.btnFindObject.PerformClick()
                 Assert.Equal("3", y.lblTotalObjects.Text)
                 Assert.True(y.CheckBoxFilter.Visible And y.CheckBoxFilter.Checked)
+                ' Another search, filtered but cancelled, and an edit leave the applied filter on.
+                AlAbrir("FrmBuscarYacimiento", Sub(f)
+                                                   Dim b As FrmBuscarYacimiento = f
+                                                   b.CheckBoxPais.Checked = False
+                                                   b.ButtonFiltro.PerformClick()
+                                                   b.ButtonCancel2.PerformClick()
+                                               End Sub)
+                y.btnFindObject.PerformClick()
+                Seleccionar(y.DataGridView1, 3)
+                AlAbrir("FrmYacimientoNuevo", Sub(f)
+                                                  CType(f, FrmYacimientoNuevo).TextMina.Text = "Mina E"
+                                                  CType(f, FrmYacimientoNuevo).ButtonOK.PerformClick()
+                                                  CType(f, FrmYacimientoNuevo).ButtonCancel.PerformClick()
+                                              End Sub)
+                y.btnModifyObject.PerformClick()
+                Assert.Equal("3", y.lblTotalObjects.Text)
+                Assert.True(y.CheckBoxFilter.Visible And y.CheckBoxFilter.Checked)
+                Seleccionar(y.DataGridView1, 3)
+                Assert.Equal("Mina E", y.TextMina.Text)
                 y.CheckBoxFilter.Checked = False
                 Assert.Equal("4", y.lblTotalObjects.Text)
                 Assert.False(y.CheckBoxFilter.Visible)
@@ -139,13 +158,10 @@ Public Class YacimientosTests
                 b.ButtonFiltro.PerformClick()
                 Assert.Equal("2", b.lblTotalObjects.Text)
                 Assert.Equal({"%mina%", "%MURCIA%"}, b.ValoresFiltro)
-                Assert.DoesNotContain("Localidad", SQLFiltroYacimiento)
                 b.CheckBoxMina.Checked = False
                 b.CheckBoxRegion.Checked = False
                 b.ButtonFiltro.PerformClick()
                 Assert.Equal("4", b.lblTotalObjects.Text)
-                b.ButtonCancel2.PerformClick()
-                Assert.Equal("", SQLFiltroYacimiento)
             End Sub)
     End Sub
 
