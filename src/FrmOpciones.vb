@@ -7,7 +7,7 @@ Public Class FrmOpciones
 
     Private Sub FrmOpciones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If TrueColorVentana Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
-        ' Idioma_es e Idioma_en no tienen bloque para este formulario: los textos se ponen aquí.
+        ' Idioma_es and Idioma_en have no block for this form: its texts are set here.
         Select Case My.Settings.Lenguaje
             Case 1
                 Me.Text = "Opciones"
@@ -92,7 +92,7 @@ Public Class FrmOpciones
         NumericAltoTexto.Value = AltoTexto
     End Sub
 
-    '   Cada botón "ButtonX" rellena la caja "TextBoxX"
+    '   Each button "ButtonX" fills the box "TextBoxX"
     Private Function CajaDe(Boton As Button) As TextBox
         Return Me.Controls("TextBox" & Mid(Boton.Name, 7))
     End Function
@@ -106,13 +106,13 @@ Public Class FrmOpciones
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then CajaDe(sender).Text = FolderBrowserDialog1.SelectedPath
     End Sub
 
-    '   El color elegido se muestra y se guarda como el color de fondo del propio botón
+    '   The chosen colour is shown and kept as the button's own background colour
     Private Sub ButtonColor_Click(sender As Object, e As EventArgs) Handles ButtonColorInicio.Click, ButtonColorVentana.Click
         ColorDialog1.Color = sender.BackColor
         If ColorDialog1.ShowDialog() = DialogResult.OK Then sender.BackColor = ColorDialog1.Color
     End Sub
 
-    '   La fuente se guarda como el texto de Font.ToString() que lee GetFontByString; el estilo va aparte
+    '   The font is kept as the text of Font.ToString() that GetFontByString reads; the style is kept separately
     Private Sub ButtonFuente_Click(sender As Object, e As EventArgs) Handles ButtonFuente.Click
         If TextBoxFuente.Text <> "" Then FontDialog1.Font = GetFontByString(TextBoxFuente.Text)
         If FontDialog1.ShowDialog() = DialogResult.OK Then
@@ -122,7 +122,7 @@ Public Class FrmOpciones
     End Sub
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
-        ' La fila Id 1 de Configuracion se graba en la base de datos en uso; si falla no se cambia nada.
+        ' Row Id 1 of Configuracion is written to the database in use; if that fails nothing changes.
         Try
             Ejecuta("UPDATE Configuracion SET [Usuario] = ?, [Contraseña] = ?, [Fotoinicio] = ?, [Colorfondoinicio] = ?, [Colorfondoventanas] = ?, [Boolcolorfondoinicio] = ?, [Boolcolorfondoventanas] = ?, [BoolPeso] = ?, [BoolTasacion] = ?, [BoolLocTipo] = ? WHERE [Id] = 1",
                     TextBoxUsuario.Text, TextBoxFuente.Text, TextBoxFotoInicio.Text, CStr(ButtonColorInicio.BackColor.ToArgb()), CStr(ButtonColorVentana.BackColor.ToArgb()),

@@ -5,7 +5,7 @@ Public Class FrmSplashScreen
 
     Private Sub FrmSplashScreen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If TrueColorVentana Then Me.BackColor = Color.FromArgb(CInt(ColorVentana))
-        ' Idioma_es e Idioma_en no tienen bloque para este formulario: los textos se ponen aquí.
+        ' Idioma_es and Idioma_en have no block for this form: its texts are set here.
         Select Case My.Settings.Lenguaje
             Case 1
                 Me.Text = "Acerca de"

@@ -131,7 +131,7 @@ Public Class FrmYacimientos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try
-        ConectaMDB()
+        If CheckBoxFilter.Checked Then FiltraMDB() Else ConectaMDB()
     End Sub
 
     Private Sub btnFindObject_Click(sender As Object, e As EventArgs) Handles btnFindObject.Click

@@ -91,15 +91,22 @@ Public Class YacimientosTests
     End Sub
 
     <Fact>
-    Public Sub Borrar_pregunta_y_quita_el_yacimiento_y_sus_fotos()
+    Public Sub Borrar_pregunta_y_quita_el_yacimiento_y_sus_fotos_con_el_filtro_puesto()
         Run(Sub()
                 Preparar().YacimientosToolStripMenuItem.PerformClick()
                 Dim y = Formularios.FrmYacimientos
+                AlAbrir("FrmBuscarYacimiento", Sub(f)
+                                                   CType(f, FrmBuscarYacimiento).CheckBoxPais.Checked = True
+                                                   CType(f, FrmBuscarYacimiento).ComboBoxPais.Text = "España"
+                                                   CType(f, FrmBuscarYacimiento).Button1.PerformClick()
+                                               End Sub)
+                y.btnFindObject.PerformClick()
                 Seleccionar(y.DataGridView1, 1)
                 Respuesta = DialogResult.Yes
                 y.btnDeleteObject.PerformClick()
                 Assert.Equal("¿Desea realmente eliminar este yacimiento de la base de datos?", Assert.Single(Mensajes))
-                Assert.Equal("3", y.lblTotalObjects.Text)
+                Assert.Equal("2", y.lblTotalObjects.Text)
+                Assert.True(y.CheckBoxFilter.Visible And y.CheckBoxFilter.Checked)
                 Assert.Equal(0, Consulta("SELECT * FROM Yacimientos WHERE Id = 1").Rows.Count)
                 Assert.Equal(0, Consulta("SELECT * FROM [Fotos de Yacimientos]").Rows.Count)
             End Sub)
