@@ -32,6 +32,13 @@ Public Class FrmYacimientos
         MostrarYacimientos(SQLFiltroYacimiento, ValoresFiltroYacimiento.ToArray())
     End Sub
 
+    ''' <summary>
+    ''' Reloads the list as it was: filtered or whole.
+    ''' </summary>
+    Private Sub Recarga()
+        If CheckBoxFilter.Checked Then FiltraMDB() Else ConectaMDB()
+    End Sub
+
     Private Sub MostrarYacimientos(ByVal SQL As String, ByVal ParamArray Valores() As Object)
         Try
             DataGridView1.DataSource = Consulta(SQL, Valores)
@@ -108,7 +115,7 @@ Public Class FrmYacimientos
     Private Sub AbrirFicha()
         FrmYacimientoNuevo.ShowDialog()
         FrmYacimientoNuevo.Dispose()
-        If CheckBoxFilter.Checked Then FiltraMDB() Else ConectaMDB()
+        Recarga()
     End Sub
 
     ''' <summary>
@@ -131,7 +138,7 @@ Public Class FrmYacimientos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try
-        If CheckBoxFilter.Checked Then FiltraMDB() Else ConectaMDB()
+        Recarga()
     End Sub
 
     Private Sub btnFindObject_Click(sender As Object, e As EventArgs) Handles btnFindObject.Click
