@@ -48,6 +48,7 @@ Public Class FrmComprobarFotos
             DB.Open()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            Exit Sub
         End Try
         Dc.Connection = DB
         Da = New OleDbDataAdapter(SQL, DB)
@@ -119,12 +120,12 @@ Public Class FrmComprobarFotos
         Dim Conex As String
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
         Dim conexionmensaje As New OleDbConnection(Conex)
-        ' One connection serves every file's query in the loop below.
-        conexionmensaje.Open()
         Dim SQL As String
         Dim cont As Long = 0
         ListBox2.Items.Clear()
         Try
+            ' One connection serves every file's query in the loop below.
+            conexionmensaje.Open()
             ' "*.*" with SearchTopLevelOnly takes every file of any extension, but not subfolders.
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Principal.RutaFOTOS & "\", FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                 Dim foto As String
@@ -159,6 +160,7 @@ Public Class FrmComprobarFotos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
+        conexionmensaje.Close()
 
     End Sub
 
@@ -189,6 +191,7 @@ Public Class FrmComprobarFotos
             DB.Open()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            Exit Sub
         End Try
         Dc.Connection = DB
         Da = New OleDbDataAdapter(SQL, DB)
@@ -249,11 +252,11 @@ Public Class FrmComprobarFotos
         Dim Conex As String
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
         Dim conexionmensaje As New OleDbConnection(Conex)
-        conexionmensaje.Open()
         Dim SQL As String
         Dim cont As Long = 0
         ListBox4.Items.Clear()
         Try
+            conexionmensaje.Open()
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Principal.RutaYAC & "\", FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                 Dim foto As String
                 foto = IO.Path.GetFileName(foundFile)
@@ -283,6 +286,7 @@ Public Class FrmComprobarFotos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
+        conexionmensaje.Close()
 
     End Sub
 
@@ -312,6 +316,7 @@ Public Class FrmComprobarFotos
             DB.Open()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            Exit Sub
         End Try
         Dc.Connection = DB
         Da = New OleDbDataAdapter(SQL, DB)
@@ -372,11 +377,11 @@ Public Class FrmComprobarFotos
         Dim Conex As String
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
         Dim conexionmensaje As New OleDbConnection(Conex)
-        conexionmensaje.Open()
         Dim SQL As String
         Dim cont As Long = 0
         ListBox6.Items.Clear()
         Try
+            conexionmensaje.Open()
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Principal.RutaSAL & "\", FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                 Dim foto As String
                 foto = IO.Path.GetFileName(foundFile)
@@ -406,6 +411,7 @@ Public Class FrmComprobarFotos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
+        conexionmensaje.Close()
     End Sub
 
     ''' <summary>
@@ -447,7 +453,7 @@ Public Class FrmComprobarFotos
                     If ComprobarFoto(ruta) Then
                         FrmVerFoto.PictureBox1.Visible = True
                         FrmVerFoto.wmpPLAYER.Visible = False
-                        FrmVerFoto.PictureBox1.Image = Image.FromStream(ArchivoALEER)
+                        FrmVerFoto.PictureBox1.Image = New Bitmap(Image.FromStream(ArchivoALEER))
                         Application.DoEvents()
                         ArchivoALEER.Dispose()
                         ArchivoALEER.Close()
@@ -497,7 +503,7 @@ Public Class FrmComprobarFotos
                     If ComprobarFoto(ruta) Then
                         FrmVerFoto.PictureBox1.Visible = True
                         FrmVerFoto.wmpPLAYER.Visible = False
-                        FrmVerFoto.PictureBox1.Image = Image.FromStream(ArchivoALEER)
+                        FrmVerFoto.PictureBox1.Image = New Bitmap(Image.FromStream(ArchivoALEER))
                         Application.DoEvents()
                         ArchivoALEER.Dispose()
                         ArchivoALEER.Close()
@@ -544,7 +550,7 @@ Public Class FrmComprobarFotos
                     If ComprobarFoto(ruta) Then
                         FrmVerFoto.PictureBox1.Visible = True
                         FrmVerFoto.wmpPLAYER.Visible = False
-                        FrmVerFoto.PictureBox1.Image = Image.FromStream(ArchivoALEER)
+                        FrmVerFoto.PictureBox1.Image = New Bitmap(Image.FromStream(ArchivoALEER))
                         Application.DoEvents()
                         ArchivoALEER.Dispose()
                         ArchivoALEER.Close()

@@ -37,14 +37,14 @@ Public Class FrmActualizarBD
         Dim sql As String = "SELECT [Coleccion de minerales].* FROM [Coleccion de minerales] ORDER BY [Coleccion de minerales].Idmin"
 
         Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
-        ' A failed Open is only reported. Fill below opens the connection on its own and raises
-        ' its own error if that also fails.
+        ' A failed Open is reported and the grid is left empty.
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
             DB.Open()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            Exit Sub
         End Try
 
         Dc.Connection = DB
@@ -682,9 +682,13 @@ Public Class FrmActualizarBD
                 Peso = CType(row.Cells(10).Value, Integer)
             End If
 
-            ' Column 11 has no empty check, so its cell must convert to Boolean. Concatenated
-            ' below, it gives True or False, which Access SQL takes as literals.
-            Bloqueado = CType(row.Cells(11).Value, Boolean)
+            ' An empty cell is an unlocked record. Concatenated below, the flag gives True or
+            ' False, which Access SQL takes as literals.
+            If String.IsNullOrEmpty(row.Cells(11).FormattedValue.ToString()) Then
+                Bloqueado = False
+            Else
+                Bloqueado = CType(row.Cells(11).Value, Boolean)
+            End If
 
             If String.IsNullOrEmpty(row.Cells(13).FormattedValue.ToString()) Then
                 Info = ""
@@ -716,8 +720,12 @@ Public Class FrmActualizarBD
                 Tasador = CType(row.Cells(16).Value, String)
             End If
 
-            ' Like Bloqueado, with no empty check.
-            LocTipo = CType(row.Cells(17).Value, Boolean)
+            ' Like Bloqueado, an empty cell is False.
+            If String.IsNullOrEmpty(row.Cells(17).FormattedValue.ToString()) Then
+                LocTipo = False
+            Else
+                LocTipo = CType(row.Cells(17).Value, Boolean)
+            End If
 
             ' An Id of zero or below stops the import like an empty one, but without reloading the
             ' table or updating the counter.

@@ -28,6 +28,7 @@ Public Class FrmBiblio
             ACCbdcon.Open()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            Exit Sub
         End Try
 
         ACCcmd.Connection = ACCbdcon
@@ -116,9 +117,7 @@ Public Class FrmBiblio
                 TextYacimiento.Text = ""
             Else
                 TextIdYac.Text = Convert.ToString(DataGridViewPDF.CurrentRow.Cells(1).Value)
-                ' Convert.ToInt16 accepts deposit ids from -32768 to 32767 only; a larger value
-                ' throws OverflowException, which the Catch below reports.
-                FiltrarYac(Convert.ToInt16(DataGridViewPDF.CurrentRow.Cells(1).Value))
+                FiltrarYac(Convert.ToInt32(DataGridViewPDF.CurrentRow.Cells(1).Value))
             End If
             ' A missing file empties the viewer rather than leaving the previous document on screen.
             If My.Computer.FileSystem.FileExists(RutaPDF + "\" + TextPDF.Text) Then
@@ -182,6 +181,7 @@ Public Class FrmBiblio
     Private Sub BtnDeleteObject_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnDeleteObject.Click
         Dim XRuta As String = RutaBD
         Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & XRuta & ";"
+        Dim AccesoBD As OleDbConnection = New OleDbConnection(CadenaConOLE)
         Try
             ' Respuesta starts as No, so a Lenguaje other than 1 or 2 exits without deleting.
             Dim Respuesta = MsgBoxResult.No
@@ -192,7 +192,6 @@ Public Class FrmBiblio
                     Respuesta = MsgBox("Do you really want to delete this PDF file from the database?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atention")
             End Select
             If Respuesta = MsgBoxResult.No Then Exit Sub
-            Dim AccesoBD As OleDbConnection = New OleDbConnection(CadenaConOLE)
             Dim SentenciaSQL As OleDbCommand
 
             AccesoBD.Open()
@@ -204,6 +203,7 @@ Public Class FrmBiblio
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            AccesoBD.Close()
         End Try
 
         ' Reloads even when the delete failed, so the grid and count always match the table.

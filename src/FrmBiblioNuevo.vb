@@ -31,16 +31,17 @@ Public Class FrmBiblioNuevo
         OpenFileDialog1.FileName = ""
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            If System.IO.Path.GetExtension(OpenFileDialog1.FileName) <> ".pdf" Then
+            If System.IO.Path.GetExtension(OpenFileDialog1.FileName).ToLower() <> ".pdf" Then
                 Select Case My.Settings.Lenguaje
                     Case 1
                         MsgBox("¡La extensión del archivo no es pdf!.", MsgBoxStyle.Information, "Error")
                     Case 2
                         MsgBox("The file extension is not pdf!.", MsgBoxStyle.Information, "Error")
                 End Select
+            Else
+                ' Only the file name is kept, not its folder.
+                TextBoxPdf.Text = System.IO.Path.GetFileName(OpenFileDialog1.FileName)
             End If
-            ' Only the file name is kept, not its folder.
-            TextBoxPdf.Text = System.IO.Path.GetFileName(OpenFileDialog1.FileName)
         End If
         Me.Cursor = Cursors.Default
     End Sub
@@ -73,6 +74,7 @@ Public Class FrmBiblioNuevo
             conn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            conn.Close()
         End Try
     End Sub
     Private Sub FrmBiblioNuevo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -229,18 +231,24 @@ Public Class FrmBiblioNuevo
         Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD_DeParaB & ";"
 
         Connection = New OleDbConnection(rutaconfig)
-        Connection.Open()
-
-        'comprobar si existe
-        Dim sqlValida As String
-        sqlValida = "select * from [Biblio] where [Biblio].Id = ?"
-        Dim da2 As OleDbDataAdapter
-
-        da2 = New OleDbDataAdapter(sqlValida, Connection)
-        da2.SelectCommand.Parameters.AddWithValue("?", TextId.Text)
-
         Dim ds2 As New DataSet("check")
-        da2.Fill(ds2, "check")
+        Try
+            Connection.Open()
+
+            'comprobar si existe
+            Dim sqlValida As String
+            sqlValida = "select * from [Biblio] where [Biblio].Id = ?"
+            Dim da2 As OleDbDataAdapter
+
+            da2 = New OleDbDataAdapter(sqlValida, Connection)
+            da2.SelectCommand.Parameters.AddWithValue("?", TextId.Text)
+
+            da2.Fill(ds2, "check")
+        Catch ex As Exception
+            MessageBox.Show("Error al hacer la consulta..." & ex.Message, "Insertar nuevo ejemplar")
+            Connection.Close()
+            Exit Sub
+        End Try
         ' An existing row with this Id stops the save and hands the id back to the user for
         ' editing.
         If ds2.Tables("check").Rows.Count <> 0 Then
@@ -281,6 +289,8 @@ Public Class FrmBiblioNuevo
             MyCommand.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show("Error al grabar el registro..." & ex.Message, "Insertar nuevo ejemplar")
+            ' The dialog stays open with what was entered.
+            Exit Sub
         Finally
             Connection.Close()
         End Try

@@ -33,9 +33,9 @@ Public Class FrmBuscarMineral
 
         Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBase & ";"
         Dim Conexion As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection(Cadena)
-        Conexion.Open()
 
         Try
+            Conexion.Open()
 
             ' With no filter ticked, the whole table is listed in the order set by OrdenDES.
             If CheckBoxN.Checked = False And CheckBoxMineral.Checked = False And CheckBloqueados.Checked = False And CheckBoxVariedad.Checked = False And CheckBoxYacimiento.Checked = False And CheckBoxPais.Checked = False And CheckBoxFecha.Checked = False Then
@@ -47,8 +47,9 @@ Public Class FrmBuscarMineral
 
             ElseIf CheckBoxN.Checked = True Then
                 ' The number search wins over every other filter, including unprotected records.
-                ' TextNum_KeyPress only lets digits and control keys into TextNum.
-                Sql = "SELECT [Coleccion de minerales].* FROM [Coleccion de minerales] WHERE ((([Coleccion de minerales].IdMin)=" & CLng(TextNum.Text) & "))"
+                ' TextNum_KeyPress only lets digits and control keys into TextNum, and an empty box
+                ' is number 0, which no record has.
+                Sql = "SELECT [Coleccion de minerales].* FROM [Coleccion de minerales] WHERE ((([Coleccion de minerales].IdMin)=" & Val(TextNum.Text) & "))"
 
             Else
                 ' This branch is reached only when at least one filter other than the number is
@@ -197,7 +198,7 @@ Public Class FrmBuscarMineral
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Error al hacer la consulta..." & ex.Message, "Filtrar")
         Finally
             Conexion.Close()
         End Try
@@ -503,9 +504,11 @@ Public Class FrmBuscarMineral
             Da = New OleDb.OleDbDataAdapter(Cmd)
             Da.Fill(Set1, NombreTabla)
 
-            ' With no countries, the grid load and the language change below are skipped, and the
-            ' designer's Spanish texts stay.
+            ' With no countries the combo stays unbound, but the grid and the texts are still
+            ' loaded.
             If (Set1.Tables(NombreTabla).Rows.Count = 0) Then 'la tabla no tiene datos
+                ConectaMDB()
+                Cambiar_Idioma()
                 Exit Sub
             End If
 
@@ -530,6 +533,8 @@ Public Class FrmBuscarMineral
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            Conn.Close()
         End Try
     End Sub
 

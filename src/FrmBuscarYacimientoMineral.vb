@@ -39,10 +39,9 @@ Public Class FrmBuscarYacimientoMineral
         Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & (RutaBaseDatos & ";")
         Dim MyCon As OleDbConnection = New OleDbConnection(Cnstring)
 
-        ' Opened before the Try, so the Finally close only runs for a connection that did open.
-        MyCon.Open()
-
         Try
+            ' A connection that fails to open is reported by the Catch below.
+            MyCon.Open()
 
             ' The WHERE clause opens here and closes after all filters. The first checked filter
             ' adds its condition bare and sets Continuar; every later one uses its " And" form.
@@ -253,6 +252,8 @@ Public Class FrmBuscarYacimientoMineral
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            conexion.Close()
         End Try
 
     End Sub

@@ -239,6 +239,7 @@ Public Class FrmMDIPrincipal
         Catch ex As Exception
             MessageBox.Show(ex.Message,
                             "Configuration", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            cn2.Close()
             Exit Sub
         End Try
 
@@ -523,6 +524,7 @@ Public Class FrmMDIPrincipal
             cn2.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            cn2.Close()
             Exit Sub
         End Try
 

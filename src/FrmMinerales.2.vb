@@ -28,6 +28,7 @@ Partial Public Class FrmMinerales
             DB.Open()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            Exit Sub
         End Try
 
         With Dc
@@ -208,6 +209,7 @@ Partial Public Class FrmMinerales
             DB.Open()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            Exit Sub
         End Try
 
         With Dc

@@ -348,6 +348,9 @@ Partial Public Class FrmMinerales
                         wmpPLAYER.URL = RutaFOTOS & "\" & MatrizFotos(i, 0)
                     End If
                 Else
+                    ' A missing file shows the placeholder, even where a video was playing.
+                    wmpPLAYER.Visible = False
+                    PictureBoxFoto.Visible = True
                     Try
                         PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AGMinerMin.jpg")
                     Catch ex As Exception

@@ -56,12 +56,13 @@ Partial Public Class FrmMinerales
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
+            ' The mineral stays, so its photo rows stay too.
+            ElIndice = ""
         End Try
         ConectaMDB()
-        ' ElIndice stays empty when the confirmation or CurrentRow failed before it was read, and
-        ' AndAlso then skips the photo lookup, so an empty string never reaches the Long
-        ' parameter, where the conversion would throw. Once the id was read, the photo rows are
-        ' removed whether or not the mineral delete succeeded.
+        ' ElIndice is empty when the confirmation, CurrentRow or the delete failed, and AndAlso
+        ' then skips the photo lookup, so an empty string never reaches the Long parameter, where
+        ' the conversion would throw.
         If ElIndice <> "" AndAlso VerSiHayfotosMin(ElIndice) Then
             Try
                 Dim dbLocalCnn = New OleDbConnection(Cadena)

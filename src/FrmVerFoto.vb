@@ -38,21 +38,24 @@ Public Class FrmVerFoto
             My.Computer.FileSystem.DeleteFile(TextArchivo.Text, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.DeletePermanently, FileIO.UICancelOption.DoNothing)
 
             ' Removes the entry selected in FrmComprobarFotos, so that selection must still be the
-            ' file shown here. Values other than 2, 4 or 6 leave every list unchanged.
-            Select Case listboxnumero
-                Case 2
-                    FrmComprobarFotos.ListBox2.Items.RemoveAt(FrmComprobarFotos.ListBox2.SelectedIndex)
+            ' file shown here. Values other than 2, 4 or 6 leave every list unchanged, and so does
+            ' a delete cancelled in the shell's own dialog.
+            If Not My.Computer.FileSystem.FileExists(TextArchivo.Text) Then
+                Select Case listboxnumero
+                    Case 2
+                        FrmComprobarFotos.ListBox2.Items.RemoveAt(FrmComprobarFotos.ListBox2.SelectedIndex)
 
 
-                Case 4
-                    FrmComprobarFotos.ListBox4.Items.RemoveAt(FrmComprobarFotos.ListBox4.SelectedIndex)
+                    Case 4
+                        FrmComprobarFotos.ListBox4.Items.RemoveAt(FrmComprobarFotos.ListBox4.SelectedIndex)
 
 
-                Case 6
-                    FrmComprobarFotos.ListBox6.Items.RemoveAt(FrmComprobarFotos.ListBox6.SelectedIndex)
+                    Case 6
+                        FrmComprobarFotos.ListBox6.Items.RemoveAt(FrmComprobarFotos.ListBox6.SelectedIndex)
 
 
-            End Select
+                End Select
+            End If
 
         End If
 

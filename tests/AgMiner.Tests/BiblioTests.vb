@@ -62,8 +62,13 @@ Public Class BiblioTests
                                                  Dim nuevo = DirectCast(f, FrmBiblioNuevo)
                                                  nuevo.TextId.Text = "1"
                                                  nuevo.TextBoxPdf.Text = "otro.pdf"
+                                                 ' A database that can't be opened is reported and the dialog stays.
+                                                 File.Move(RutaBD, RutaBD & ".aparte")
                                                  nuevo.ButtonOK.PerformClick()
-                                                 Assert.Contains("YA EXISTE", Mensajes.Single())
+                                                 Assert.StartsWith("Error al hacer la consulta...", Mensajes.Single())
+                                                 File.Move(RutaBD & ".aparte", RutaBD)
+                                                 nuevo.ButtonOK.PerformClick()
+                                                 Assert.Contains("YA EXISTE", Mensajes.Last())
                                                  nuevo.TextId.Text = "9"
                                                  nuevo.ButtonOK.PerformClick()
                                              End Sub)

@@ -215,6 +215,8 @@ Public Class ColeccionTests
                                  Clic(b.CheckBoxN)
                                  b.TextNum.Text = "12"
                                  Assert.Equal("1", cuenta())
+                                 b.TextNum.Text = ""
+                                 Assert.Equal("0", cuenta())
                                  Clic(b.CheckBoxN)
                                  Clic(b.CheckBoxMineral)
                                  b.TextMineral.Text = "ita"

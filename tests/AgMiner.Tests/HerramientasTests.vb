@@ -185,8 +185,10 @@ Public Class HerramientasTests
                 Respuesta = DialogResult.Yes
                 frm.Button3.PerformClick()
 
-                Assert.Equal("1 / 1", Texto(frm, "lblTotalObjects2"))
-                Assert.Equal({"Pirita", "nota", "info", True}, Consulta("SELECT Mineral, Notas, Info, LocTipo FROM [Coleccion de minerales] WHERE IdMin = 3").Rows(0).ItemArray)
+                Assert.Equal("2 / 2", Texto(frm, "lblTotalObjects2"))
+                Assert.Equal({"Pirita", "nota", "info", False, True}, Consulta("SELECT Mineral, Notas, Info, Bloqueado, LocTipo FROM [Coleccion de minerales] WHERE IdMin = 3").Rows(0).ItemArray)
+                ' Empty Bloqueado and LocTipo cells are False.
+                Assert.Equal({"Cuarzo", False, False}, Consulta("SELECT Mineral, Bloqueado, LocTipo FROM [Coleccion de minerales] WHERE IdMin = 4").Rows(0).ItemArray)
             End Sub)
     End Sub
 

@@ -20,12 +20,39 @@ Public Class InicioTests
     End Sub
 
     <Fact>
-    Public Sub SinBaseDeDatosLoDice()
-        Ui.Run(Sub()
-                   File.Delete(RutaBD)
-                   Arrancar()
-               End Sub)
-        Assert.Contains("no encontrada", Mensajes.First())
+    Public Sub SinBaseDeDatosLoDiceYLosModulosAbrenVacios()
+        ' Mono hands an exception thrown in a window's Load to this event instead of to the caller.
+        Dim fallos As New List(Of Exception)
+        Dim anotar As Threading.ThreadExceptionEventHandler = Sub(o, e) fallos.Add(e.Exception)
+        AddHandler Application.ThreadException, anotar
+        Try
+            Ui.Run(Sub()
+                       File.Delete(RutaBD)
+                       Dim principal = Arrancar()
+                       Assert.Contains("no encontrada", Mensajes.First())
+                       principal.ColecciónDeMineralesToolStripMenuItem.PerformClick()
+                       principal.BibliotecaToolStripMenuItem.PerformClick()
+                       principal.ImportarDatosDeVersiónAnteriorToolStripMenuItem.PerformClick()
+                       principal.ChequeoDeFotosToolStripMenuItem.PerformClick()
+                       Application.DoEvents()
+                       Formularios.FrmComprobarFotos.ButtonCalcular.PerformClick()
+                       ' A search applied to the collection is reported the same way.
+                       AlAbrir("FrmBuscarMineral", Sub(f)
+                                                       Clic(DirectCast(f, FrmBuscarMineral).CheckBoxN)
+                                                       DirectCast(f, FrmBuscarMineral).Button1.PerformClick()
+                                                   End Sub)
+                       Ctl(Of Button)(Formularios.FrmMinerales, "btnFindObject").PerformClick()
+                       Assert.Equal({"FrmInicio", "FrmMinerales", "FrmBiblio"}, principal.MdiChildren.Select(Function(f) f.Name))
+                       Assert.True(Formularios.FrmActualizarBD.Visible And Formularios.FrmComprobarFotos.Visible)
+                   End Sub)
+        Finally
+            RemoveHandler Application.ThreadException, anotar
+        End Try
+        Assert.Empty(fallos)
+        ' The start's two, then collection, library, import, the photo check's six checks, and the
+        ' search's load, its ticked number, its Aplicar and the collection's filter.
+        Assert.Equal(15, Mensajes.Count)
+        Assert.All(Mensajes.Skip(1), Sub(m) Assert.Contains("Could not find file", m))
     End Sub
 
     <Fact>

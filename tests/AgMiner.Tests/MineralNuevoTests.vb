@@ -107,6 +107,11 @@ Public Class MineralNuevoTests
                                                                           Evento(y.CheckBoxYacimiento, "OnClick", EventArgs.Empty)
                                                                           y.TextYacimiento.Text = "farges"
                                                                           Assert.Equal(1, y.DataGridView1.Rows.Count)
+                                                                          ' A database that can't be opened is reported.
+                                                                          File.Move(RutaBD, RutaBD & ".aparte")
+                                                                          y.TextYacimiento.Text = "farge"
+                                                                          Assert.StartsWith("Error al hacer la consulta...", Mensajes.Single())
+                                                                          File.Move(RutaBD & ".aparte", RutaBD)
                                                                           y.Button1.PerformClick()
                                                                       End Sub)
                                 n.Button1.PerformClick()
@@ -115,7 +120,7 @@ Public Class MineralNuevoTests
                                 n.ButtonCancel.PerformClick()
                             End Sub, 1)
                End Sub)
-        Assert.Empty(Mensajes)
+        Assert.Single(Mensajes)
     End Sub
 
     <Fact>
