@@ -334,12 +334,11 @@ Partial Public Class FrmMinerales
                     If ComprobarFoto(MatrizFotos(i, 0)) = True Then
                         PictureBoxFoto.Visible = True
                         wmpPLAYER.Visible = False
-                        ' The stream is opened read-only.
-                        Dim streamFoto As New FileStream(RutaFOTOS & "\" & MatrizFotos(i, 0), FileMode.Open, FileAccess.Read)
-                        PictureBoxFoto.Image = Image.FromStream(streamFoto)
-                        CorrectOrientation(PictureBoxFoto.Image)
-                        streamFoto.Dispose()
-                        streamFoto.Close()
+                        ' The stream is opened read-only, and closed even when the picture can't be decoded.
+                        Using streamFoto As New FileStream(RutaFOTOS & "\" & MatrizFotos(i, 0), FileMode.Open, FileAccess.Read)
+                            PictureBoxFoto.Image = Image.FromStream(streamFoto)
+                            CorrectOrientation(PictureBoxFoto.Image)
+                        End Using
                     Else
                         PictureBoxFoto.Visible = False
                         wmpPLAYER.Visible = True
@@ -386,11 +385,15 @@ Partial Public Class FrmMinerales
             PictureBoxFoto.Visible = True
             ' A missing file shows the placeholder image instead of an error.
             If File.Exists(RutaFOTOS & "\" & MatrizFotosJPG(i, 0)) Then
-                Dim streamFoto As New FileStream(RutaFOTOS & "\" & MatrizFotosJPG(i, 0), FileMode.Open, FileAccess.Read)
-                PictureBoxFoto.Image = Image.FromStream(streamFoto)
-                CorrectOrientation(PictureBoxFoto.Image)
-                streamFoto.Dispose()
-                streamFoto.Close()
+                ' A picture that can't be decoded is reported, and its stream is closed.
+                Try
+                    Using streamFoto As New FileStream(RutaFOTOS & "\" & MatrizFotosJPG(i, 0), FileMode.Open, FileAccess.Read)
+                        PictureBoxFoto.Image = Image.FromStream(streamFoto)
+                        CorrectOrientation(PictureBoxFoto.Image)
+                    End Using
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
             Else
                 Try
                     PictureBoxFoto.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AGMinerMin.jpg")
@@ -489,9 +492,9 @@ Partial Public Class FrmMinerales
         If GroupInfo.Visible = True Then GroupInfo.Refresh()
 
         If TextVariedad.Text = "" Then
-            ' Without a variety, the second formula box moves up into the freed space. With Height
-            ' 20 it moves 20 / 1.5 ≈ 13.3, stored as 13 because Top is an integer.
-            TextFormula2.Top = topformula - TextFormula2.Height / 1.5
+            ' Without a variety, the second formula box moves up by 0.8 of its height, as in the
+            ' other navigation handlers. With Height 20 it moves up 16.
+            TextFormula2.Top = topformula - TextFormula2.Height * 0.8
         Else
             TextFormula2.Top = topformula
         End If

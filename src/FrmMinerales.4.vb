@@ -23,6 +23,7 @@ Partial Public Class FrmMinerales
         'Elimina el registro actual en el datagrid y en la base de datos
         Rutadb = Principal.RutaBD
         Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Rutadb & ";"
+        Dim dbLocalCnn = New OleDbConnection(Cadena)
         Try
             ' With a Lenguaje value other than 1 or 2 no prompt is shown and this default cancels
             ' the delete.
@@ -43,7 +44,6 @@ Partial Public Class FrmMinerales
                 ' value makes CLng throw inside the Try.
                 ElIndice = Convert.ToString(DataGridView1.CurrentRow.Cells(0).Value)
 
-                Dim dbLocalCnn = New OleDbConnection(Cadena)
                 dbLocalCnn.Open()
                 Dim LocalCmd = New OleDbCommand(
                     "DELETE FROM [Coleccion de minerales] WHERE (([Coleccion de minerales].[IdMin]) = ?)", dbLocalCnn)
@@ -55,6 +55,7 @@ Partial Public Class FrmMinerales
             End If
 
         Catch ex As Exception
+            dbLocalCnn.Close()
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
             ' The mineral stays, so its photo rows stay too.
             ElIndice = ""
@@ -64,8 +65,8 @@ Partial Public Class FrmMinerales
         ' then skips the photo lookup, so an empty string never reaches the Long parameter, where
         ' the conversion would throw.
         If ElIndice <> "" AndAlso VerSiHayfotosMin(ElIndice) Then
+            dbLocalCnn = New OleDbConnection(Cadena)
             Try
-                Dim dbLocalCnn = New OleDbConnection(Cadena)
                 dbLocalCnn.Open()
                 Dim strSQL As String = "DELETE FROM [Fotos de minerales] WHERE(([Fotos de minerales].[Idminer]) = ?)"
                 Dim LocalCmd = New OleDbCommand(strSQL, dbLocalCnn)
@@ -73,6 +74,7 @@ Partial Public Class FrmMinerales
                 LocalCmd.ExecuteNonQuery()
                 dbLocalCnn.Close()
             Catch ex As Exception
+                dbLocalCnn.Close()
                 MsgBox(ex.Message, MsgBoxStyle.Information, "")
             End Try
             ConectaMDB()
@@ -105,6 +107,7 @@ Partial Public Class FrmMinerales
             End If
             Dtb.Close()
         Catch ex As Exception
+            Dtb.Close()
             Mensaje = ex.Message()
             MessageBox.Show(Mensaje)
         End Try
@@ -226,6 +229,7 @@ Partial Public Class FrmMinerales
             End If
             Dtb.Close()
         Catch ex As Exception
+            Dtb.Close()
             Mensaje = ex.Message()
             MessageBox.Show(Mensaje)
         End Try
@@ -284,24 +288,24 @@ Partial Public Class FrmMinerales
         Dim cadena As String
         cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Rutadb & ";"
         Try
-            ' If Open fails the message is shown, but Fill below still runs on the same connection
-            ' and its exception propagates to the caller.
+            ' If Open or Fill fails the message is shown, the connection is closed and the count is 0.
             DB = New OleDbConnection(cadena)
             Dc = New OleDbCommand(cad) 'Indica qué es lo que ejecutará
             DB.Open()
+
+            Dc.Connection = DB 'Qué base de datos se va a utilizar
+
+            Da = New OleDbDataAdapter(cad, DB)
+            ' The bracketed name is used for both Fill and the Tables lookup, so the two must stay
+            ' identical.
+            Ds = New DataSet(tabla)
+            Da.Fill(Ds, tabla)
+            NumProtegidos = Ds.Tables(tabla).Rows.Count
+            DB.Close()
         Catch ex As Exception
+            DB.Close()
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try
-
-        Dc.Connection = DB 'Qué base de datos se va a utilizar
-
-        Da = New OleDbDataAdapter(cad, DB)
-        ' The bracketed name is used for both Fill and the Tables lookup, so the two must stay
-        ' identical.
-        Ds = New DataSet(tabla)
-        Da.Fill(Ds, tabla)
-        NumProtegidos = Ds.Tables(tabla).Rows.Count
-        DB.Close()
         Return NumProtegidos
     End Function
 
