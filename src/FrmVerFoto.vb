@@ -11,16 +11,16 @@ Public Class FrmVerFoto
 
         ' Starts as No so that a language setting other than 1 or 2 cancels the delete without
         ' asking.
-        Dim gr As Object = MsgBoxResult.No
+        Dim Respuesta As Object = MsgBoxResult.No
         Select Case My.Settings.Lenguaje
             Case 1
-                gr = MsgBox("¿Desea realmente eliminar esta foto la base de datos?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atención")
+                Respuesta = MsgBox("¿Desea realmente eliminar esta foto la base de datos?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atención")
             Case 2
-                gr = MsgBox("Do you really want to delete this photo from the database?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atention")
+                Respuesta = MsgBox("Do you really want to delete this photo from the database?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atention")
 
 
         End Select
-        If gr = MsgBoxResult.No Then
+        If Respuesta = MsgBoxResult.No Then
             Exit Sub
         End If
 
