@@ -446,8 +446,8 @@ Public Class FrmMDIPrincipal
     ''' then records the backup date in Configuracion.
     ''' </summary>
     Private Sub CopiaSeguridadBDToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopiaSeguridadBDToolStripMenuItem.Click
-        Dim Name As String
-        Name = IO.Path.GetFileName(RutaBD)
+        Dim NombreArchivoBD As String
+        NombreArchivoBD = IO.Path.GetFileName(RutaBD)
         Dim FileSource As String
         Dim FileDest As String
         ' Child windows other than FrmInicio are closed before the database file is copied.
@@ -457,7 +457,7 @@ Public Class FrmMDIPrincipal
             ' The copy goes into the database's own folder, named with a dd_MM_yyyy prefix and no
             ' separator before the file name. For Coleccion MINERALES.accdb, that gives
             ' "dd_MM_yyyyColeccion MINERALES.accdb" with the day's digits filled in.
-            FileDest = IO.Path.GetDirectoryName(RutaBD) & "\" & DateTime.Now.ToString("dd_MM_yyyy") & Name
+            FileDest = IO.Path.GetDirectoryName(RutaBD) & "\" & DateTime.Now.ToString("dd_MM_yyyy") & NombreArchivoBD
             FileCopy(FileSource, FileDest)
             Select Case My.Settings.Lenguaje
                 Case 1 'espanol
@@ -535,14 +535,14 @@ Public Class FrmMDIPrincipal
     ''' the original.
     ''' </summary>
     Private Sub CompactarBDToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CompactarBDToolStripMenuItem.Click
-        Dim Name As String
-        Name = IO.Path.GetFileName(RutaBD)
+        Dim NombreArchivoBD As String
+        NombreArchivoBD = IO.Path.GetFileName(RutaBD)
         CerrarFormularios()
         Try
             Dim MyDatabaseName As String = RutaBD
             ' The compacted copy is written beside the database as "Compacted" plus its file name,
             ' for example CompactedColeccion MINERALES.accdb.
-            Dim MyTempName As String = IO.Path.GetDirectoryName(RutaBD) & "\Compacted" & Name
+            Dim MyTempName As String = IO.Path.GetDirectoryName(RutaBD) & "\Compacted" & NombreArchivoBD
             AccessDatabase.CompactDataBase(MyDatabaseName, String.Empty,
                                  MyTempName, String.Empty,
                                  AccessDatabase.AccessDatabaseTypeEnum.dbVersion120)
