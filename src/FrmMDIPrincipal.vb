@@ -188,21 +188,19 @@ Public Class FrmMDIPrincipal
     ''' </summary>
     Private Sub Cargaconfiguracion()
 
-        Dim sDatabase As String
         Dim sTable As String
         Dim sSQL1 As String
         Dim sCnn2 As String
         Dim ds1 As DataSet
         Dim cn2 As OleDbConnection
 
-        ' The connection uses RutaBD as already resolved by Iniciarecogerdatos, including its
-        ' fallback path.
-        sDatabase = RutaBD
         sTable = "[Configuracion]"
         sSQL1 = "SELECT * from " & sTable
 
+        ' The connection uses RutaBD as already resolved by Iniciarecogerdatos, including its
+        ' fallback path.
         'Proveedor Base Acces 2013
-        sCnn2 = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & sDatabase & ";"
+        sCnn2 = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         ds1 = New DataSet
 
@@ -448,17 +446,15 @@ Public Class FrmMDIPrincipal
     Private Sub CopiaSeguridadBDToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopiaSeguridadBDToolStripMenuItem.Click
         Dim NombreArchivoBD As String
         NombreArchivoBD = IO.Path.GetFileName(RutaBD)
-        Dim FileSource As String
         Dim FileDest As String
         ' Child windows other than FrmInicio are closed before the database file is copied.
         CerrarFormularios()
-        FileSource = RutaBD
         Try
             ' The copy goes into the database's own folder, named with a dd_MM_yyyy prefix and no
             ' separator before the file name. For Coleccion MINERALES.accdb, that gives
             ' "dd_MM_yyyyColeccion MINERALES.accdb" with the day's digits filled in.
             FileDest = IO.Path.GetDirectoryName(RutaBD) & "\" & DateTime.Now.ToString("dd_MM_yyyy") & NombreArchivoBD
-            FileCopy(FileSource, FileDest)
+            FileCopy(RutaBD, FileDest)
             Select Case My.Settings.Lenguaje
                 Case 1 'espanol
                     MessageBox.Show("Se ha creado una copia de seguridad: " & FileDest & "!",
@@ -489,19 +485,17 @@ Public Class FrmMDIPrincipal
     ''' store the new CopiaSeg date.
     ''' </summary>
     Private Sub GrabaCopiaSeg()
-        Dim sDatabase As String
         Dim sSQL1 As String
         Dim sCnn2 As String
         Dim cn2 As OleDbConnection
 
-        sDatabase = RutaBD
         ' The ? placeholders are matched by position under OLE DB, not by name. The AddWithValue
         ' calls below must therefore stay in this exact order. Only the row with Id 1 is
         ' rewritten, and every listed field is written back from the globals, not just CopiaSeg.
         sSQL1 = "Update Configuracion Set Configuracion.[Usuario] = ?, Configuracion.[Fotoinicio] = ?, Configuracion.[Colorfondoinicio] = ?, Configuracion.[Colorfondoventanas] = ?, Configuracion.[Boolcolorfondoinicio] = ?, Configuracion.[Boolcolorfondoventanas] = ?, Configuracion.[BoolPeso] = ?, Configuracion.[BoolTasacion] = ?, Configuracion.[CopiaSeg] = ? WHERE(((Configuracion.[Id]) = 1))"
 
         'Proveedor Base Acces 2013
-        sCnn2 = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & sDatabase & ";"
+        sCnn2 = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         cn2 = New OleDbConnection(sCnn2)
         Try
