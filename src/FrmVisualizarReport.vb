@@ -23,7 +23,6 @@ Public Class FrmVisualizarReport
 
     Sub CargarReporteTAG1()
 
-        Dim ds1 As New DataTable
         Dim reportDS As New Microsoft.Reporting.WinForms.ReportDataSource
         Try
             reportDS.Name = "DataSet1" 'Name of the report dataset in our .RDLC file
@@ -80,7 +79,6 @@ Public Class FrmVisualizarReport
 
     Sub CargarReporteTAG2()
 
-        Dim ds1 As New DataTable
         Dim reportDS As New Microsoft.Reporting.WinForms.ReportDataSource
         Try
             reportDS.Name = "DataSet1" 'Name of the report dataset in our .RDLC file
@@ -130,7 +128,6 @@ Public Class FrmVisualizarReport
     End Sub
     Sub CargarReporteTAG3()
 
-        Dim ds1 As New DataTable
         Dim reportDS As New Microsoft.Reporting.WinForms.ReportDataSource
         Try
             reportDS.Name = "DataSet1" 'Name of the report dataset in our .RDLC file
@@ -172,7 +169,6 @@ Public Class FrmVisualizarReport
     End Sub
     Sub CargarReporteTAG4()
 
-        Dim ds1 As New DataTable
         Dim reportDS As New Microsoft.Reporting.WinForms.ReportDataSource
         Try
             reportDS.Name = "DataSet1" 'Name of the report dataset in our .RDLC file
