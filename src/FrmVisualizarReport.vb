@@ -43,9 +43,9 @@ Public Class FrmVisualizarReport
             ' SetParameters runs.
             Select Case My.Settings.Lenguaje
                 Case 1
-                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", "Colección " & Coleccionista.ToString)
+                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", "Colección " & Coleccionista)
                 Case 2
-                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", Coleccionista.ToString & " Collection")
+                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", Coleccionista & " Collection")
             End Select
 
             rp(1) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterUser", Coleccionista.ToUpper)
@@ -143,9 +143,9 @@ Public Class FrmVisualizarReport
 
             Select Case My.Settings.Lenguaje
                 Case 1
-                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", "Colección " & Coleccionista.ToString)
+                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", "Colección " & Coleccionista)
                 Case 2
-                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", Coleccionista.ToString & " Collection")
+                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", Coleccionista & " Collection")
             End Select
             rp(1) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterUser", Coleccionista.ToUpper)
             rp(2) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterImagenFondo", "file:///" & CfgTag3.Replace("\", "/"))
@@ -183,9 +183,9 @@ Public Class FrmVisualizarReport
 
             Select Case My.Settings.Lenguaje
                 Case 1
-                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", "Colección " & Coleccionista.ToString)
+                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", "Colección " & Coleccionista)
                 Case 2
-                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", Coleccionista.ToString & " Collection")
+                    rp(0) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterCole", Coleccionista & " Collection")
             End Select
             rp(1) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterUser", Coleccionista.ToUpper)
             rp(2) = New Microsoft.Reporting.WinForms.ReportParameter("ParameterImagenFondo", "file:///" & CfgTag4.Replace("\", "/"))
