@@ -1,10 +1,5 @@
-Imports System.Data.OleDb
 Imports System.IO
 Imports System.Runtime.InteropServices
-Imports Microsoft.Reporting.WinForms
-
-Imports AxWMPLib
-Imports WMPLib
 
 ''' <summary>
 ''' Public module members are reachable from every form without qualification and hold one value for
