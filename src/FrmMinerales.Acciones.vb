@@ -7,7 +7,6 @@ Partial Public Class FrmMinerales
 
     Private Sub BtnDeleteObject_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteObject.Click
         Dim ElIndice As String = ""
-        Dim Rutadb As String
         Dim Cadena As String
         Dim respuesta As Object
 
@@ -21,8 +20,7 @@ Partial Public Class FrmMinerales
             Exit Sub
         End If
         'Elimina el registro actual en el datagrid y en la base de datos
-        Rutadb = Principal.RutaBD
-        Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Rutadb & ";"
+        Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Principal.RutaBD & ";"
         Dim dbLocalCnn = New OleDbConnection(Cadena)
         Try
             ' With a Lenguaje value other than 1 or 2 no prompt is shown and this default cancels
@@ -84,7 +82,6 @@ Partial Public Class FrmMinerales
     Private Function VerSiHayfotosMin(ByVal Numero As Long) As Boolean
         VerSiHayfotosMin = False
 
-        Dim Rutadb As String = Principal.RutaBD
         Dim Dst As String = "[Fotos de minerales]"
         ' Numero is a Long, so the concatenated value can only be a number. On a query error the
         ' message is shown and the function returns False.
@@ -93,7 +90,7 @@ Partial Public Class FrmMinerales
         Dim Dta As OleDbDataAdapter
         Dim Dts As Data.DataSet = New Data.DataSet
         Dim Dtb As OleDbConnection
-        Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Rutadb & ";"
+        Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Principal.RutaBD & ";"
         Dtb = New OleDbConnection(Cadena)
         Try
             Dtb.Open()
@@ -203,14 +200,13 @@ Partial Public Class FrmMinerales
             PBLocNo.Visible = False
             Exit Sub
         End If
-        Dim Rutadb As String = Principal.RutaBD
         Dim Dst As String = "[" & "Yacimientos" & "]"
         Dim Sql As String = "SELECT Yacimientos.Yacimiento FROM Yacimientos WHERE (((Yacimientos.Yacimiento)=?))"
         Dim Cadena, Mensaje As String
         Dim Dta As OleDbDataAdapter
         Dim Dts As Data.DataSet = New Data.DataSet
         Dim Dtb As OleDbConnection
-        Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Rutadb & ";"
+        Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Principal.RutaBD & ";"
         Dtb = New OleDbConnection(Cadena)
 
         Try
@@ -238,7 +234,6 @@ Partial Public Class FrmMinerales
     Private Sub BtnBloquearegistros_Click(sender As System.Object, e As System.EventArgs) Handles btnBloquearegistros.Click
         Dim R As Object = MsgBoxResult.No
         'Poner en 1 el campo Bloqueado de la base de datos
-        Dim Rutadb As String
         Dim Cadena As String
         Dim Cadsql As String
         Dim dbLocalCnn As OleDbConnection
@@ -257,10 +252,9 @@ Partial Public Class FrmMinerales
         ' equals the number of rows the UPDATE will change. A second run reports 0.
         Dim Proteg As Integer = NumProtegidos()
 
-        Rutadb = Principal.RutaBD
         ' The filter touches only unlocked rows, so running this again changes nothing.
         Cadsql = "UPDATE [Coleccion de minerales] SET [Coleccion de minerales].Bloqueado = True WHERE ((([Coleccion de minerales].Bloqueado)=False))"
-        Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Rutadb & ";"
+        Cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Principal.RutaBD & ";"
         dbLocalCnn = New OleDbConnection(Cadena)
         Try
             dbLocalCnn.Open()
@@ -282,11 +276,10 @@ Partial Public Class FrmMinerales
     End Sub
 
     Private Function NumProtegidos() As Integer
-        Dim Rutadb As String = Principal.RutaBD
         Dim tabla As String = "[" & "Coleccion de minerales" & "]"
         Dim cad As String = "SELECT [Coleccion de minerales].Bloqueado FROM [Coleccion de minerales] WHERE ((([Coleccion de minerales].Bloqueado)=False))"
         Dim cadena As String
-        cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Rutadb & ";"
+        cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Principal.RutaBD & ";"
         Try
             ' If Open or Fill fails the message is shown, the connection is closed and the count is 0.
             DB = New OleDbConnection(cadena)

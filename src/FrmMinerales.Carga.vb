@@ -10,7 +10,6 @@ Partial Public Class FrmMinerales
         NextRegistro = 0
         PrevRegistro = 0
 
-        Dim RutaBD As String = Principal.RutaBD
         Dim Tabla As String = "[Coleccion de minerales]"
         Dim SQL As String
         ' Principal.OrdenDES only chooses the direction of the IdMin sort. The query always reads
@@ -20,7 +19,7 @@ Partial Public Class FrmMinerales
         Else
             SQL = "Select * from " + Tabla + " ORDER BY " + Tabla + ".IdMin ASC"
         End If
-        Dim sConDB As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + RutaBD + ";"
+        Dim sConDB As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
 
         Try
             DB = New OleDbConnection(sConDB)
@@ -195,13 +194,12 @@ Partial Public Class FrmMinerales
         PrevRegistro = 0
 
 
-        Dim RutaBD As String = Principal.RutaBD
         Dim Tabla As String = "[Coleccion de minerales]"
         ' The filter query is taken from Principal.SQLFiltroMinerales and run as it is. It must
         ' return the table's columns in the table's order, at least 18 of them, because the grid
         ' settings and SeleccionaMineral index cells up to 17.
         Dim strConsulta As String = Principal.SQLFiltroMinerales
-        Dim sConDB As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + RutaBD + ";"
+        Dim sConDB As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
 
         Try
             DB = New OleDbConnection(sConDB)

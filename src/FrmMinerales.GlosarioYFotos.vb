@@ -7,10 +7,9 @@ Partial Public Class FrmMinerales
     Inherits Form
 
     Private Sub CargaGlosario(nombremineral As String)
-        Dim rutaBase As String = RutaBD
         Dim nombretabla As String = "[Glosario]"
         Dim consultamax As String = "Select Max(" & nombretabla & ".[IdMin]) As MaxDeIdMin FROM " & nombretabla
-        Dim connectString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBase & ";"
+        Dim connectString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim ds As New DataSet
         Dim myConnection As New OleDb.OleDbConnection(connectString)
         Dim strSQL As String
@@ -203,10 +202,9 @@ Partial Public Class FrmMinerales
     Private Sub CargaFotoMin()
         ' With no record number there is nothing to look up, and the current media stays as it is.
         If TextNumero.Text = "" Then Exit Sub
-        Dim rutaBase As String = RutaBD
         Dim nombretabla As String = "[Fotos de minerales]"
         Dim strSQL As String = "Select [Fotos de minerales].[Idminer], [Fotos de minerales].[Foto], [Fotos de minerales].[Observaciones] FROM [Fotos de minerales] WHERE((([Fotos de minerales].[Idminer]) = ?))"
-        Dim connectString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBase & ";"
+        Dim connectString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim ds As New DataSet
         Dim myConnection As New OleDb.OleDbConnection(connectString)
 
