@@ -86,7 +86,7 @@ Partial Public Class FrmMinerales
         ' Numero is a Long, so the concatenated value can only be a number. On a query error the
         ' message is shown and the function returns False.
         Dim Sql As String = "SELECT [Fotos de minerales].* FROM [Fotos de minerales] WHERE ((([Fotos de minerales].Idminer)=" & Numero & "))"
-        Dim Cadena, Mensaje As String
+        Dim Cadena As String
         Dim Dta As OleDbDataAdapter
         Dim Dts As Data.DataSet = New Data.DataSet
         Dim Dtb As OleDbConnection
@@ -105,8 +105,7 @@ Partial Public Class FrmMinerales
             Dtb.Close()
         Catch ex As Exception
             Dtb.Close()
-            Mensaje = ex.Message()
-            MessageBox.Show(Mensaje)
+            MessageBox.Show(ex.Message)
         End Try
     End Function
 
@@ -202,7 +201,7 @@ Partial Public Class FrmMinerales
         End If
         Dim Dst As String = "[" & "Yacimientos" & "]"
         Dim Sql As String = "SELECT Yacimientos.Yacimiento FROM Yacimientos WHERE (((Yacimientos.Yacimiento)=?))"
-        Dim Cadena, Mensaje As String
+        Dim Cadena As String
         Dim Dta As OleDbDataAdapter
         Dim Dts As Data.DataSet = New Data.DataSet
         Dim Dtb As OleDbConnection
@@ -226,8 +225,7 @@ Partial Public Class FrmMinerales
             Dtb.Close()
         Catch ex As Exception
             Dtb.Close()
-            Mensaje = ex.Message()
-            MessageBox.Show(Mensaje)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
