@@ -199,7 +199,7 @@ Partial Public Class FrmMinerales
             PBLocNo.Visible = False
             Exit Sub
         End If
-        Dim Dst As String = "[" & "Yacimientos" & "]"
+        Dim Dst As String = "[Yacimientos]"
         Dim Sql As String = "SELECT Yacimientos.Yacimiento FROM Yacimientos WHERE (((Yacimientos.Yacimiento)=?))"
         Dim Cadena As String
         Dim Dta As OleDbDataAdapter
@@ -274,7 +274,7 @@ Partial Public Class FrmMinerales
     End Sub
 
     Private Function NumProtegidos() As Integer
-        Dim tabla As String = "[" & "Coleccion de minerales" & "]"
+        Dim tabla As String = "[Coleccion de minerales]"
         Dim cad As String = "SELECT [Coleccion de minerales].Bloqueado FROM [Coleccion de minerales] WHERE ((([Coleccion de minerales].Bloqueado)=False))"
         Dim cadena As String
         cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Principal.RutaBD & ";"
