@@ -241,38 +241,38 @@ Partial Public Class FrmMinerales
             ReDim MatrizFotosMP4(0, 2)
             iFoto = 0
             Dim i As Integer
-            Dim pejpg As Integer = 0
-            Dim pempg4 As Integer = 0
+            Dim numFotos As Integer = 0
+            Dim numVideos As Integer = 0
             For i = 0 To ds.Tables(nombretabla).Rows.Count - 1
                 MatrizFotos(i, 0) = ds.Tables(nombretabla).Rows(i)("Foto").ToString
                 MatrizFotos(i, 1) = ds.Tables(nombretabla).Rows(i)("Observaciones").ToString
                 ' Rows for which ComprobarFoto returns True count as photos. Every other row
                 ' counts as a video.
                 If ComprobarFoto(MatrizFotos(i, 0)) = True Then
-                    pejpg = pejpg + 1
+                    numFotos = numFotos + 1
                 Else
-                    pempg4 = pempg4 + 1
+                    numVideos = numVideos + 1
                 End If
             Next
             ' The split arrays are filled only when both kinds are present. Otherwise they stay at
             ' (0, 2) from the ReDim above and the filter checkboxes are hidden, so PonFotoMin
             ' never reads them.
-            If pejpg > 0 And pempg4 > 0 Then
+            If numFotos > 0 And numVideos > 0 Then
                 Filtrafotos.Visible = True
                 Filtravideos.Visible = True
-                ReDim MatrizFotosJPG(pejpg, 2)
-                ReDim MatrizFotosMP4(pempg4, 2)
-                Dim peI As Integer = 0
-                Dim emI As Integer = 0
+                ReDim MatrizFotosJPG(numFotos, 2)
+                ReDim MatrizFotosMP4(numVideos, 2)
+                Dim iJPG As Integer = 0
+                Dim iMP4 As Integer = 0
                 For i = 0 To ds.Tables(nombretabla).Rows.Count - 1
                     If ComprobarFoto(MatrizFotos(i, 0)) = True Then
-                        MatrizFotosJPG(peI, 0) = ds.Tables(nombretabla).Rows(i)("Foto").ToString
-                        MatrizFotosJPG(peI, 1) = ds.Tables(nombretabla).Rows(i)("Observaciones").ToString
-                        peI = peI + 1
+                        MatrizFotosJPG(iJPG, 0) = ds.Tables(nombretabla).Rows(i)("Foto").ToString
+                        MatrizFotosJPG(iJPG, 1) = ds.Tables(nombretabla).Rows(i)("Observaciones").ToString
+                        iJPG = iJPG + 1
                     Else
-                        MatrizFotosMP4(emI, 0) = ds.Tables(nombretabla).Rows(i)("Foto").ToString
-                        MatrizFotosMP4(emI, 1) = ds.Tables(nombretabla).Rows(i)("Observaciones").ToString
-                        emI = emI + 1
+                        MatrizFotosMP4(iMP4, 0) = ds.Tables(nombretabla).Rows(i)("Foto").ToString
+                        MatrizFotosMP4(iMP4, 1) = ds.Tables(nombretabla).Rows(i)("Observaciones").ToString
+                        iMP4 = iMP4 + 1
                     End If
                 Next
             Else
