@@ -114,7 +114,7 @@ Partial Public Class FrmMinerales
     End Sub
 
 
-    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxFilter.CheckedChanged
+    Private Sub CheckBoxFilter_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxFilter.CheckedChanged
         If CheckBoxFilter.Checked = False Then
             CheckBoxFilter.Visible = False
             ConectaMDB()
