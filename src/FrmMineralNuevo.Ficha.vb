@@ -5,7 +5,6 @@ Imports System.Drawing
 Imports System.Data
 Imports System.Data.OleDb
 Imports System.IO
-Imports Microsoft.Reporting.WinForms
 
 Partial Public Class FrmMineralNuevo
     Inherits System.Windows.Forms.Form

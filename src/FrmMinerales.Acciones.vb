@@ -1,6 +1,4 @@
 Imports System.Data.OleDb
-Imports System.Drawing.Printing
-Imports Microsoft.Reporting.WinForms
 Imports System.Linq
 Partial Public Class FrmMinerales
     Inherits System.Windows.Forms.Form

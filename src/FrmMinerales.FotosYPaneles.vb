@@ -1,8 +1,5 @@
 Imports System
-Imports System.Data.SqlClient
 Imports System.Windows
-Imports System.Windows.Forms.DataVisualization
-Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.Drawing
 Imports System.Drawing.Imaging
 

@@ -1,7 +1,5 @@
 Imports System.Data.OleDb
 Imports System.IO
-Imports Microsoft.Reporting.WinForms
-Imports AxAcroPDFLib
 
 Partial Public Class FrmMinerales
     Inherits Form
