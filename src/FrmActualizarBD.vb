@@ -31,12 +31,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Coleccion de minerales]"
 
         Dim sql As String = "SELECT [Coleccion de minerales].* FROM [Coleccion de minerales] ORDER BY [Coleccion de minerales].Idmin"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         ' A failed Open is reported and the grid is left empty.
         Try
             DB = New OleDb.OleDbConnection(connection)
@@ -102,12 +101,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Fotos de minerales]"
 
         Dim sql As String = "SELECT [Fotos de minerales].* FROM [Fotos de minerales] ORDER BY [Fotos de minerales].IdFoto"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -165,11 +163,10 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Yacimientos]"
 
         Dim sql As String = "SELECT Yacimientos.* FROM Yacimientos ORDER BY " & "Yacimientos.Id"
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -228,11 +225,10 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Salidas]"
 
         Dim sql As String = "SELECT Salidas.* FROM Salidas ORDER BY Salidas.IdSal"
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -290,12 +286,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Biblio]"
 
         Dim sql As String = "SELECT Biblio.* FROM Biblio ORDER BY Id"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -354,12 +349,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Fotos de Yacimientos]"
 
         Dim sql As String = "SELECT [Fotos de Yacimientos].* FROM [Fotos de Yacimientos] ORDER BY [Fotos de Yacimientos].IdFoto"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -417,12 +411,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Fotos de salidas]"
 
         Dim sql As String = "SELECT [Fotos de salidas].* FROM [Fotos de salidas] ORDER BY [Fotos de salidas].IdFoto"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -735,8 +728,7 @@ Public Class FrmActualizarBD
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim ruta As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
@@ -1027,8 +1019,7 @@ Public Class FrmActualizarBD
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim ruta As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
@@ -1259,8 +1250,7 @@ Public Class FrmActualizarBD
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
@@ -1417,8 +1407,7 @@ Public Class FrmActualizarBD
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
@@ -1566,8 +1555,7 @@ Public Class FrmActualizarBD
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
@@ -1723,8 +1711,7 @@ Public Class FrmActualizarBD
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
@@ -1877,8 +1864,7 @@ Public Class FrmActualizarBD
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()

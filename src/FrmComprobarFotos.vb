@@ -24,7 +24,6 @@ Public Class FrmComprobarFotos
     ''' IdFoto, which Button4 uses to delete the records.
     ''' </summary>
     Private Sub ComprobarMineralesBDenCarpeta()
-        Dim BaseDatos As String = Principal.RutaBD
         Dim Tabla As String
         Dim SQL As String
         Dim Conex As String
@@ -33,7 +32,7 @@ Public Class FrmComprobarFotos
         ' The GROUP BY returns each distinct IdFoto/Foto pair once, so identical pairs are checked
         ' once.
         SQL = "SELECT [Fotos de minerales].IdFoto, [Fotos de minerales].Foto FROM [Fotos de minerales] GROUP BY [Fotos de minerales].IdFoto, [Fotos de minerales].Foto"
-        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + BaseDatos + ";"
+        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
         DataGridView1.Columns.Clear() ' a new check replaces the previous one's columns and rows
         DataGridView1.Columns.Add("IdFoto", "IdFoto")
         DataGridView1.Columns.Add("Foto", "Foto")
@@ -169,13 +168,12 @@ Public Class FrmComprobarFotos
     ''' DataGridView2 for Button5.
     ''' </summary>
     Private Sub ComprobarYacimientosBDenCarpeta()
-        Dim BaseDatos As String = Principal.RutaBD
         Dim Tabla As String
         Dim Conex As String
 
         Tabla = "[Fotos de Yacimientos]"
         Dim SQL As String = "SELECT [Fotos de Yacimientos].IdFoto, [Fotos de Yacimientos].Foto FROM [Fotos de Yacimientos] GROUP BY [Fotos de Yacimientos].IdFoto, [Fotos de Yacimientos].Foto"
-        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + BaseDatos + ";"
+        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
         DataGridView2.Columns.Clear() ' a new check replaces the previous one's columns and rows
         DataGridView2.Columns.Add("IdFoto", "IdFoto")
         DataGridView2.Columns.Add("Foto", "Foto")
@@ -295,13 +293,12 @@ Public Class FrmComprobarFotos
     ''' and showing Button6.
     ''' </summary>
     Private Sub ComprobarSalidasBDenCarpeta()
-        Dim BaseDatos As String = Principal.RutaBD
         Dim Tabla As String
         Dim Conex As String
 
         Tabla = "[Fotos de salidas]"
         Dim SQL As String = "SELECT [Fotos de salidas].IdFoto, [Fotos de salidas].Foto FROM [Fotos de salidas] GROUP BY [Fotos de salidas].IdFoto, [Fotos de salidas].Foto"
-        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + BaseDatos + ";"
+        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
         DataGridView3.Columns.Clear() ' a new check replaces the previous one's columns and rows
         DataGridView3.Columns.Add("IdFoto", "IdFoto")
         DataGridView3.Columns.Add("Foto", "Foto")
@@ -752,8 +749,7 @@ Public Class FrmComprobarFotos
             ' on with the next row.
             For i = 0 To DataGridView1.Rows.Count - 1
                 Try
-                    Dim Tabla As String = Principal.RutaBD
-                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Tabla + ";"
+                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
                     Dim conexion As OleDbConnection
                     Dim instruccion As OleDbCommand
                     Dim sqlinsertmov As String
@@ -794,8 +790,7 @@ Public Class FrmComprobarFotos
         Else
             For i = 0 To DataGridView2.Rows.Count - 1
                 Try
-                    Dim Tabla As String = Principal.RutaBD
-                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Tabla + ";"
+                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
                     Dim conexion As OleDbConnection
                     Dim instruccion As OleDbCommand
                     Dim sqlinsertmov As String
@@ -833,8 +828,7 @@ Public Class FrmComprobarFotos
         Else
             For i = 0 To DataGridView3.Rows.Count - 1
                 Try
-                    Dim Tabla As String = Principal.RutaBD
-                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Tabla + ";"
+                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
                     Dim conexion As OleDbConnection
                     Dim instruccion As OleDbCommand
                     Dim sqlinsertmov As String
