@@ -565,8 +565,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
 
         Dim Mineral As String, Variedad As String, Min_asociado As String, Yacimiento As String, Pais As String, Fecha As String, Precio As Long, Dimensiones As String, Cristal As String, Peso As Integer, Info As String, ValorT As Integer, FechaT As String, Tasador As String, Notas As String, Bloqueado As Boolean, LocTipo As Boolean
 
@@ -589,7 +589,7 @@ Public Class FrmActualizarBD
                         Label2.Text = "Number of imported registers:"
                 End Select
 
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Exit Sub
             End If
 
@@ -602,13 +602,13 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
                 ' Cells map to table columns by position, not by header: cell 0 is IdMin, up to
                 ' cell 17 for LocTipo, in the order of the table.
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -722,7 +722,7 @@ Public Class FrmActualizarBD
 
             ' An Id of zero or below stops the import like an empty one, but without reloading the
             ' table or updating the counter.
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!. ¡El Número identificativo del ejemplar no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
@@ -736,11 +736,11 @@ Public Class FrmActualizarBD
                 ' The Id is a Long, so concatenating it adds only digits to the SQL. Each earlier
                 ' row is already inserted before this check runs, so a repeated Id inside the same
                 ' sheet is caught here too, and the import stops at it.
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Coleccion de minerales] where [Coleccion de minerales].IdMin =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Coleccion de minerales] where [Coleccion de minerales].IdMin =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " del ejemplar, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " del ejemplar, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     ' The connection is closed explicitly because the Try/Finally that closes it
                     ' starts further down.
@@ -755,7 +755,7 @@ Public Class FrmActualizarBD
                 ' column name to sql0 and its value or ? to sql2 in the same step, so the two
                 ' lists stay aligned.
                 Dim sql0 As String = "INSERT INTO [Coleccion de minerales] ( IdMin, "
-                Dim sql2 As String = longitudRegistro & ", "
+                Dim sql2 As String = idRegistro & ", "
                 Dim parametros As New List(Of String)
 
                 ' Empty text and zero numbers leave their column out of the INSERT, so the table's
@@ -867,7 +867,7 @@ Public Class FrmActualizarBD
                         Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
                     Next
                     Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    importados = importados + 1
 
                 Catch ex As Exception
                     ' A failed insert is reported and skipped: the counter does not grow and the
@@ -906,8 +906,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
 
         Dim Yacimiento As String, Mina As String, Localidad As String, Municipio As String, Provincia As String, Region As String, Pais As String, Mineralogia As String, Notas As String, Coordenadas As String, Link As String
 
@@ -926,7 +926,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
 
                 Exit Sub
             End If
@@ -937,11 +937,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1013,7 +1013,7 @@ Public Class FrmActualizarBD
             End If
 
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!.¡El Número identificativo del yacimiento no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
@@ -1024,11 +1024,11 @@ Public Class FrmActualizarBD
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("SELECT Yacimientos.* FROM Yacimientos WHERE (((Yacimientos.Id)=" & longitudRegistro & "))", oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("SELECT Yacimientos.* FROM Yacimientos WHERE (((Yacimientos.Id)=" & idRegistro & "))", oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " del yacimiento, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " del yacimiento, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1101,7 +1101,7 @@ Public Class FrmActualizarBD
                 End If
 
                 sql0 = sql0 & "Id"
-                sql2 = sql2 & longitudRegistro
+                sql2 = sql2 & idRegistro
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
@@ -1114,12 +1114,12 @@ Public Class FrmActualizarBD
                         Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
                     Next
                     Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    importados = importados + 1
 
                     lblTotalObjects2.Refresh()
                     ' Shows the running count during the import. The last-row branch later
                     ' replaces it with "imported / total".
-                    lblTotalObjects2.Text = longitudRegistro2
+                    lblTotalObjects2.Text = importados
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nuevo Yacimiento")
 
@@ -1154,8 +1154,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
 
         Dim Fecha As String, Salida As String, Companeros As String, Minerales As String, Notas1 As String, Notas2 As String
 
@@ -1175,7 +1175,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
 
                 Exit Sub
             End If
@@ -1186,11 +1186,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
 
@@ -1244,7 +1244,7 @@ Public Class FrmActualizarBD
             End If
 
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡El Número identificativo de la salida no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
@@ -1255,11 +1255,11 @@ Public Class FrmActualizarBD
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Salidas] where [Salidas].IdSal =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Salidas] where [Salidas].IdSal =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo IdSal" & longitudRegistro & " de la salida, YA EXISTE. ¡NO SE IMPORTARÁN MÁS REGISTROS!!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo IdSal" & idRegistro & " de la salida, YA EXISTE. ¡NO SE IMPORTARÁN MÁS REGISTROS!!", MsgBoxStyle.Information, "Error")
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -1308,7 +1308,7 @@ Public Class FrmActualizarBD
                 End If
 
                 sql0 = sql0 & "IdSal"
-                sql2 = sql2 & longitudRegistro
+                sql2 = sql2 & idRegistro
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
@@ -1320,11 +1320,11 @@ Public Class FrmActualizarBD
                         Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
                     Next
                     Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    importados = importados + 1
 
 
                     lblTotalObjects2.Refresh()
-                    lblTotalObjects2.Text = longitudRegistro2
+                    lblTotalObjects2.Text = importados
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nueva salida")
 
@@ -1355,8 +1355,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
 
         Dim idYac As Long, Pdf As String
 
@@ -1374,7 +1374,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Exit Sub
             End If
 
@@ -1383,11 +1383,11 @@ Public Class FrmActualizarBD
                 VerBibliografiaBDNueva()
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1402,7 +1402,7 @@ Public Class FrmActualizarBD
                 Pdf = CType(row.Cells(2).Value, String)
             End If
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!. ¡El Número identificativo del pdf no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -1412,11 +1412,11 @@ Public Class FrmActualizarBD
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Biblio] where [Biblio].Id =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Biblio] where [Biblio].Id =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " del pdf, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " del pdf, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1443,7 +1443,7 @@ Public Class FrmActualizarBD
                 End If
 
                 sql0 = sql0 & "Id"
-                sql2 = sql2 & longitudRegistro
+                sql2 = sql2 & idRegistro
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
@@ -1456,10 +1456,10 @@ Public Class FrmActualizarBD
                         Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
                     Next
                     Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    importados = importados + 1
 
                     lblTotalObjects2.Refresh()
-                    lblTotalObjects2.Text = longitudRegistro2
+                    lblTotalObjects2.Text = importados
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nuevo Pdf")
 
@@ -1493,8 +1493,8 @@ Public Class FrmActualizarBD
 
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
         Dim idminer As Long
 
         Dim Ruta As String, Titulo As String
@@ -1514,7 +1514,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Exit Sub
             End If
 
@@ -1524,11 +1524,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1550,7 +1550,7 @@ Public Class FrmActualizarBD
                 Titulo = CType(row.Cells(3).Value, String)
             End If
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!¡El Número identificativo de la foto del mineral no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -1560,11 +1560,11 @@ Public Class FrmActualizarBD
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("Select * from [Fotos de minerales] where [Fotos de minerales].IdFoto =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("Select * from [Fotos de minerales] where [Fotos de minerales].IdFoto =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " de la foto del mineral, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " de la foto del mineral, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1577,9 +1577,9 @@ Public Class FrmActualizarBD
                 Dim sql2 As String = ""
                 Dim parametros As New List(Of String)
 
-                If longitudRegistro <> 0 Then
+                If idRegistro <> 0 Then
                     sql0 = sql0 & "IdFoto, "
-                    sql2 = sql2 & longitudRegistro & ", "
+                    sql2 = sql2 & idRegistro & ", "
                 End If
 
                 If Ruta <> "" Then
@@ -1612,7 +1612,7 @@ Public Class FrmActualizarBD
                         Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
                     Next
                     Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    importados = importados + 1
 
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nueva foto de mineral")
@@ -1627,7 +1627,7 @@ Public Class FrmActualizarBD
         ' Reached only with an empty grid, so the counter then shows 0.
         VerFotosMineralesBDNueva()
         lblTotalObjects2.Refresh()
-        lblTotalObjects2.Text = longitudRegistro2
+        lblTotalObjects2.Text = importados
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -1648,8 +1648,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
         Dim Idyac As Long
 
         Dim Ruta As String, Titulo As String
@@ -1668,7 +1668,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
 
                 Exit Sub
             End If
@@ -1679,11 +1679,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1705,7 +1705,7 @@ Public Class FrmActualizarBD
                 Titulo = CType(row.Cells(3).Value, String)
             End If
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!. ¡El Número identificativo de la foto del yacimiento no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
@@ -1716,11 +1716,11 @@ Public Class FrmActualizarBD
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Fotos de Yacimientos] where [Fotos de Yacimientos].IdFoto =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Fotos de Yacimientos] where [Fotos de Yacimientos].IdFoto =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " de la foto del yacimiento, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " de la foto del yacimiento, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1733,9 +1733,9 @@ Public Class FrmActualizarBD
                 Dim sql2 As String = ""
                 Dim parametros As New List(Of String)
 
-                If longitudRegistro <> 0 Then
+                If idRegistro <> 0 Then
                     sql0 = sql0 & "IdFoto, "
-                    sql2 = sql2 & longitudRegistro & ", "
+                    sql2 = sql2 & idRegistro & ", "
                 End If
 
                 If Ruta <> "" Then
@@ -1765,7 +1765,7 @@ Public Class FrmActualizarBD
                         Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
                     Next
                     Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    importados = importados + 1
 
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nueva foto de yacimiento")
@@ -1780,7 +1780,7 @@ Public Class FrmActualizarBD
         Next
         VerFotosYacimientosBDNueva()
         lblTotalObjects2.Refresh()
-        lblTotalObjects2.Text = longitudRegistro2
+        lblTotalObjects2.Text = importados
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -1801,8 +1801,8 @@ Public Class FrmActualizarBD
 
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
         Dim idSal As Long
 
         Dim Ruta As String, Titulo As String
@@ -1822,7 +1822,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Exit Sub
             End If
 
@@ -1832,11 +1832,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1858,7 +1858,7 @@ Public Class FrmActualizarBD
                 Titulo = CType(row.Cells(3).Value, String)
             End If
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!. ¡El Número identificativo de la foto de la salida no puede ser vacío!.¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
@@ -1869,11 +1869,11 @@ Public Class FrmActualizarBD
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Fotos de salidas] where [Fotos de salidas].IdFoto =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Fotos de salidas] where [Fotos de salidas].IdFoto =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " de la foto de la salida, YA EXISTE!.¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " de la foto de la salida, YA EXISTE!.¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1886,9 +1886,9 @@ Public Class FrmActualizarBD
                 Dim sql2 As String = ""
                 Dim parametros As New List(Of String)
 
-                If longitudRegistro <> 0 Then
+                If idRegistro <> 0 Then
                     sql0 = sql0 & "IdFoto, "
-                    sql2 = sql2 & longitudRegistro & ", "
+                    sql2 = sql2 & idRegistro & ", "
                 End If
 
                 If Ruta <> "" Then
@@ -1918,11 +1918,11 @@ Public Class FrmActualizarBD
                         Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
                     Next
                     Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    importados = importados + 1
 
                     ' Running count without a Refresh. It is replaced by "imported / total" at the
                     ' last row.
-                    lblTotalObjects2.Text = longitudRegistro2
+                    lblTotalObjects2.Text = importados
 
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nueva foto de salida")
