@@ -855,18 +855,18 @@ Public Class FrmActualizarBD
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
                         ' OleDb binds parameters by position, not by name, so the "@p" names are
                         ' only labels. The order of parametros must match the order of the ? marks
                         ' in sql2. Numbers, dates and Bloqueado are written into the SQL text and
                         ' add no entry here.
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
                     importados = importados + 1
 
                 Catch ex As Exception
@@ -1106,14 +1106,14 @@ Public Class FrmActualizarBD
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
                     importados = importados + 1
 
                     lblTotalObjects2.Refresh()
@@ -1312,14 +1312,14 @@ Public Class FrmActualizarBD
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
                     importados = importados + 1
 
 
@@ -1448,14 +1448,14 @@ Public Class FrmActualizarBD
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
                     importados = importados + 1
 
                     lblTotalObjects2.Refresh()
@@ -1604,14 +1604,14 @@ Public Class FrmActualizarBD
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
                     importados = importados + 1
 
                 Catch ex As Exception
@@ -1757,14 +1757,14 @@ Public Class FrmActualizarBD
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
                     importados = importados + 1
 
                 Catch ex As Exception
@@ -1910,14 +1910,14 @@ Public Class FrmActualizarBD
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
                     importados = importados + 1
 
                     ' Running count without a Refresh. It is replaced by "imported / total" at the
