@@ -2048,7 +2048,7 @@ Public Class FrmActualizarBD
 
         ' The first sheet row is taken as headers only for the minerals option. For every other
         ' option HDR=NO makes it a data row, and the provider names the columns F1, F2 and so on.
-        Dim str = If(RadioButton1.Checked, "YES", "NO")
+        Dim hdr = If(RadioButton1.Checked, "YES", "NO")
 
         Dim stCon As String
 
@@ -2064,9 +2064,9 @@ Public Class FrmActualizarBD
         ' Any extension other than these two leaves stCon empty, and con.Open below then throws.
         Select Case ext
             Case ".xls"
-                stCon = String.Format(strCon07, strFilePath, str)
+                stCon = String.Format(strCon07, strFilePath, hdr)
             Case ".xlsx"
-                stCon = String.Format(strCon12, strFilePath, str)
+                stCon = String.Format(strCon12, strFilePath, hdr)
         End Select
         Dim SheetName As String
         Using con As New OleDb.OleDbConnection(stCon)
