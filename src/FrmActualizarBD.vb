@@ -2087,7 +2087,7 @@ Public Class FrmActualizarBD
                 Using oda As New OleDb.OleDbDataAdapter()
                     Dim dt As New DataTable()
                     ' SheetName is used exactly as the schema returned it, inside brackets.
-                    cmd.CommandText = Convert.ToString("SELECT * From [") & SheetName & "]"
+                    cmd.CommandText = "SELECT * From [" & SheetName & "]"
                     cmd.Connection = con
                     con.Open()
                     oda.SelectCommand = cmd
