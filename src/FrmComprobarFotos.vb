@@ -752,11 +752,11 @@ Public Class FrmComprobarFotos
                     Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
                     Dim conexion As OleDbConnection
                     Dim instruccion As OleDbCommand
-                    Dim sqlinsertmov As String
+                    Dim sqlEliminar As String
                     conexion = New OleDbConnection(conex)
                     conexion.Open()
-                    sqlinsertmov = "DELETE FROM [Fotos de minerales] WHERE(([Fotos de minerales].[IdFoto]) = ?)"
-                    instruccion = New OleDbCommand(sqlinsertmov, conexion)
+                    sqlEliminar = "DELETE FROM [Fotos de minerales] WHERE(([Fotos de minerales].[IdFoto]) = ?)"
+                    instruccion = New OleDbCommand(sqlEliminar, conexion)
                     ' A record listed twice, for a missing file and as an orphan, is deleted on
                     ' the first pass; the second DELETE matches no rows.
                     instruccion.Parameters.AddWithValue("@IdFoto", DataGridView1.Rows(i).Cells(0).Value)
@@ -793,11 +793,11 @@ Public Class FrmComprobarFotos
                     Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
                     Dim conexion As OleDbConnection
                     Dim instruccion As OleDbCommand
-                    Dim sqlinsertmov As String
+                    Dim sqlEliminar As String
                     conexion = New OleDbConnection(conex)
                     conexion.Open()
-                    sqlinsertmov = "DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)"
-                    instruccion = New OleDbCommand(sqlinsertmov, conexion)
+                    sqlEliminar = "DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)"
+                    instruccion = New OleDbCommand(sqlEliminar, conexion)
                     instruccion.Parameters.AddWithValue("@IdFoto", DataGridView2.Rows(i).Cells(0).Value)
                     instruccion.ExecuteNonQuery()
                     conexion.Close()
@@ -831,11 +831,11 @@ Public Class FrmComprobarFotos
                     Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
                     Dim conexion As OleDbConnection
                     Dim instruccion As OleDbCommand
-                    Dim sqlinsertmov As String
+                    Dim sqlEliminar As String
                     conexion = New OleDbConnection(conex)
                     conexion.Open()
-                    sqlinsertmov = "DELETE FROM [Fotos de salidas] WHERE(([Fotos de salidas].[IdFoto]) = ?)"
-                    instruccion = New OleDbCommand(sqlinsertmov, conexion)
+                    sqlEliminar = "DELETE FROM [Fotos de salidas] WHERE(([Fotos de salidas].[IdFoto]) = ?)"
+                    instruccion = New OleDbCommand(sqlEliminar, conexion)
                     instruccion.Parameters.AddWithValue("@IdFoto", DataGridView3.Rows(i).Cells(0).Value)
                     instruccion.ExecuteNonQuery()
                     conexion.Close()
