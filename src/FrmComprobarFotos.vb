@@ -118,13 +118,13 @@ Public Class FrmComprobarFotos
     Private Sub ComprobarMineralesCarpetaenBD()
         Dim Conex As String
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
-        Dim conexionmensaje As New OleDbConnection(Conex)
+        Dim conexion As New OleDbConnection(Conex)
         Dim SQL As String
         Dim cont As Long = 0
         ListBox2.Items.Clear()
         Try
             ' One connection serves every file's query in the loop below.
-            conexionmensaje.Open()
+            conexion.Open()
             ' "*.*" with SearchTopLevelOnly takes every file of any extension, but not subfolders.
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Principal.RutaFOTOS & "\", FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                 Dim foto As String
@@ -133,7 +133,7 @@ Public Class FrmComprobarFotos
                 ' record has this exact Foto. The count itself is never read; only whether a row
                 ' exists matters.
                 SQL = "SELECT Count([Fotos de minerales].Foto) AS CuentaDeFoto FROM [Fotos de minerales] GROUP BY [Fotos de minerales].Foto HAVING ((([Fotos de minerales].Foto)=?))"
-                Dim CMMD As New OleDbCommand(SQL, conexionmensaje)
+                Dim CMMD As New OleDbCommand(SQL, conexion)
                 CMMD.Parameters.AddWithValue("@Foto", foto)
                 Dim RD As OleDbDataReader = CMMD.ExecuteReader()
                 ' No row means no record uses the file, so it counts as unreferenced.
@@ -159,7 +159,7 @@ Public Class FrmComprobarFotos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
-        conexionmensaje.Close()
+        conexion.Close()
 
     End Sub
 
@@ -249,17 +249,17 @@ Public Class FrmComprobarFotos
     Private Sub ComprobarYacimientosCarpetaenBD()
         Dim Conex As String
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
-        Dim conexionmensaje As New OleDbConnection(Conex)
+        Dim conexion As New OleDbConnection(Conex)
         Dim SQL As String
         Dim cont As Long = 0
         ListBox4.Items.Clear()
         Try
-            conexionmensaje.Open()
+            conexion.Open()
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Principal.RutaYAC & "\", FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                 Dim foto As String
                 foto = IO.Path.GetFileName(foundFile)
                 SQL = "SELECT Count([Fotos de Yacimientos].Foto) AS CuentaDeFoto FROM [Fotos de Yacimientos] GROUP BY [Fotos de Yacimientos].Foto HAVING ((([Fotos de Yacimientos].Foto)=?))"
-                Dim CMMD As New OleDbCommand(SQL, conexionmensaje)
+                Dim CMMD As New OleDbCommand(SQL, conexion)
                 CMMD.Parameters.AddWithValue("@Foto", foto)
                 Dim RD As OleDbDataReader = CMMD.ExecuteReader()
                 If RD.Read() Then
@@ -284,7 +284,7 @@ Public Class FrmComprobarFotos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
-        conexionmensaje.Close()
+        conexion.Close()
 
     End Sub
 
@@ -373,17 +373,17 @@ Public Class FrmComprobarFotos
     Private Sub ComprobarSalidasCarpetaenBD()
         Dim Conex As String
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
-        Dim conexionmensaje As New OleDbConnection(Conex)
+        Dim conexion As New OleDbConnection(Conex)
         Dim SQL As String
         Dim cont As Long = 0
         ListBox6.Items.Clear()
         Try
-            conexionmensaje.Open()
+            conexion.Open()
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Principal.RutaSAL & "\", FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                 Dim foto As String
                 foto = IO.Path.GetFileName(foundFile)
                 SQL = "SELECT Count([Fotos de salidas].Foto) AS CuentaDeFoto FROM [Fotos de salidas] GROUP BY [Fotos de salidas].Foto HAVING ((([Fotos de salidas].Foto)=?))"
-                Dim CMMD As New OleDbCommand(SQL, conexionmensaje)
+                Dim CMMD As New OleDbCommand(SQL, conexion)
                 CMMD.Parameters.AddWithValue("@Foto", foto)
                 Dim RD As OleDbDataReader = CMMD.ExecuteReader()
                 If RD.Read() Then
@@ -408,7 +408,7 @@ Public Class FrmComprobarFotos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
-        conexionmensaje.Close()
+        conexion.Close()
     End Sub
 
     ''' <summary>
