@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Data.OleDb
-Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' Compares the three photo tables (minerals, localities, field trips) against their folders,
