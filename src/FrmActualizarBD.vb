@@ -31,12 +31,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Coleccion de minerales]"
 
         Dim sql As String = "SELECT [Coleccion de minerales].* FROM [Coleccion de minerales] ORDER BY [Coleccion de minerales].Idmin"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         ' A failed Open is reported and the grid is left empty.
         Try
             DB = New OleDb.OleDbConnection(connection)
@@ -102,12 +101,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Fotos de minerales]"
 
         Dim sql As String = "SELECT [Fotos de minerales].* FROM [Fotos de minerales] ORDER BY [Fotos de minerales].IdFoto"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -165,11 +163,10 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Yacimientos]"
 
         Dim sql As String = "SELECT Yacimientos.* FROM Yacimientos ORDER BY " & "Yacimientos.Id"
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -228,11 +225,10 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Salidas]"
 
         Dim sql As String = "SELECT Salidas.* FROM Salidas ORDER BY Salidas.IdSal"
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -290,12 +286,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Biblio]"
 
         Dim sql As String = "SELECT Biblio.* FROM Biblio ORDER BY Id"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -354,12 +349,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Fotos de Yacimientos]"
 
         Dim sql As String = "SELECT [Fotos de Yacimientos].* FROM [Fotos de Yacimientos] ORDER BY [Fotos de Yacimientos].IdFoto"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -417,12 +411,11 @@ Public Class FrmActualizarBD
 
         DataGridView2.DataSource = Nothing 'para que no muestre las filas previamente seleccionadas
 
-        Dim ruta As String = RutaBD
         Dim nombreTabla As String = "[Fotos de salidas]"
 
         Dim sql As String = "SELECT [Fotos de salidas].* FROM [Fotos de salidas] ORDER BY [Fotos de salidas].IdFoto"
 
-        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+        Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Try
             DB = New OleDb.OleDbConnection(connection)
             Dc = New OleDb.OleDbCommand(sql)
@@ -572,8 +565,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
 
         Dim Mineral As String, Variedad As String, Min_asociado As String, Yacimiento As String, Pais As String, Fecha As String, Precio As Long, Dimensiones As String, Cristal As String, Peso As Integer, Info As String, ValorT As Integer, FechaT As String, Tasador As String, Notas As String, Bloqueado As Boolean, LocTipo As Boolean
 
@@ -596,7 +589,7 @@ Public Class FrmActualizarBD
                         Label2.Text = "Number of imported registers:"
                 End Select
 
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Exit Sub
             End If
 
@@ -609,13 +602,13 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
                 ' Cells map to table columns by position, not by header: cell 0 is IdMin, up to
                 ' cell 17 for LocTipo, in the order of the table.
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -729,14 +722,13 @@ Public Class FrmActualizarBD
 
             ' An Id of zero or below stops the import like an empty one, but without reloading the
             ' table or updating the counter.
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!. ¡El Número identificativo del ejemplar no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim ruta As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
@@ -744,11 +736,11 @@ Public Class FrmActualizarBD
                 ' The Id is a Long, so concatenating it adds only digits to the SQL. Each earlier
                 ' row is already inserted before this check runs, so a repeated Id inside the same
                 ' sheet is caught here too, and the import stops at it.
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Coleccion de minerales] where [Coleccion de minerales].IdMin =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Coleccion de minerales] where [Coleccion de minerales].IdMin =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " del ejemplar, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " del ejemplar, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     ' The connection is closed explicitly because the Try/Finally that closes it
                     ' starts further down.
@@ -763,7 +755,7 @@ Public Class FrmActualizarBD
                 ' column name to sql0 and its value or ? to sql2 in the same step, so the two
                 ' lists stay aligned.
                 Dim sql0 As String = "INSERT INTO [Coleccion de minerales] ( IdMin, "
-                Dim sql2 As String = longitudRegistro & ", "
+                Dim sql2 As String = idRegistro & ", "
                 Dim parametros As New List(Of String)
 
                 ' Empty text and zero numbers leave their column out of the INSERT, so the table's
@@ -863,19 +855,19 @@ Public Class FrmActualizarBD
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
                         ' OleDb binds parameters by position, not by name, so the "@p" names are
                         ' only labels. The order of parametros must match the order of the ? marks
                         ' in sql2. Numbers, dates and Bloqueado are written into the SQL text and
                         ' add no entry here.
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
+                    importados = importados + 1
 
                 Catch ex As Exception
                     ' A failed insert is reported and skipped: the counter does not grow and the
@@ -914,8 +906,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
 
         Dim Yacimiento As String, Mina As String, Localidad As String, Municipio As String, Provincia As String, Region As String, Pais As String, Mineralogia As String, Notas As String, Coordenadas As String, Link As String
 
@@ -934,7 +926,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
 
                 Exit Sub
             End If
@@ -945,11 +937,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1021,23 +1013,22 @@ Public Class FrmActualizarBD
             End If
 
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!.¡El Número identificativo del yacimiento no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim ruta As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & ruta & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("SELECT Yacimientos.* FROM Yacimientos WHERE (((Yacimientos.Id)=" & longitudRegistro & "))", oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("SELECT Yacimientos.* FROM Yacimientos WHERE (((Yacimientos.Id)=" & idRegistro & "))", oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " del yacimiento, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " del yacimiento, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1110,25 +1101,25 @@ Public Class FrmActualizarBD
                 End If
 
                 sql0 = sql0 & "Id"
-                sql2 = sql2 & longitudRegistro
+                sql2 = sql2 & idRegistro
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
+                    importados = importados + 1
 
                     lblTotalObjects2.Refresh()
                     ' Shows the running count during the import. The last-row branch later
                     ' replaces it with "imported / total".
-                    lblTotalObjects2.Text = longitudRegistro2
+                    lblTotalObjects2.Text = importados
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nuevo Yacimiento")
 
@@ -1163,8 +1154,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
 
         Dim Fecha As String, Salida As String, Companeros As String, Minerales As String, Notas1 As String, Notas2 As String
 
@@ -1184,7 +1175,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
 
                 Exit Sub
             End If
@@ -1195,11 +1186,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
 
@@ -1253,23 +1244,22 @@ Public Class FrmActualizarBD
             End If
 
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡El Número identificativo de la salida no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Salidas] where [Salidas].IdSal =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Salidas] where [Salidas].IdSal =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo IdSal" & longitudRegistro & " de la salida, YA EXISTE. ¡NO SE IMPORTARÁN MÁS REGISTROS!!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo IdSal" & idRegistro & " de la salida, YA EXISTE. ¡NO SE IMPORTARÁN MÁS REGISTROS!!", MsgBoxStyle.Information, "Error")
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -1318,23 +1308,23 @@ Public Class FrmActualizarBD
                 End If
 
                 sql0 = sql0 & "IdSal"
-                sql2 = sql2 & longitudRegistro
+                sql2 = sql2 & idRegistro
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
+                    importados = importados + 1
 
 
                     lblTotalObjects2.Refresh()
-                    lblTotalObjects2.Text = longitudRegistro2
+                    lblTotalObjects2.Text = importados
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nueva salida")
 
@@ -1365,8 +1355,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
 
         Dim idYac As Long, Pdf As String
 
@@ -1384,7 +1374,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Exit Sub
             End If
 
@@ -1393,11 +1383,11 @@ Public Class FrmActualizarBD
                 VerBibliografiaBDNueva()
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1412,22 +1402,21 @@ Public Class FrmActualizarBD
                 Pdf = CType(row.Cells(2).Value, String)
             End If
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!. ¡El Número identificativo del pdf no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Biblio] where [Biblio].Id =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Biblio] where [Biblio].Id =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " del pdf, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " del pdf, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1454,23 +1443,23 @@ Public Class FrmActualizarBD
                 End If
 
                 sql0 = sql0 & "Id"
-                sql2 = sql2 & longitudRegistro
+                sql2 = sql2 & idRegistro
 
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
+                    importados = importados + 1
 
                     lblTotalObjects2.Refresh()
-                    lblTotalObjects2.Text = longitudRegistro2
+                    lblTotalObjects2.Text = importados
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nuevo Pdf")
 
@@ -1504,8 +1493,8 @@ Public Class FrmActualizarBD
 
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
         Dim idminer As Long
 
         Dim Ruta As String, Titulo As String
@@ -1525,7 +1514,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Exit Sub
             End If
 
@@ -1535,11 +1524,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1561,22 +1550,21 @@ Public Class FrmActualizarBD
                 Titulo = CType(row.Cells(3).Value, String)
             End If
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!¡El Número identificativo de la foto del mineral no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("Select * from [Fotos de minerales] where [Fotos de minerales].IdFoto =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("Select * from [Fotos de minerales] where [Fotos de minerales].IdFoto =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " de la foto del mineral, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " de la foto del mineral, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1589,9 +1577,9 @@ Public Class FrmActualizarBD
                 Dim sql2 As String = ""
                 Dim parametros As New List(Of String)
 
-                If longitudRegistro <> 0 Then
+                If idRegistro <> 0 Then
                     sql0 = sql0 & "IdFoto, "
-                    sql2 = sql2 & longitudRegistro & ", "
+                    sql2 = sql2 & idRegistro & ", "
                 End If
 
                 If Ruta <> "" Then
@@ -1616,15 +1604,15 @@ Public Class FrmActualizarBD
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
+                    importados = importados + 1
 
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nueva foto de mineral")
@@ -1639,7 +1627,7 @@ Public Class FrmActualizarBD
         ' Reached only with an empty grid, so the counter then shows 0.
         VerFotosMineralesBDNueva()
         lblTotalObjects2.Refresh()
-        lblTotalObjects2.Text = longitudRegistro2
+        lblTotalObjects2.Text = importados
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -1660,8 +1648,8 @@ Public Class FrmActualizarBD
         End If
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
         Dim Idyac As Long
 
         Dim Ruta As String, Titulo As String
@@ -1680,7 +1668,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
 
                 Exit Sub
             End If
@@ -1691,11 +1679,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1717,23 +1705,22 @@ Public Class FrmActualizarBD
                 Titulo = CType(row.Cells(3).Value, String)
             End If
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!. ¡El Número identificativo de la foto del yacimiento no puede ser vacío!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Fotos de Yacimientos] where [Fotos de Yacimientos].IdFoto =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Fotos de Yacimientos] where [Fotos de Yacimientos].IdFoto =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " de la foto del yacimiento, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " de la foto del yacimiento, YA EXISTE!. ¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1746,9 +1733,9 @@ Public Class FrmActualizarBD
                 Dim sql2 As String = ""
                 Dim parametros As New List(Of String)
 
-                If longitudRegistro <> 0 Then
+                If idRegistro <> 0 Then
                     sql0 = sql0 & "IdFoto, "
-                    sql2 = sql2 & longitudRegistro & ", "
+                    sql2 = sql2 & idRegistro & ", "
                 End If
 
                 If Ruta <> "" Then
@@ -1770,15 +1757,15 @@ Public Class FrmActualizarBD
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
+                    importados = importados + 1
 
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nueva foto de yacimiento")
@@ -1793,7 +1780,7 @@ Public Class FrmActualizarBD
         Next
         VerFotosYacimientosBDNueva()
         lblTotalObjects2.Refresh()
-        lblTotalObjects2.Text = longitudRegistro2
+        lblTotalObjects2.Text = importados
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -1814,8 +1801,8 @@ Public Class FrmActualizarBD
 
 
         Dim sql As String
-        Dim longitudRegistro As Long
-        Dim longitudRegistro2 As Long = 0
+        Dim idRegistro As Long
+        Dim importados As Long = 0
         Dim idSal As Long
 
         Dim Ruta As String, Titulo As String
@@ -1835,7 +1822,7 @@ Public Class FrmActualizarBD
                     Case 2
                         Label2.Text = "Number of imported registers:"
                 End Select
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Exit Sub
             End If
 
@@ -1845,11 +1832,11 @@ Public Class FrmActualizarBD
 
                 lblTotalObjects2.Refresh()
                 Label2.Text = "Número de elementos importados:"
-                lblTotalObjects2.Text = longitudRegistro2 & " / " & lblTotalObjects2.Text
+                lblTotalObjects2.Text = importados & " / " & lblTotalObjects2.Text
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                longitudRegistro = CType(row.Cells(0).Value, Long)
+                idRegistro = CType(row.Cells(0).Value, Long)
             End If
 
             If String.IsNullOrEmpty(row.Cells(1).FormattedValue.ToString()) Then
@@ -1871,23 +1858,22 @@ Public Class FrmActualizarBD
                 Titulo = CType(row.Cells(3).Value, String)
             End If
 
-            If longitudRegistro <= 0 Then
+            If idRegistro <= 0 Then
                 MsgBox("¡Error! se ha identificado un Id nulo!. ¡El Número identificativo de la foto de la salida no puede ser vacío!.¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                 Me.Cursor = Cursors.Default
                 Exit Sub
             Else
-                Dim rutaBaseDatos As String = RutaBD
-                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & rutaBaseDatos & ";"
+                Dim connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
                 Dim oConnection = New System.Data.OleDb.OleDbConnection(connection)
 
                 oConnection.Open()
 
-                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Fotos de salidas] where [Fotos de salidas].IdFoto =" & longitudRegistro, oConnection)
+                Dim oDataAdapter As New OleDb.OleDbDataAdapter("select * from [Fotos de salidas] where [Fotos de salidas].IdFoto =" & idRegistro, oConnection)
                 Dim oDataSet As New DataSet("check")
                 oDataAdapter.Fill(oDataSet, "check")
                 If oDataSet.Tables("check").Rows.Count <> 0 Then
-                    MsgBox("¡El número identificativo Id" & longitudRegistro & " de la foto de la salida, YA EXISTE!.¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
+                    MsgBox("¡El número identificativo Id" & idRegistro & " de la foto de la salida, YA EXISTE!.¡NO SE IMPORTARÁN MÁS REGISTROS!", MsgBoxStyle.Information, "Error")
 
                     oConnection.Close()
                     Me.Cursor = Cursors.Default
@@ -1900,9 +1886,9 @@ Public Class FrmActualizarBD
                 Dim sql2 As String = ""
                 Dim parametros As New List(Of String)
 
-                If longitudRegistro <> 0 Then
+                If idRegistro <> 0 Then
                     sql0 = sql0 & "IdFoto, "
-                    sql2 = sql2 & longitudRegistro & ", "
+                    sql2 = sql2 & idRegistro & ", "
                 End If
 
                 If Ruta <> "" Then
@@ -1924,19 +1910,19 @@ Public Class FrmActualizarBD
                 sql = sql0 & " ) VALUES (" & sql2 & ")"
 
 
-                Dim Coneccion As Data.OleDb.OleDbCommand
+                Dim comando As Data.OleDb.OleDbCommand
 
                 Try
-                    Coneccion = New Data.OleDb.OleDbCommand(sql, oConnection)
+                    comando = New Data.OleDb.OleDbCommand(sql, oConnection)
                     For Each valor As String In parametros
-                        Coneccion.Parameters.AddWithValue("@p" & Coneccion.Parameters.Count, valor)
+                        comando.Parameters.AddWithValue("@p" & comando.Parameters.Count, valor)
                     Next
-                    Coneccion.ExecuteNonQuery() 'graba el nuevo registro
-                    longitudRegistro2 = longitudRegistro2 + 1
+                    comando.ExecuteNonQuery() 'graba el nuevo registro
+                    importados = importados + 1
 
                     ' Running count without a Refresh. It is replaced by "imported / total" at the
                     ' last row.
-                    lblTotalObjects2.Text = longitudRegistro2
+                    lblTotalObjects2.Text = importados
 
                 Catch ex As Exception
                     MessageBox.Show("Error al grabar el registro..." + ex.Message, "Insertar nueva foto de salida")
@@ -2062,7 +2048,7 @@ Public Class FrmActualizarBD
 
         ' The first sheet row is taken as headers only for the minerals option. For every other
         ' option HDR=NO makes it a data row, and the provider names the columns F1, F2 and so on.
-        Dim str = If(RadioButton1.Checked, "YES", "NO")
+        Dim hdr = If(RadioButton1.Checked, "YES", "NO")
 
         Dim stCon As String
 
@@ -2078,9 +2064,9 @@ Public Class FrmActualizarBD
         ' Any extension other than these two leaves stCon empty, and con.Open below then throws.
         Select Case ext
             Case ".xls"
-                stCon = String.Format(strCon07, strFilePath, str)
+                stCon = String.Format(strCon07, strFilePath, hdr)
             Case ".xlsx"
-                stCon = String.Format(strCon12, strFilePath, str)
+                stCon = String.Format(strCon12, strFilePath, hdr)
         End Select
         Dim SheetName As String
         Using con As New OleDb.OleDbConnection(stCon)
@@ -2101,7 +2087,7 @@ Public Class FrmActualizarBD
                 Using oda As New OleDb.OleDbDataAdapter()
                     Dim dt As New DataTable()
                     ' SheetName is used exactly as the schema returned it, inside brackets.
-                    cmd.CommandText = Convert.ToString("SELECT * From [") & SheetName & "]"
+                    cmd.CommandText = "SELECT * From [" & SheetName & "]"
                     cmd.Connection = con
                     con.Open()
                     oda.SelectCommand = cmd

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Data.OleDb
-Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' Compares the three photo tables (minerals, localities, field trips) against their folders,
@@ -24,7 +23,6 @@ Public Class FrmComprobarFotos
     ''' IdFoto, which Button4 uses to delete the records.
     ''' </summary>
     Private Sub ComprobarMineralesBDenCarpeta()
-        Dim BaseDatos As String = Principal.RutaBD
         Dim Tabla As String
         Dim SQL As String
         Dim Conex As String
@@ -33,7 +31,7 @@ Public Class FrmComprobarFotos
         ' The GROUP BY returns each distinct IdFoto/Foto pair once, so identical pairs are checked
         ' once.
         SQL = "SELECT [Fotos de minerales].IdFoto, [Fotos de minerales].Foto FROM [Fotos de minerales] GROUP BY [Fotos de minerales].IdFoto, [Fotos de minerales].Foto"
-        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + BaseDatos + ";"
+        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
         DataGridView1.Columns.Clear() ' a new check replaces the previous one's columns and rows
         DataGridView1.Columns.Add("IdFoto", "IdFoto")
         DataGridView1.Columns.Add("Foto", "Foto")
@@ -119,13 +117,13 @@ Public Class FrmComprobarFotos
     Private Sub ComprobarMineralesCarpetaenBD()
         Dim Conex As String
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
-        Dim conexionmensaje As New OleDbConnection(Conex)
+        Dim conexion As New OleDbConnection(Conex)
         Dim SQL As String
         Dim cont As Long = 0
         ListBox2.Items.Clear()
         Try
             ' One connection serves every file's query in the loop below.
-            conexionmensaje.Open()
+            conexion.Open()
             ' "*.*" with SearchTopLevelOnly takes every file of any extension, but not subfolders.
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Principal.RutaFOTOS & "\", FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                 Dim foto As String
@@ -134,7 +132,7 @@ Public Class FrmComprobarFotos
                 ' record has this exact Foto. The count itself is never read; only whether a row
                 ' exists matters.
                 SQL = "SELECT Count([Fotos de minerales].Foto) AS CuentaDeFoto FROM [Fotos de minerales] GROUP BY [Fotos de minerales].Foto HAVING ((([Fotos de minerales].Foto)=?))"
-                Dim CMMD As New OleDbCommand(SQL, conexionmensaje)
+                Dim CMMD As New OleDbCommand(SQL, conexion)
                 CMMD.Parameters.AddWithValue("@Foto", foto)
                 Dim RD As OleDbDataReader = CMMD.ExecuteReader()
                 ' No row means no record uses the file, so it counts as unreferenced.
@@ -160,7 +158,7 @@ Public Class FrmComprobarFotos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
-        conexionmensaje.Close()
+        conexion.Close()
 
     End Sub
 
@@ -169,13 +167,12 @@ Public Class FrmComprobarFotos
     ''' DataGridView2 for Button5.
     ''' </summary>
     Private Sub ComprobarYacimientosBDenCarpeta()
-        Dim BaseDatos As String = Principal.RutaBD
         Dim Tabla As String
         Dim Conex As String
 
         Tabla = "[Fotos de Yacimientos]"
         Dim SQL As String = "SELECT [Fotos de Yacimientos].IdFoto, [Fotos de Yacimientos].Foto FROM [Fotos de Yacimientos] GROUP BY [Fotos de Yacimientos].IdFoto, [Fotos de Yacimientos].Foto"
-        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + BaseDatos + ";"
+        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
         DataGridView2.Columns.Clear() ' a new check replaces the previous one's columns and rows
         DataGridView2.Columns.Add("IdFoto", "IdFoto")
         DataGridView2.Columns.Add("Foto", "Foto")
@@ -251,17 +248,17 @@ Public Class FrmComprobarFotos
     Private Sub ComprobarYacimientosCarpetaenBD()
         Dim Conex As String
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
-        Dim conexionmensaje As New OleDbConnection(Conex)
+        Dim conexion As New OleDbConnection(Conex)
         Dim SQL As String
         Dim cont As Long = 0
         ListBox4.Items.Clear()
         Try
-            conexionmensaje.Open()
+            conexion.Open()
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Principal.RutaYAC & "\", FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                 Dim foto As String
                 foto = IO.Path.GetFileName(foundFile)
                 SQL = "SELECT Count([Fotos de Yacimientos].Foto) AS CuentaDeFoto FROM [Fotos de Yacimientos] GROUP BY [Fotos de Yacimientos].Foto HAVING ((([Fotos de Yacimientos].Foto)=?))"
-                Dim CMMD As New OleDbCommand(SQL, conexionmensaje)
+                Dim CMMD As New OleDbCommand(SQL, conexion)
                 CMMD.Parameters.AddWithValue("@Foto", foto)
                 Dim RD As OleDbDataReader = CMMD.ExecuteReader()
                 If RD.Read() Then
@@ -286,7 +283,7 @@ Public Class FrmComprobarFotos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
-        conexionmensaje.Close()
+        conexion.Close()
 
     End Sub
 
@@ -295,13 +292,12 @@ Public Class FrmComprobarFotos
     ''' and showing Button6.
     ''' </summary>
     Private Sub ComprobarSalidasBDenCarpeta()
-        Dim BaseDatos As String = Principal.RutaBD
         Dim Tabla As String
         Dim Conex As String
 
         Tabla = "[Fotos de salidas]"
         Dim SQL As String = "SELECT [Fotos de salidas].IdFoto, [Fotos de salidas].Foto FROM [Fotos de salidas] GROUP BY [Fotos de salidas].IdFoto, [Fotos de salidas].Foto"
-        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + BaseDatos + ";"
+        Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
         DataGridView3.Columns.Clear() ' a new check replaces the previous one's columns and rows
         DataGridView3.Columns.Add("IdFoto", "IdFoto")
         DataGridView3.Columns.Add("Foto", "Foto")
@@ -376,17 +372,17 @@ Public Class FrmComprobarFotos
     Private Sub ComprobarSalidasCarpetaenBD()
         Dim Conex As String
         Conex = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
-        Dim conexionmensaje As New OleDbConnection(Conex)
+        Dim conexion As New OleDbConnection(Conex)
         Dim SQL As String
         Dim cont As Long = 0
         ListBox6.Items.Clear()
         Try
-            conexionmensaje.Open()
+            conexion.Open()
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Principal.RutaSAL & "\", FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                 Dim foto As String
                 foto = IO.Path.GetFileName(foundFile)
                 SQL = "SELECT Count([Fotos de salidas].Foto) AS CuentaDeFoto FROM [Fotos de salidas] GROUP BY [Fotos de salidas].Foto HAVING ((([Fotos de salidas].Foto)=?))"
-                Dim CMMD As New OleDbCommand(SQL, conexionmensaje)
+                Dim CMMD As New OleDbCommand(SQL, conexion)
                 CMMD.Parameters.AddWithValue("@Foto", foto)
                 Dim RD As OleDbDataReader = CMMD.ExecuteReader()
                 If RD.Read() Then
@@ -411,7 +407,7 @@ Public Class FrmComprobarFotos
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
-        conexionmensaje.Close()
+        conexion.Close()
     End Sub
 
     ''' <summary>
@@ -752,15 +748,14 @@ Public Class FrmComprobarFotos
             ' on with the next row.
             For i = 0 To DataGridView1.Rows.Count - 1
                 Try
-                    Dim Tabla As String = Principal.RutaBD
-                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Tabla + ";"
+                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
                     Dim conexion As OleDbConnection
                     Dim instruccion As OleDbCommand
-                    Dim sqlinsertmov As String
+                    Dim sqlEliminar As String
                     conexion = New OleDbConnection(conex)
                     conexion.Open()
-                    sqlinsertmov = "DELETE FROM [Fotos de minerales] WHERE(([Fotos de minerales].[IdFoto]) = ?)"
-                    instruccion = New OleDbCommand(sqlinsertmov, conexion)
+                    sqlEliminar = "DELETE FROM [Fotos de minerales] WHERE(([Fotos de minerales].[IdFoto]) = ?)"
+                    instruccion = New OleDbCommand(sqlEliminar, conexion)
                     ' A record listed twice, for a missing file and as an orphan, is deleted on
                     ' the first pass; the second DELETE matches no rows.
                     instruccion.Parameters.AddWithValue("@IdFoto", DataGridView1.Rows(i).Cells(0).Value)
@@ -794,15 +789,14 @@ Public Class FrmComprobarFotos
         Else
             For i = 0 To DataGridView2.Rows.Count - 1
                 Try
-                    Dim Tabla As String = Principal.RutaBD
-                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Tabla + ";"
+                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
                     Dim conexion As OleDbConnection
                     Dim instruccion As OleDbCommand
-                    Dim sqlinsertmov As String
+                    Dim sqlEliminar As String
                     conexion = New OleDbConnection(conex)
                     conexion.Open()
-                    sqlinsertmov = "DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)"
-                    instruccion = New OleDbCommand(sqlinsertmov, conexion)
+                    sqlEliminar = "DELETE FROM [Fotos de Yacimientos] WHERE(([Fotos de Yacimientos].[IdFoto]) = ?)"
+                    instruccion = New OleDbCommand(sqlEliminar, conexion)
                     instruccion.Parameters.AddWithValue("@IdFoto", DataGridView2.Rows(i).Cells(0).Value)
                     instruccion.ExecuteNonQuery()
                     conexion.Close()
@@ -833,15 +827,14 @@ Public Class FrmComprobarFotos
         Else
             For i = 0 To DataGridView3.Rows.Count - 1
                 Try
-                    Dim Tabla As String = Principal.RutaBD
-                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Tabla + ";"
+                    Dim conex As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Principal.RutaBD + ";"
                     Dim conexion As OleDbConnection
                     Dim instruccion As OleDbCommand
-                    Dim sqlinsertmov As String
+                    Dim sqlEliminar As String
                     conexion = New OleDbConnection(conex)
                     conexion.Open()
-                    sqlinsertmov = "DELETE FROM [Fotos de salidas] WHERE(([Fotos de salidas].[IdFoto]) = ?)"
-                    instruccion = New OleDbCommand(sqlinsertmov, conexion)
+                    sqlEliminar = "DELETE FROM [Fotos de salidas] WHERE(([Fotos de salidas].[IdFoto]) = ?)"
+                    instruccion = New OleDbCommand(sqlEliminar, conexion)
                     instruccion.Parameters.AddWithValue("@IdFoto", DataGridView3.Rows(i).Cells(0).Value)
                     instruccion.ExecuteNonQuery()
                     conexion.Close()
