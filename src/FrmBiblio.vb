@@ -6,13 +6,12 @@ Public Class FrmBiblio
     End Sub
 
     Public Sub ConectaMDB()
-        Dim XRuta As String = RutaBD
         Dim XTabla As String = "[Biblio]"
         Dim ACCbdcon As OleDbConnection
         Dim ACCcmd As New OleDbCommand
         Dim AdaptadorBD As New OleDbDataAdapter
         Dim ACCds As New DataSet
-        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & XRuta & ";"
+        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         'Sentencia de ordenación de la consulta.
         Dim SentenciaSQL As String
@@ -135,9 +134,8 @@ Public Class FrmBiblio
         Dim ACCcmd As New OleDbCommand
         Dim AdaptadorBD As New OleDbDataAdapter
         Dim ACCds As New DataSet
-        Dim XRuta As String = RutaBD
         Dim XTabla As String = "[Yacimientos]"
-        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & XRuta & ";"
+        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         ACCbdcon = New OleDbConnection(CadenaConOLE)
         ACCbdcon.Open()
 
@@ -179,8 +177,7 @@ Public Class FrmBiblio
     End Sub
 
     Private Sub BtnDeleteObject_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnDeleteObject.Click
-        Dim XRuta As String = RutaBD
-        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & XRuta & ";"
+        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim AccesoBD As OleDbConnection = New OleDbConnection(CadenaConOLE)
         Try
             ' Respuesta starts as No, so a Lenguaje other than 1 or 2 exits without deleting.

@@ -46,12 +46,11 @@ Public Class FrmBiblioNuevo
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim RutaBD_Bib As String = RutaBD
         Dim Bib As String = "[Biblio]"
 
         Dim sql As String = "Select Max(" & Bib & ".[Id]) As MaxDeId FROM " & Bib
 
-        Dim Cadena_conexion As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD_Bib & ";"
+        Dim Cadena_conexion As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim VarSet As New DataSet
         Dim conn As New OleDbConnection(Cadena_conexion)
 
@@ -103,7 +102,6 @@ Public Class FrmBiblioNuevo
         End Select
     End Sub
     Private Sub CargarListaLocalidad()
-        Dim RutaBD_Bib As String = RutaBD
         Dim tablelink As String = "[Yacimientos]"
         Dim conn As OleDbConnection
         Dim cmd As New OleDbCommand
@@ -113,7 +111,7 @@ Public Class FrmBiblioNuevo
         ' text is wrapped in % below.
         Dim sql As String = "SELECT Yacimientos.Id, Yacimientos.Yacimiento FROM Yacimientos WHERE (((Yacimientos.Yacimiento) Like ?)) ORDER BY Yacimientos.Yacimiento"
 
-        Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD_Bib & ";"
+        Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         conn = New OleDbConnection(rutaconfig)
         Try
@@ -227,8 +225,7 @@ Public Class FrmBiblioNuevo
         Dim cmd As New OleDbCommand
         Dim da As New OleDbDataAdapter
         Dim ds As New DataSet
-        Dim RutaBD_DeParaB As String = RutaBD
-        Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD_DeParaB & ";"
+        Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         Connection = New OleDbConnection(rutaconfig)
         Dim ds2 As New DataSet("check")

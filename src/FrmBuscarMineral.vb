@@ -20,7 +20,6 @@ Public Class FrmBuscarMineral
         Dim Ds As DataSet = New DataSet
         Dim Sql As String ' variable para almacenar la consulta sql
         Dim p As Boolean = False
-        Dim RutaBase As String = RutaBD
         Dim NombreTabla As String = "[Coleccion de minerales]"
         ' conectar con la base de datos acces
 
@@ -31,7 +30,7 @@ Public Class FrmBuscarMineral
         ' example, 25/03/2020 becomes #3/25/2020#.
         Dim usa = System.Globalization.CultureInfo.CreateSpecificCulture("en-US")
 
-        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBase & ";"
+        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim Conexion As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection(Cadena)
 
         Try
@@ -322,7 +321,6 @@ Public Class FrmBuscarMineral
     Private Sub ConectaMDB()
 
         Dim Sql As String ' variable para almacenar la consulta sql
-        Dim RutaBase As String = RutaBD
         Dim NombreTabla As String = "[Coleccion de minerales]"
 
         If OrdenDES = True Then ' mostramos los minerales ordenados de forma decreciente
@@ -332,7 +330,7 @@ Public Class FrmBuscarMineral
         End If
 
         ' conectar con la base de datos acces
-        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBase & ";"
+        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         Try
 
@@ -487,10 +485,9 @@ Public Class FrmBuscarMineral
         Dim Conn As OleDb.OleDbConnection ' Declara la conexión.
         Dim Cmd As OleDb.OleDbCommand
         Dim Da As OleDb.OleDbDataAdapter
-        Dim RutaBase As String = RutaBD
         Dim Sql As String
         Dim NombreTabla As String = "[Coleccion de minerales]"
-        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBase & ";"
+        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim Set1 As DataSet = New DataSet
 
         ' GROUP BY gives each non-null country once, sorted, for the country list.

@@ -35,8 +35,7 @@ Public Class FrmBuscarYacimientoMineral
         Dim MyDataAdaptador As OleDbDataAdapter
         Dim NombreHoja = "[Yacimientos]"
         Dim Continuar As Boolean = False
-        Dim RutaBaseDatos = RutaBD
-        Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & (RutaBaseDatos & ";")
+        Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim MyCon As OleDbConnection = New OleDbConnection(Cnstring)
 
         Try
@@ -202,13 +201,12 @@ Public Class FrmBuscarYacimientoMineral
         End If
 
 
-        Dim RutaBaseDatos = RutaBD
         Dim NombreHoja = "[Yacimientos]"
 
         ' GROUP BY leaves one row per distinct country, in sorted order.
         Dim consulta As String = "SELECT Yacimientos.Pais FROM Yacimientos GROUP BY Yacimientos.Pais ORDER BY Yacimientos.Pais"
 
-        Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & (RutaBaseDatos & ";")
+        Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         Dim dts As DataSet = New DataSet
         Dim conexion As OleDbConnection = New OleDbConnection(Cnstring)

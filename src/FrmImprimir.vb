@@ -216,10 +216,9 @@ Public Class FrmImprimir
     End Sub
 
     Public Sub CargaMinerales()
-        Dim RutaMDB As String = RutaBD
         ' Assigning ConnectionString is not allowed while the connection is open. Conexion is
         ' Shared, so the Finally below must always close it.
-        Conexion.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaMDB & ";"
+        Conexion.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         Dim SQL As String
         Try
