@@ -57,8 +57,7 @@ Public Class FrmBiblio
             .Columns(0).Width = 35
             .Columns(1).Width = 45
             ' Column 2 takes the remaining width, e.g. 337 - 35 - 45 - 17 (scroll bar) - 5 = 235.
-            Dim SizeTotal As Double = .Width - .Columns(0).Width - .Columns(1).Width - SystemInformation.VerticalScrollBarWidth - 5
-            .Columns(2).Width = SizeTotal
+            .Columns(2).Width = .Width - .Columns(0).Width - .Columns(1).Width - SystemInformation.VerticalScrollBarWidth - 5
             .BorderStyle = BorderStyle.Fixed3D
             .EditMode = DataGridViewEditMode.EditOnEnter
 

@@ -191,13 +191,9 @@ Public Class FrmBuscarYacimientoMineral
 
     Private Sub FrmBuscarYacimientoMineral_Load(sender As Object, e As EventArgs) Handles Me.Load
 
-        Dim gColorVentana As Integer
-
-
         ' ColorVentana is read as an ARGB integer.
         If TrueColorVentana = True Then
-            gColorVentana = ColorVentana
-            Me.BackColor = Color.FromArgb(gColorVentana)
+            Me.BackColor = Color.FromArgb(ColorVentana)
         End If
 
 
