@@ -9,7 +9,6 @@ Public Class FrmBiblio
         Dim XTabla As String = "[Biblio]"
         Dim ACCbdcon As OleDbConnection
         Dim ACCcmd As New OleDbCommand
-        Dim AdaptadorBD As New OleDbDataAdapter
         Dim ACCds As New DataSet
         Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
@@ -131,7 +130,6 @@ Public Class FrmBiblio
     Private Sub FiltrarYac(ByVal Numero As Integer)
         Dim ACCbdcon As OleDbConnection
         Dim ACCcmd As New OleDbCommand
-        Dim AdaptadorBD As New OleDbDataAdapter
         Dim ACCds As New DataSet
         Dim XTabla As String = "[Yacimientos]"
         Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"

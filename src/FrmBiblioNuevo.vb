@@ -105,7 +105,6 @@ Public Class FrmBiblioNuevo
         Dim tablelink As String = "[Yacimientos]"
         Dim conn As OleDbConnection
         Dim cmd As New OleDbCommand
-        Dim da As New OleDbDataAdapter
         Dim ds As New DataSet
         ' Through OLE DB the Access engine uses % as the Like wildcard, which is why the filter
         ' text is wrapped in % below.
@@ -222,9 +221,6 @@ Public Class FrmBiblioNuevo
 
         Dim sql As String
         Dim Connection As OleDbConnection
-        Dim cmd As New OleDbCommand
-        Dim da As New OleDbDataAdapter
-        Dim ds As New DataSet
         Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         Connection = New OleDbConnection(rutaconfig)

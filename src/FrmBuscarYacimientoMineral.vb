@@ -29,7 +29,6 @@ Public Class FrmBuscarYacimientoMineral
         Dim SQLString As String
 
         Dim myCommand As New OleDbCommand
-        Dim myDataAdapter As New OleDbDataAdapter
 
         Dim myDataset As New DataSet
         Dim MyDataAdaptador As OleDbDataAdapter

@@ -177,7 +177,6 @@ Public Class FrmImprimir
     ''' </summary>
     Public Sub MostrarEtiquetaSeleccionada2()
         ''--------------------------------------------------------------------------------------------------
-        Dim table As New DataTable()
         Dim source As New ReportDataSource
         Try
             source.Name = "DataSet1"
