@@ -186,13 +186,13 @@ Public Class FrmBiblio
                     Respuesta = MsgBox("Do you really want to delete this PDF file from the database?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atention")
             End Select
             If Respuesta = MsgBoxResult.No Then Exit Sub
-            Dim SentenciaSQL As OleDbCommand
+            Dim Comando As OleDbCommand
 
             AccesoBD.Open()
-            SentenciaSQL = New OleDbCommand("DELETE FROM [Biblio] WHERE (([Biblio].[Id]) = ?)", AccesoBD)
+            Comando = New OleDbCommand("DELETE FROM [Biblio] WHERE (([Biblio].[Id]) = ?)", AccesoBD)
             ' The row deleted is the one whose Id is in column 0 of the current grid row.
-            SentenciaSQL.Parameters.AddWithValue("@Id", DataGridViewPDF.CurrentRow.Cells(0).Value)
-            SentenciaSQL.ExecuteNonQuery()
+            Comando.Parameters.AddWithValue("@Id", DataGridViewPDF.CurrentRow.Cells(0).Value)
+            Comando.ExecuteNonQuery()
             AccesoBD.Close()
 
         Catch ex As Exception

@@ -110,9 +110,9 @@ Public Class FrmBiblioNuevo
         ' text is wrapped in % below.
         Dim sql As String = "SELECT Yacimientos.Id, Yacimientos.Yacimiento FROM Yacimientos WHERE (((Yacimientos.Yacimiento) Like ?)) ORDER BY Yacimientos.Yacimiento"
 
-        Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
+        Dim Cadena_conexion As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
-        conn = New OleDbConnection(rutaconfig)
+        conn = New OleDbConnection(Cadena_conexion)
         Try
             conn.Open()
             cmd.Connection = conn
@@ -221,9 +221,9 @@ Public Class FrmBiblioNuevo
 
         Dim sql As String
         Dim Connection As OleDbConnection
-        Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
+        Dim Cadena_conexion As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
-        Connection = New OleDbConnection(rutaconfig)
+        Connection = New OleDbConnection(Cadena_conexion)
         Dim ds2 As New DataSet("check")
         Try
             Connection.Open()

@@ -19,7 +19,7 @@ Public Class FrmBuscarMineral
         ' This local DataSet hides the class field Ds, so only ConectaMDB fills the field.
         Dim Ds As DataSet = New DataSet
         Dim Sql As String ' variable para almacenar la consulta sql
-        Dim p As Boolean = False
+        Dim HayCondicion As Boolean = False
         Dim NombreTabla As String = "[Coleccion de minerales]"
         ' conectar con la base de datos acces
 
@@ -61,45 +61,45 @@ Public Class FrmBuscarMineral
                     ' example, O'Hara becomes 'O''Hara'. Through OLE DB, Access uses % as the
                     ' wildcard, so "quartz" also matches "Smoky quartz".
                     Sql = Sql & "(([Coleccion de minerales].[Mineral]) Like '%" & TextMineral.Text.Replace("'", "''") & "%')"
-                    ' p records that a condition is already written, so every later one is joined
-                    ' with And.
-                    p = True
+                    ' HayCondicion records that a condition is already written, so every later one
+                    ' is joined with And.
+                    HayCondicion = True
                 End If
 
                 If CheckBoxVariedad.Checked = True Then
-                    If p = True Then
+                    If HayCondicion = True Then
                         Sql = Sql & " And (([Coleccion de minerales].[Variedad]) Like '%" & TextVariedad.Text.Replace("'", "''") & "%')"
                     Else
                         Sql = Sql & " (([Coleccion de minerales].[Variedad]) Like '%" & TextVariedad.Text.Replace("'", "''") & "%')"
-                        p = True
+                        HayCondicion = True
                     End If
                 End If
 
                 If CheckBoxYacimiento.Checked = True Then
-                    If p = True Then
+                    If HayCondicion = True Then
                         Sql = Sql & " And (([Coleccion de minerales].[Yacimiento]) Like '%" & TextBoxYac.Text.Replace("'", "''") & "%')"
                     Else
                         Sql = Sql & " (([Coleccion de minerales].[Yacimiento]) Like '%" & TextBoxYac.Text.Replace("'", "''") & "%')"
-                        p = True
+                        HayCondicion = True
                     End If
                 End If
 
                 If CheckBoxPais.Checked = True Then
-                    If p = True Then
+                    If HayCondicion = True Then
                         Sql = Sql & " And (([Coleccion de minerales].[Pais]) Like '%" & ComboBoxPais.Text.Replace("'", "''") & "%')"
                     Else
                         Sql = Sql & " (([Coleccion de minerales].[Pais]) Like '%" & ComboBoxPais.Text.Replace("'", "''") & "%')"
-                        p = True
+                        HayCondicion = True
                     End If
                 End If
 
                 If CheckBloqueados.Checked = True Then
-                    If p = True Then
+                    If HayCondicion = True Then
                         ' Only records whose Bloqueado flag is False are kept.
                         Sql = Sql & " And (([Coleccion de minerales].[Bloqueado]) = False)"
                     Else
                         Sql = Sql & " (([Coleccion de minerales].[Bloqueado]) = False)"
-                        p = True
+                        HayCondicion = True
                     End If
                 End If
 
@@ -111,7 +111,7 @@ Public Class FrmBuscarMineral
                     If TextFechainf.MaskCompleted Then fecha1 = TextFechainf.Text
                     If TextFechasup.MaskCompleted Then fecha2 = TextFechasup.Text
 
-                    If p = True Then
+                    If HayCondicion = True Then
                         ' Both bounds are inclusive. With only the upper date given, only <= is
                         ' used. Otherwise only the lower bound is used.
                         If TextFechasup.MaskCompleted And TextFechainf.MaskCompleted Then

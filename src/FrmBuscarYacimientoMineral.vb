@@ -32,7 +32,7 @@ Public Class FrmBuscarYacimientoMineral
 
         Dim myDataset As New DataSet
         Dim MyDataAdaptador As OleDbDataAdapter
-        Dim NombreHoja = "[Yacimientos]"
+        Dim NombreTabla = "[Yacimientos]"
         Dim Continuar As Boolean = False
         Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim MyCon As OleDbConnection = New OleDbConnection(Cnstring)
@@ -138,14 +138,14 @@ Public Class FrmBuscarYacimientoMineral
             myCommand.Connection = MyCon
 
             MyDataAdaptador = New OleDbDataAdapter(SQLString, MyCon)
-            myDataset = New DataSet(NombreHoja)
+            myDataset = New DataSet(NombreTabla)
 
-            MyDataAdaptador.Fill(myDataset, NombreHoja)
+            MyDataAdaptador.Fill(myDataset, NombreTabla)
 
             With DataGridView1
                 .AutoGenerateColumns = True
                 .DataSource = myDataset
-                .DataMember = NombreHoja
+                .DataMember = NombreTabla
                 .AllowUserToAddRows = False
                 .RowHeadersVisible = False
                 ' Autosize is turned off so the fixed widths below are not overridden.
@@ -176,7 +176,7 @@ Public Class FrmBuscarYacimientoMineral
             End With
 
 
-            lblTotalObjects.Text = myDataset.Tables(NombreHoja).Rows.Count
+            lblTotalObjects.Text = myDataset.Tables(NombreTabla).Rows.Count
 
 
         Catch ex As Exception
@@ -196,7 +196,7 @@ Public Class FrmBuscarYacimientoMineral
         End If
 
 
-        Dim NombreHoja = "[Yacimientos]"
+        Dim NombreTabla = "[Yacimientos]"
 
         ' GROUP BY leaves one row per distinct country, in sorted order.
         Dim consulta As String = "SELECT Yacimientos.Pais FROM Yacimientos GROUP BY Yacimientos.Pais ORDER BY Yacimientos.Pais"
@@ -211,10 +211,10 @@ Public Class FrmBuscarYacimientoMineral
             Dim comando As OleDbCommand = New OleDbCommand(consulta, conexion)
             Dim adp As OleDbDataAdapter = New OleDbDataAdapter(comando)
 
-            adp.Fill(dts, NombreHoja)
+            adp.Fill(dts, NombreTabla)
 
             ' With no countries, the combo stays unbound and the language setup below is skipped.
-            If dts.Tables(NombreHoja).Rows.Count = 0 Then
+            If dts.Tables(NombreTabla).Rows.Count = 0 Then
                 Exit Sub
             End If
 
