@@ -12,7 +12,7 @@ Public Class FrmImprimir
     ''' Setting ComboBox1.SelectedIndex below raises SelectedIndexChanged before any rows are bound,
     ''' so the preview routine must cope with an empty grid.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmImprimir_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Cursor.Current = Cursors.WaitCursor
         If TrueColorVentana = True Then
             BackColor = Drawing.Color.FromArgb(ColorVentana)
@@ -807,7 +807,7 @@ Public Class FrmImprimir
         Select Case My.Settings.Lenguaje
             Case 1
                 ' The select or unselect state comes from the button text, so these literals must
-                ' match the ones set in Form1_Load exactly.
+                ' match the ones set in FrmImprimir_Load exactly.
                 If Button1.Text = "Seleccionar todos los registros" Then
                     For Each reg As DataGridViewRow In DataGridView1.Rows
                         If Not reg.IsNewRow Then
