@@ -258,9 +258,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxMina_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxMina.CheckedChanged
 
         If CheckBoxMina.Checked Then
-            TextMina.Visible() = True
+            TextMina.Visible = True
         Else
-            TextMina.Visible() = False
+            TextMina.Visible = False
 
         End If
 
@@ -270,9 +270,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxLocalidad_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxLocalidad.CheckedChanged
 
         If CheckBoxLocalidad.Checked Then
-            TextLocalidad.Visible() = True
+            TextLocalidad.Visible = True
         Else
-            TextLocalidad.Visible() = False
+            TextLocalidad.Visible = False
 
         End If
 
@@ -281,9 +281,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxMunicipio_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxMunicipio.CheckedChanged
 
         If CheckBoxMunicipio.Checked Then
-            TextMunicipio.Visible() = True
+            TextMunicipio.Visible = True
         Else
-            TextMunicipio.Visible() = False
+            TextMunicipio.Visible = False
 
         End If
 
@@ -292,9 +292,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxRegion_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxRegion.CheckedChanged
 
         If CheckBoxRegion.Checked Then
-            TextRegion.Visible() = True
+            TextRegion.Visible = True
         Else
-            TextRegion.Visible() = False
+            TextRegion.Visible = False
 
         End If
 
@@ -303,9 +303,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxPais_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxPais.CheckedChanged
 
         If CheckBoxPais.Checked Then
-            ComboBoxPais.Visible() = True
+            ComboBoxPais.Visible = True
         Else
-            ComboBoxPais.Visible() = False
+            ComboBoxPais.Visible = False
 
         End If
 
@@ -314,9 +314,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxYacimiento_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxYacimiento.CheckedChanged
 
         If CheckBoxYacimiento.Checked Then
-            TextYacimiento.Visible() = True
+            TextYacimiento.Visible = True
         Else
-            TextYacimiento.Visible() = False
+            TextYacimiento.Visible = False
 
         End If
 
