@@ -6,13 +6,11 @@ Public Class FrmBiblio
     End Sub
 
     Public Sub ConectaMDB()
-        Dim XRuta As String = RutaBD
         Dim XTabla As String = "[Biblio]"
         Dim ACCbdcon As OleDbConnection
         Dim ACCcmd As New OleDbCommand
-        Dim AdaptadorBD As New OleDbDataAdapter
         Dim ACCds As New DataSet
-        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & XRuta & ";"
+        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         'Sentencia de ordenación de la consulta.
         Dim SentenciaSQL As String
@@ -58,8 +56,7 @@ Public Class FrmBiblio
             .Columns(0).Width = 35
             .Columns(1).Width = 45
             ' Column 2 takes the remaining width, e.g. 337 - 35 - 45 - 17 (scroll bar) - 5 = 235.
-            Dim SizeTotal As Double = .Width - .Columns(0).Width - .Columns(1).Width - SystemInformation.VerticalScrollBarWidth - 5
-            .Columns(2).Width = SizeTotal
+            .Columns(2).Width = .Width - .Columns(0).Width - .Columns(1).Width - SystemInformation.VerticalScrollBarWidth - 5
             .BorderStyle = BorderStyle.Fixed3D
             .EditMode = DataGridViewEditMode.EditOnEnter
 
@@ -133,11 +130,9 @@ Public Class FrmBiblio
     Private Sub FiltrarYac(ByVal Numero As Integer)
         Dim ACCbdcon As OleDbConnection
         Dim ACCcmd As New OleDbCommand
-        Dim AdaptadorBD As New OleDbDataAdapter
         Dim ACCds As New DataSet
-        Dim XRuta As String = RutaBD
         Dim XTabla As String = "[Yacimientos]"
-        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & XRuta & ";"
+        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         ACCbdcon = New OleDbConnection(CadenaConOLE)
         ACCbdcon.Open()
 
@@ -179,8 +174,7 @@ Public Class FrmBiblio
     End Sub
 
     Private Sub BtnDeleteObject_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnDeleteObject.Click
-        Dim XRuta As String = RutaBD
-        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & XRuta & ";"
+        Dim CadenaConOLE As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim AccesoBD As OleDbConnection = New OleDbConnection(CadenaConOLE)
         Try
             ' Respuesta starts as No, so a Lenguaje other than 1 or 2 exits without deleting.
@@ -192,13 +186,13 @@ Public Class FrmBiblio
                     Respuesta = MsgBox("Do you really want to delete this PDF file from the database?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atention")
             End Select
             If Respuesta = MsgBoxResult.No Then Exit Sub
-            Dim SentenciaSQL As OleDbCommand
+            Dim Comando As OleDbCommand
 
             AccesoBD.Open()
-            SentenciaSQL = New OleDbCommand("DELETE FROM [Biblio] WHERE (([Biblio].[Id]) = ?)", AccesoBD)
+            Comando = New OleDbCommand("DELETE FROM [Biblio] WHERE (([Biblio].[Id]) = ?)", AccesoBD)
             ' The row deleted is the one whose Id is in column 0 of the current grid row.
-            SentenciaSQL.Parameters.AddWithValue("@Id", DataGridViewPDF.CurrentRow.Cells(0).Value)
-            SentenciaSQL.ExecuteNonQuery()
+            Comando.Parameters.AddWithValue("@Id", DataGridViewPDF.CurrentRow.Cells(0).Value)
+            Comando.ExecuteNonQuery()
             AccesoBD.Close()
 
         Catch ex As Exception

@@ -46,12 +46,11 @@ Public Class FrmBiblioNuevo
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim RutaBD_Bib As String = RutaBD
         Dim Bib As String = "[Biblio]"
 
         Dim sql As String = "Select Max(" & Bib & ".[Id]) As MaxDeId FROM " & Bib
 
-        Dim Cadena_conexion As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD_Bib & ";"
+        Dim Cadena_conexion As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim VarSet As New DataSet
         Dim conn As New OleDbConnection(Cadena_conexion)
 
@@ -103,19 +102,17 @@ Public Class FrmBiblioNuevo
         End Select
     End Sub
     Private Sub CargarListaLocalidad()
-        Dim RutaBD_Bib As String = RutaBD
         Dim tablelink As String = "[Yacimientos]"
         Dim conn As OleDbConnection
         Dim cmd As New OleDbCommand
-        Dim da As New OleDbDataAdapter
         Dim ds As New DataSet
         ' Through OLE DB the Access engine uses % as the Like wildcard, which is why the filter
         ' text is wrapped in % below.
         Dim sql As String = "SELECT Yacimientos.Id, Yacimientos.Yacimiento FROM Yacimientos WHERE (((Yacimientos.Yacimiento) Like ?)) ORDER BY Yacimientos.Yacimiento"
 
-        Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD_Bib & ";"
+        Dim Cadena_conexion As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
-        conn = New OleDbConnection(rutaconfig)
+        conn = New OleDbConnection(Cadena_conexion)
         Try
             conn.Open()
             cmd.Connection = conn
@@ -224,13 +221,9 @@ Public Class FrmBiblioNuevo
 
         Dim sql As String
         Dim Connection As OleDbConnection
-        Dim cmd As New OleDbCommand
-        Dim da As New OleDbDataAdapter
-        Dim ds As New DataSet
-        Dim RutaBD_DeParaB As String = RutaBD
-        Dim rutaconfig As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD_DeParaB & ";"
+        Dim Cadena_conexion As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
-        Connection = New OleDbConnection(rutaconfig)
+        Connection = New OleDbConnection(Cadena_conexion)
         Dim ds2 As New DataSet("check")
         Try
             Connection.Open()

@@ -19,8 +19,7 @@ Public Class FrmBuscarMineral
         ' This local DataSet hides the class field Ds, so only ConectaMDB fills the field.
         Dim Ds As DataSet = New DataSet
         Dim Sql As String ' variable para almacenar la consulta sql
-        Dim p As Boolean = False
-        Dim RutaBase As String = RutaBD
+        Dim HayCondicion As Boolean = False
         Dim NombreTabla As String = "[Coleccion de minerales]"
         ' conectar con la base de datos acces
 
@@ -31,7 +30,7 @@ Public Class FrmBuscarMineral
         ' example, 25/03/2020 becomes #3/25/2020#.
         Dim usa = System.Globalization.CultureInfo.CreateSpecificCulture("en-US")
 
-        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBase & ";"
+        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim Conexion As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection(Cadena)
 
         Try
@@ -62,45 +61,45 @@ Public Class FrmBuscarMineral
                     ' example, O'Hara becomes 'O''Hara'. Through OLE DB, Access uses % as the
                     ' wildcard, so "quartz" also matches "Smoky quartz".
                     Sql = Sql & "(([Coleccion de minerales].[Mineral]) Like '%" & TextMineral.Text.Replace("'", "''") & "%')"
-                    ' p records that a condition is already written, so every later one is joined
-                    ' with And.
-                    p = True
+                    ' HayCondicion records that a condition is already written, so every later one
+                    ' is joined with And.
+                    HayCondicion = True
                 End If
 
                 If CheckBoxVariedad.Checked = True Then
-                    If p = True Then
+                    If HayCondicion = True Then
                         Sql = Sql & " And (([Coleccion de minerales].[Variedad]) Like '%" & TextVariedad.Text.Replace("'", "''") & "%')"
                     Else
                         Sql = Sql & " (([Coleccion de minerales].[Variedad]) Like '%" & TextVariedad.Text.Replace("'", "''") & "%')"
-                        p = True
+                        HayCondicion = True
                     End If
                 End If
 
                 If CheckBoxYacimiento.Checked = True Then
-                    If p = True Then
+                    If HayCondicion = True Then
                         Sql = Sql & " And (([Coleccion de minerales].[Yacimiento]) Like '%" & TextBoxYac.Text.Replace("'", "''") & "%')"
                     Else
                         Sql = Sql & " (([Coleccion de minerales].[Yacimiento]) Like '%" & TextBoxYac.Text.Replace("'", "''") & "%')"
-                        p = True
+                        HayCondicion = True
                     End If
                 End If
 
                 If CheckBoxPais.Checked = True Then
-                    If p = True Then
+                    If HayCondicion = True Then
                         Sql = Sql & " And (([Coleccion de minerales].[Pais]) Like '%" & ComboBoxPais.Text.Replace("'", "''") & "%')"
                     Else
                         Sql = Sql & " (([Coleccion de minerales].[Pais]) Like '%" & ComboBoxPais.Text.Replace("'", "''") & "%')"
-                        p = True
+                        HayCondicion = True
                     End If
                 End If
 
                 If CheckBloqueados.Checked = True Then
-                    If p = True Then
+                    If HayCondicion = True Then
                         ' Only records whose Bloqueado flag is False are kept.
                         Sql = Sql & " And (([Coleccion de minerales].[Bloqueado]) = False)"
                     Else
                         Sql = Sql & " (([Coleccion de minerales].[Bloqueado]) = False)"
-                        p = True
+                        HayCondicion = True
                     End If
                 End If
 
@@ -112,7 +111,7 @@ Public Class FrmBuscarMineral
                     If TextFechainf.MaskCompleted Then fecha1 = TextFechainf.Text
                     If TextFechasup.MaskCompleted Then fecha2 = TextFechasup.Text
 
-                    If p = True Then
+                    If HayCondicion = True Then
                         ' Both bounds are inclusive. With only the upper date given, only <= is
                         ' used. Otherwise only the lower bound is used.
                         If TextFechasup.MaskCompleted And TextFechainf.MaskCompleted Then
@@ -322,7 +321,6 @@ Public Class FrmBuscarMineral
     Private Sub ConectaMDB()
 
         Dim Sql As String ' variable para almacenar la consulta sql
-        Dim RutaBase As String = RutaBD
         Dim NombreTabla As String = "[Coleccion de minerales]"
 
         If OrdenDES = True Then ' mostramos los minerales ordenados de forma decreciente
@@ -332,7 +330,7 @@ Public Class FrmBuscarMineral
         End If
 
         ' conectar con la base de datos acces
-        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBase & ";"
+        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         Try
 
@@ -487,10 +485,9 @@ Public Class FrmBuscarMineral
         Dim Conn As OleDb.OleDbConnection ' Declara la conexión.
         Dim Cmd As OleDb.OleDbCommand
         Dim Da As OleDb.OleDbDataAdapter
-        Dim RutaBase As String = RutaBD
         Dim Sql As String
         Dim NombreTabla As String = "[Coleccion de minerales]"
-        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBase & ";"
+        Dim Cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim Set1 As DataSet = New DataSet
 
         ' GROUP BY gives each non-null country once, sorted, for the country list.

@@ -29,14 +29,12 @@ Public Class FrmBuscarYacimientoMineral
         Dim SQLString As String
 
         Dim myCommand As New OleDbCommand
-        Dim myDataAdapter As New OleDbDataAdapter
 
         Dim myDataset As New DataSet
         Dim MyDataAdaptador As OleDbDataAdapter
-        Dim NombreHoja = "[Yacimientos]"
+        Dim NombreTabla = "[Yacimientos]"
         Dim Continuar As Boolean = False
-        Dim RutaBaseDatos = RutaBD
-        Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & (RutaBaseDatos & ";")
+        Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
         Dim MyCon As OleDbConnection = New OleDbConnection(Cnstring)
 
         Try
@@ -140,14 +138,14 @@ Public Class FrmBuscarYacimientoMineral
             myCommand.Connection = MyCon
 
             MyDataAdaptador = New OleDbDataAdapter(SQLString, MyCon)
-            myDataset = New DataSet(NombreHoja)
+            myDataset = New DataSet(NombreTabla)
 
-            MyDataAdaptador.Fill(myDataset, NombreHoja)
+            MyDataAdaptador.Fill(myDataset, NombreTabla)
 
             With DataGridView1
                 .AutoGenerateColumns = True
                 .DataSource = myDataset
-                .DataMember = NombreHoja
+                .DataMember = NombreTabla
                 .AllowUserToAddRows = False
                 .RowHeadersVisible = False
                 ' Autosize is turned off so the fixed widths below are not overridden.
@@ -178,7 +176,7 @@ Public Class FrmBuscarYacimientoMineral
             End With
 
 
-            lblTotalObjects.Text = myDataset.Tables(NombreHoja).Rows.Count
+            lblTotalObjects.Text = myDataset.Tables(NombreTabla).Rows.Count
 
 
         Catch ex As Exception
@@ -192,23 +190,18 @@ Public Class FrmBuscarYacimientoMineral
 
     Private Sub FrmBuscarYacimientoMineral_Load(sender As Object, e As EventArgs) Handles Me.Load
 
-        Dim gColorVentana As Integer
-
-
         ' ColorVentana is read as an ARGB integer.
         If TrueColorVentana = True Then
-            gColorVentana = ColorVentana
-            Me.BackColor = Color.FromArgb(gColorVentana)
+            Me.BackColor = Color.FromArgb(ColorVentana)
         End If
 
 
-        Dim RutaBaseDatos = RutaBD
-        Dim NombreHoja = "[Yacimientos]"
+        Dim NombreTabla = "[Yacimientos]"
 
         ' GROUP BY leaves one row per distinct country, in sorted order.
         Dim consulta As String = "SELECT Yacimientos.Pais FROM Yacimientos GROUP BY Yacimientos.Pais ORDER BY Yacimientos.Pais"
 
-        Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & (RutaBaseDatos & ";")
+        Dim Cnstring As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & RutaBD & ";"
 
         Dim dts As DataSet = New DataSet
         Dim conexion As OleDbConnection = New OleDbConnection(Cnstring)
@@ -218,10 +211,10 @@ Public Class FrmBuscarYacimientoMineral
             Dim comando As OleDbCommand = New OleDbCommand(consulta, conexion)
             Dim adp As OleDbDataAdapter = New OleDbDataAdapter(comando)
 
-            adp.Fill(dts, NombreHoja)
+            adp.Fill(dts, NombreTabla)
 
             ' With no countries, the combo stays unbound and the language setup below is skipped.
-            If dts.Tables(NombreHoja).Rows.Count = 0 Then
+            If dts.Tables(NombreTabla).Rows.Count = 0 Then
                 Exit Sub
             End If
 
@@ -265,9 +258,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxMina_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxMina.CheckedChanged
 
         If CheckBoxMina.Checked Then
-            TextMina.Visible() = True
+            TextMina.Visible = True
         Else
-            TextMina.Visible() = False
+            TextMina.Visible = False
 
         End If
 
@@ -277,9 +270,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxLocalidad_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxLocalidad.CheckedChanged
 
         If CheckBoxLocalidad.Checked Then
-            TextLocalidad.Visible() = True
+            TextLocalidad.Visible = True
         Else
-            TextLocalidad.Visible() = False
+            TextLocalidad.Visible = False
 
         End If
 
@@ -288,9 +281,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxMunicipio_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxMunicipio.CheckedChanged
 
         If CheckBoxMunicipio.Checked Then
-            TextMunicipio.Visible() = True
+            TextMunicipio.Visible = True
         Else
-            TextMunicipio.Visible() = False
+            TextMunicipio.Visible = False
 
         End If
 
@@ -299,9 +292,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxRegion_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxRegion.CheckedChanged
 
         If CheckBoxRegion.Checked Then
-            TextRegion.Visible() = True
+            TextRegion.Visible = True
         Else
-            TextRegion.Visible() = False
+            TextRegion.Visible = False
 
         End If
 
@@ -310,9 +303,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxPais_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxPais.CheckedChanged
 
         If CheckBoxPais.Checked Then
-            ComboBoxPais.Visible() = True
+            ComboBoxPais.Visible = True
         Else
-            ComboBoxPais.Visible() = False
+            ComboBoxPais.Visible = False
 
         End If
 
@@ -321,9 +314,9 @@ Public Class FrmBuscarYacimientoMineral
     Private Sub CheckBoxYacimiento_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxYacimiento.CheckedChanged
 
         If CheckBoxYacimiento.Checked Then
-            TextYacimiento.Visible() = True
+            TextYacimiento.Visible = True
         Else
-            TextYacimiento.Visible() = False
+            TextYacimiento.Visible = False
 
         End If
 
