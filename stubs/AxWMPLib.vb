@@ -5,7 +5,7 @@ Imports System.ComponentModel
 
 Namespace Global.WMPLib
 
-    Public Class WMPControls
+    Public Class IWMPControls
         Public Property Playing As Boolean
 
         Public Sub play()
@@ -17,7 +17,7 @@ Namespace Global.WMPLib
         End Sub
     End Class
 
-    Public Class WMPSettings
+    Public Class IWMPSettings
         Public ReadOnly Property Modes As New Dictionary(Of String, Boolean)
 
         Public Sub setMode(mode As String, value As Boolean)
@@ -25,7 +25,7 @@ Namespace Global.WMPLib
         End Sub
     End Class
 
-    Public Class WMPPlaylist
+    Public Class IWMPPlaylist
         Public ReadOnly Property Items As New List(Of String)
 
         Public Sub clear()
@@ -43,9 +43,9 @@ Namespace Global.AxWMPLib
         Private _url As String = ""
 
         Public Property OcxState As AxHost.State
-        Public ReadOnly Property Ctlcontrols As New Global.WMPLib.WMPControls
-        Public ReadOnly Property settings As New Global.WMPLib.WMPSettings
-        Public ReadOnly Property currentPlaylist As New Global.WMPLib.WMPPlaylist
+        Public ReadOnly Property Ctlcontrols As New Global.WMPLib.IWMPControls
+        Public ReadOnly Property settings As New Global.WMPLib.IWMPSettings
+        Public ReadOnly Property currentPlaylist As New Global.WMPLib.IWMPPlaylist
 
         Public Sub New()
             TextAlign = ContentAlignment.MiddleCenter
