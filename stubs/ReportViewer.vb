@@ -81,7 +81,7 @@ Namespace Global.Microsoft.Reporting.WinForms
         Public ReadOnly Property ServerReport As New ServerReport
         Public Property ZoomMode As ZoomMode
         Public Property ZoomPercent As Integer = 100
-        Public Property CurrentDisplayMode As DisplayMode
+        Public Property DisplayMode As DisplayMode
         Public Property ShowBackButton As Boolean = True
         Public Property ShowContextMenu As Boolean = True
         Public Property ShowCredentialPrompts As Boolean = True
@@ -110,7 +110,7 @@ Namespace Global.Microsoft.Reporting.WinForms
         End Sub
 
         Public Sub SetDisplayMode(modo As DisplayMode)
-            CurrentDisplayMode = modo
+            DisplayMode = modo
         End Sub
 
         Public Sub RefreshReport()
