@@ -1,5 +1,5 @@
 ''' <summary>
-''' The field trips (issue 11): FrmSalidas opened from the main window's menu or toolbar button 6, and
+''' The field trips: FrmSalidas opened from the main window's menu or toolbar button 6, and
 ''' FrmSalidaNueva opened from its new and edit buttons, on a temporary database and SAL folder.
 ''' </summary>
 Public Class SalidasTests
