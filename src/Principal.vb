@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Runtime.InteropServices
-
 ''' <summary>
 ''' Public module members are reachable from every form without qualification and hold one value for
 ''' the whole running program. Idioma is 0 until it is assigned, even though only 1 (Spanish) and 2
